@@ -1,0 +1,4 @@
+Partial Public Class frmWatch880
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm_Adjust
+    Inherits System.Windows.Forms.Form
+
+End Class
