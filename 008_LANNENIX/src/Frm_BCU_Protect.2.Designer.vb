@@ -185,7 +185,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(500, Long)
         Me.EditConfig_8.CView = "CView"
-        Me.EditConfig_8.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_8.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_8.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_8.Location = New System.Drawing.Point(13, 127)
         Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(0)
@@ -209,7 +209,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(500, Long)
         Me.EditConfig_9.CView = "CView"
-        Me.EditConfig_9.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_9.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_9.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_9.Location = New System.Drawing.Point(13, 98)
         Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
@@ -233,7 +233,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(50, Long)
         Me.EditConfig_10.CView = "CView"
-        Me.EditConfig_10.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_10.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_10.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_10.Location = New System.Drawing.Point(13, 69)
         Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
@@ -257,7 +257,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_11.CUnit = "V"
         Me.EditConfig_11.CValue = CType(3450, Long)
         Me.EditConfig_11.CView = ""
-        Me.EditConfig_11.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_11.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_11.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_11.Location = New System.Drawing.Point(13, 156)
         Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(0)
@@ -375,7 +375,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(500, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(13, 127)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -399,7 +399,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(500, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(13, 98)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -423,7 +423,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(50, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(13, 69)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
@@ -447,7 +447,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_7.CUnit = "V"
         Me.EditConfig_7.CValue = CType(3450, Long)
         Me.EditConfig_7.CView = ""
-        Me.EditConfig_7.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_7.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(13, 156)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
@@ -565,7 +565,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(500, Long)
         Me.EditConfig_6.CView = "CView"
-        Me.EditConfig_6.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_6.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_6.Location = New System.Drawing.Point(13, 127)
         Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
@@ -589,7 +589,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(500, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(13, 98)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -613,7 +613,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(50, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.EditConfig_4.Location = New System.Drawing.Point(13, 69)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -637,7 +637,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_0.CUnit = "V"
         Me.EditConfig_0.CValue = CType(3450, Long)
         Me.EditConfig_0.CView = ""
-        Me.EditConfig_0.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_0.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_0.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_0.Location = New System.Drawing.Point(13, 156)
         Me.EditConfig_0.Margin = New System.Windows.Forms.Padding(0)
@@ -684,7 +684,7 @@ Partial Class Frm_BCU_Protect
         Me.EditConfig_12.CUnit = "A"
         Me.EditConfig_12.CValue = CType(10, Long)
         Me.EditConfig_12.CView = ""
-        Me.EditConfig_12.CViewStyle = UserControl.EditConfig_.CVType.Item
+        Me.EditConfig_12.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_12.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_12.Location = New System.Drawing.Point(22, 17)
         Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(0)

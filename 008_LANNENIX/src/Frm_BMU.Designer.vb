@@ -1882,7 +1882,7 @@ Partial Class Frm_BMU
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(9, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.INT
+        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.CV_Number
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(24, 39)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
