@@ -47,10 +47,6 @@ Module Define
     Public GetName() As String
 
     '***********************************************************参数设置当中的全局变量
-    '通信口
-    Public COM As New IO.Ports.SerialPort
-    '缓冲区
-    Public InData() As UInt16
     '取消定时器做扫描的操作标志 低电平取消定时器扫描
     Public CancelFlag As Byte = 1
     '参数校准当中用到的变量

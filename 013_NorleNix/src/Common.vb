@@ -113,35 +113,34 @@ Public Class Common
     Public Shared 公共警告报警 As Boolean
     Public Shared AlarmType As Integer
 
-    Public Structure Cmd
-        Public RConfig As Boolean '读配置文件
-        Public WConfig As Boolean '写配置文件
-        Public RemoteControl As UInt32 '远程控制
-        Public RData As Byte
-        Public RLCDDisPlay As Boolean '屏幕显示
-        Public ClrEventLog As Boolean '清除事件记录
-        Public ReadEventLog As Boolean '读事件记录
+    Public Class ComCmd
+        Public Shared RConfig As Boolean '读配置文件
+        Public Shared WConfig As Boolean '写配置文件
+        Public Shared RemoteControl As UInt32 '远程控制
+        Public Shared RData As Byte
+        Public Shared RLCDDisPlay As Boolean '屏幕显示
+        Public Shared ClrEventLog As Boolean '清除事件记录
+        Public Shared ReadEventLog As Boolean '读事件记录
 
-        Public ReadJZData As Boolean
-        Public WriteJZData As UInt32
-        Public RMonitorConfig As Boolean
-        Public RdetailData As Boolean
-        Public times As UInt16
+        Public Shared ReadJZData As Boolean
+        Public Shared WriteJZData As UInt32
+        Public Shared RMonitorConfig As Boolean
+        Public Shared RdetailData As Boolean
+        Public Shared times As UInt16
 
-        Public ReadModuleInfo As Boolean
-        Public WriteClearFlash As Boolean
-        Public WriteChars As Boolean
-        Public WriteLangString As Boolean
-        Public ReadUcode As Boolean
-        Public WritePicture As Boolean
-        Public ReadMoreEventLog_Big As Boolean
-        Public ReadMoreEventLog_Small As Boolean
-        Public ClrMoreEventLog As Boolean
+        Public Shared ReadModuleInfo As Boolean
+        Public Shared WriteClearFlash As Boolean
+        Public Shared WriteChars As Boolean
+        Public Shared WriteLangString As Boolean
+        Public Shared ReadUcode As Boolean
+        Public Shared WritePicture As Boolean
+        Public Shared ReadMoreEventLog_Big As Boolean
+        Public Shared ReadMoreEventLog_Small As Boolean
+        Public Shared ClrMoreEventLog As Boolean
 
-        Public OnCommunicationSet As Boolean
-    End Structure
+        Public Shared OnCommunicationSet As Boolean
+    End Class
 
-    Public Shared ComCmd As Cmd
     Public Shared ComStyle As Byte
     Public Shared ComType As _ComType
 
@@ -186,7 +185,8 @@ Public Class Common
     Public Shared ComData_Err As Boolean = True
     Public Shared Tmr_Rxd_Flag As Boolean
 
-    Public Shared COM As IO.Ports.SerialPort
+    Public Shared COM As New IO.Ports.SerialPort
+    Public Shared InData() As UInt16
 #End Region
 
     '定义软件信息常量
@@ -228,21 +228,24 @@ Public Class Common
     Public Enum info_Text  '语言相关
         提示 = 0
         配置版本过高_升级上位机至 = 1
+        写入数据失败 = 2
+        模块配置写入完成 = 3
+        缺少字库文件_请与厂家联系 = 4
     End Enum
 
     Public Shared info_Text_C() As String =
           New String() {
            "提示",
-         "配置版本过高，升级上位机至"}
+         "配置版本过高，升级上位机至", "写入数据失败!", "模块配置写入完成!", "缺少字库文件,请与厂家联系!"}
     Public Shared info_Text_TW() As String =
           New String() {
            "提示",
-         "配置版本过高，升级上位机至"}
+         "配置版本过高，升级上位机至", "寫入數據失敗!", "模塊配置寫入完成!", "缺少字庫文件,請與廠家聯繫!"}
 
     Public Shared info_Text_E() As String =
           New String() {
            "Info",
-         "Config File Ver is too high，upgrade Upper Software to"}
+         "Config File Ver is too high，upgrade Upper Software to", "The download data failure!", "The data writes in to complete!", "The GB document doesn't exist,please contact the manufacturer!"}
 
 #End Region
 
@@ -523,6 +526,395 @@ Public Class Common
             Lb.Text = str
         End If
 
+    End Sub
+
+    Public Enum ReadPWResult
+        通讯失败 = 0
+        密码正确 = 1
+        密码错误 = 2
+    End Enum
+
+    ''' <summary>
+    ''' 读取控制器参数密码(2001), 与软件密码不一致时需要输入密码
+    ''' </summary>
+    Public Shared Function ReadModulePassword() As ReadPWResult
+        If ReadWriteData(ModAddr, &H3, 2001, 1, 0, -1, 100) = False Then
+            Return ReadPWResult.通讯失败
+        End If
+        If InData(0) <> SoftPassword Then
+            If New InPW().ShowDialog() <> Windows.Forms.DialogResult.OK Then Return ReadPWResult.密码错误
+        End If
+        Return ReadPWResult.密码正确
+    End Function
+
+    Public Shared Sub RestoreInitPassword()
+
+    End Sub
+
+    ''' <summary>
+    ''' 读写数据
+    ''' </summary>
+    ''' <param name="Addr">设备地址</param>
+    ''' <param name="FunNum">功能码</param>
+    ''' <param name="StartAddr">起始寄存器</param>
+    ''' <param name="DataLeng">所读取字或位的长度</param>
+    ''' <param name="ByteNum">字节数(默认值为0）</param>
+    ''' <returns>返回布尔值，表示成功或失败</returns>
+    ''' <remarks></remarks>
+    Public Shared Function ReadWriteData(ByVal Addr As Byte, _
+    ByVal FunNum As Byte, _
+    ByVal StartAddr As UInt16, _
+    ByVal DataLeng As UInt16, _
+    Optional ByVal ByteNum As UInt16 = 0, _
+    Optional ByVal BarValueStart As Integer = -1, _
+    Optional ByVal BarValueEnd As Integer = 100) As Boolean
+        debugPrint("#############800" & COM.BaudRate)
+        debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & " ReadWriteData功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng)
+        Dim DeltaData As Integer = 0
+
+        Dim ByteTxd As UInt16
+        Dim Count3 As UInt16
+        Dim Count4 As UInt16
+        Dim ByteRxd As UInt16
+        Dim ReTryNum As Short
+        Dim DataStart As Byte
+
+        Dim TimeLong As Long
+
+        ByteTxd = 0
+        ByteRxd = 0
+
+        DataStart = 3
+
+        Dim OrgDL As UInt16 '记录原始的数据长度
+        OrgDL = DataLeng
+        On Error GoTo L1
+        ' Stays True for the whole exchange, including all chunks and retries, until L1.
+        Com_Hold = True
+
+
+
+        ' A connection probe gets a single attempt so an absent device fails quickly; normal
+        ' traffic gets three.
+        ReTryNum = IIf(TestConnect, 1, 3)
+
+' Re-entry point for each chunk. ByteRxd counts registers already received and is added to the
+' start address of the next request.
+L03:          '超过120个功能码需要分多次传输
+
+        Dim maxCode As UInt16
+        If USB_Com Then '根据连接的是USB还是串口进行选择
+            maxCode = 93
+            '定义虚拟组态工业软件的起始通讯码
+            If YzCode = 255 Then
+                YzCode = 0
+            End If
+            ' Cycles 1 to 255. After 255 it resets to 0 and is then incremented, so 0 is never
+            ' sent as the USB address.
+            YzCode += 1
+            Addr = YzCode
+        Else
+            maxCode = 120
+        End If
+        ' Only function 3 is split. With USB and 250 registers, chunks are 93, 93 and 64.
+        If DataLeng > maxCode And FunNum = 3 Then
+            Count4 = maxCode
+        Else
+            Count4 = DataLeng
+        End If
+        '****************************************
+        ' 处理进度条
+        '****************************************
+        If ComCmd.ReadEventLog Then
+            ' Steps by 7 per chunk within this call (7, 14 … 91), then stays at 96.
+            If DeltaData < 90 Then
+                DeltaData += 7
+            Else
+                DeltaData = 96
+            End If
+            ProgressBarShow(DeltaData)
+        Else
+            If BarValueStart >= 0 And BarValueEnd <= 100 Then
+                ' Example: start 0, end 100, 120 of 240 registers done → 50.
+                DeltaData = (BarValueEnd - BarValueStart) * ByteRxd / OrgDL + BarValueStart
+                ProgressBarShow(DeltaData)
+            End If
+        End If
+L02:
+        If ReTryNum < 3 Then debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "@@@@@@@@@@@@@@@@@@@@@@@@@@@ReadWriteData的ReTryNum值是" & ReTryNum) '正式版本删除，此调试信息
+        ReadWriteData = False
+        If Com_Err Then GoTo L1
+        If Not USB_Com And TCP_IP Then
+            If Not TCPClient Is Nothing Then
+                If Not TCPClient.Connected Then
+                    GoTo L1
+                End If
+            End If
+        End If
+
+        If FunNum = 6 Then ByteNum = 0
+
+        If ByteNum = 0 Then
+
+            ' Expected reply length is data bytes + 5 (address, function, byte count, 2 CRC). One
+            ' coil bit per data bit, e.g. 20 coils → 3 data bytes → ByteNum 8.
+            If FunNum = 1 Then
+                If Count4 <= 8 Then
+                    ByteNum = 6
+                ElseIf Count4 > 8 And Count4 <= 16 Then
+                    ByteNum = 7
+                Else
+                    ByteNum = (Count4 \ 8) + IIf(Count4 Mod 8 <> 0, 1, 0) + 5
+                End If
+                ByteTxd = ByteNum - 5
+                DataStart = 3
+            ElseIf FunNum = 3 Or FunNum = 4 Then
+
+                ' Two bytes per register, e.g. 10 registers → ByteNum 25, ByteTxd 20.
+                ByteNum = (Count4 * 2) + 5
+                ByteTxd = ByteNum - 5
+                DataStart = 3
+            ElseIf FunNum = 5 Then
+                ' Functions 5 and 6 echo 8 bytes. DataStart 4 skips address, function and register
+                ' address, so only the 2-byte value is taken.
+                ByteNum = 8
+                ByteTxd = ByteNum - 6
+                DataStart = 4
+            ElseIf FunNum = 6 Then
+                ByteNum = 8
+                ByteTxd = ByteNum - 6
+                DataStart = 4
+            End If
+        Else
+            ' For function 12 the caller supplies the reply length. The reply has no byte-count
+            ' byte, so data starts at index 2 and only 4 bytes are overhead.
+            If FunNum = 12 Then
+                ByteTxd = ByteNum - 4
+                DataStart = 2
+            Else
+                ByteTxd = ByteNum - 5
+                DataStart = 3
+            End If
+
+        End If
+
+        ' A request is always 8 bytes: address, function, start high/low, count high/low, CRC
+        ' low/high. For functions 5 and 6, the Modbus field in bytes 4-5 is the value to write, so
+        ' callers pass that value as DataLeng.
+        Dim TxdByte(7) As Byte
+
+        TxdByte(0) = Addr
+        TxdByte(1) = FunNum
+        TxdByte(2) = (StartAddr + ByteRxd) >> 8
+        TxdByte(3) = (StartAddr + ByteRxd) And &HFF
+        TxdByte(4) = Count4 >> 8
+        TxdByte(5) = Count4 And &HFF
+        CRCH = &HFF
+        CRCL = &HFF
+        Calc_CRC(TxdByte(0))
+        Calc_CRC(TxdByte(1))
+        Calc_CRC(TxdByte(2))
+        Calc_CRC(TxdByte(3))
+        Calc_CRC(TxdByte(4))
+        Calc_CRC(TxdByte(5))
+
+        TxdByte(6) = CRCL
+        TxdByte(7) = CRCH
+        If TCP_IP = False Then
+            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(TxdByte))
+        End If
+        If USB_Com Then
+            If WriteReport(TxdByte) = 0 Then
+                debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteDataUSB发送数据失败")
+                GoTo L1
+            End If
+        Else
+            If TCP_IP = False Then
+                debugPrint("发送波特率" & COM.BaudRate)
+                COM.WriteTimeout = 1000
+                COM.ReadTimeout = 2000
+                ' Stale bytes from an earlier exchange would spoil the exact BytesToRead = ByteNum
+                ' test below.
+                COM.DiscardOutBuffer()
+                COM.DiscardInBuffer()
+                COM.Write(TxdByte, 0, 8)
+            Else
+                If TCPClient Is Nothing Then GoTo L1
+
+                debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & StartAddr + ByteRxd & "功能码：" & FunNum & "数据长度：" & Count4)
+                ' TCP requests are sent asynchronously. The loop below polls ReadSuccess for up to
+                ' 5 s and keeps the UI pumping with DoEvents.
+                Call TCPClient.WriteAsyncData(Addr, StartAddr + ByteRxd, Count4, FunNum, Nothing)
+
+                Tmr_Rxd_Flag = False
+                Tmr_Rxd.Interval = 5000
+                Tmr_Rxd.Enabled = True
+                Do Until Tmr_Rxd_Flag
+                    If TCPClient IsNot Nothing Then
+                        If TCPClient.ReadSuccess Then
+                            TxdByte = TCPClient.ReadData
+                            Exit Do
+                        End If
+                    End If
+                    Application.DoEvents()
+                Loop
+                ' Timeout consumes one retry and returns to L02, which rebuilds and resends the
+                ' same chunk.
+                If Tmr_Rxd_Flag Then
+                    ReTryNum = ReTryNum - 1
+                    If ReTryNum <= 0 Then
+                        GoTo L1
+                    End If
+                    GoTo L02
+                Else
+                    Tmr_Rxd.Enabled = False
+                End If
+            End If
+        End If
+
+L0:
+
+        If ByteNum <> 0 Then
+            ' Serial and USB replies go into a buffer sized to the expected length. For TCP,
+            ' TxdByte already holds the data returned by ReadData.
+            If Not TCP_IP Then ReDim TxdByte(ByteNum - 1)
+
+            TimeLong = Now.Ticks
+
+
+            Tmr_Rxd_Flag = False
+            Tmr_Rxd.Interval = 2110
+            Tmr_Rxd.Enabled = True
+            ' Ticks are 100 ns, so this is a fixed 110 ms wait before any read. The 2110 ms timer
+            ' started above counts from before this wait.
+            Do While Now.Ticks - TimeLong <= 1100000
+                Application.DoEvents()
+            Loop
+
+            If USB_Com Then
+                Do Until Tmr_Rxd_Flag
+                    If ReadReport(TxdByte) Then
+                        Exit Do
+                    End If
+                    Application.DoEvents()
+                Loop
+                Tmr_Rxd.Enabled = False
+            Else '串口及TCP_IP通讯
+
+                If Not TCP_IP Then
+
+                    Do Until Tmr_Rxd_Flag
+                        ' Only an exact byte count is accepted. A shorter reply, such as a 5-byte
+                        ' Modbus exception, runs to the timeout and uses a retry.
+                        If COM.BytesToRead = ByteNum Then Exit Do
+                        Application.DoEvents()
+                    Loop
+                    Tmr_Rxd.Enabled = False
+                    If COM.BytesToRead = ByteNum Then
+                        COM.Read(TxdByte, 0, ByteNum)
+                    Else
+                        ReTryNum = ReTryNum - 1
+                        debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据")
+                        If ReTryNum <= 0 Then
+                            GoTo L1
+                        End If
+                        GoTo L02
+                    End If
+                End If
+            End If
+
+
+            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData收到数据" & vbTab & ByteArray2HexString(TxdByte))
+            If ReTryNum < 3 Then debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData的ReTryNum值是" & ReTryNum) '正式版本删除，此调试信息
+
+
+            If USB_Com Or Not TCP_IP Then
+
+                CRCH = &HFF
+                CRCL = &HFF
+                ' The CRC covers every byte but the last two.
+                For Count3 = 0 To ByteNum - 3
+                    Calc_CRC(TxdByte(Count3))
+                Next Count3
+
+
+                If ByteTxd > 1 Then
+                    ' InData grows to hold this chunk at offset ByteRxd, and ReDim Preserve keeps
+                    ' earlier chunks. A second 120-register chunk gives an upper bound of 239.
+                    ReDim Preserve InData(ByteTxd / 2 - 1 + ByteRxd)
+                    If TxdByte(ByteNum - 2) = CRCL And TxdByte(ByteNum - 1) = CRCH Then
+                        For Count3 = 0 To ByteTxd - 1 Step 2
+                            ' Registers are big-endian: the first byte becomes the high byte.
+                            InData(Count3 / 2 + ByteRxd) = TxdByte(Count3 + DataStart)
+                            InData(Count3 / 2 + ByteRxd) = (InData(Count3 / 2 + ByteRxd) << 8) + TxdByte(Count3 + DataStart + 1)
+                        Next Count3
+                        ReadWriteData = True
+                    End If
+
+                ElseIf ByteTxd = 1 Then
+                    ReDim Preserve InData(0)
+                    If TxdByte(ByteNum - 2) = CRCL And TxdByte(ByteNum - 1) = CRCH Then
+                        InData(0) = TxdByte(DataStart)
+                        ReadWriteData = True
+                    End If
+                End If
+
+            ElseIf TCP_IP Then
+                ReDim Preserve InData(ByteTxd / 2 - 1 + ByteRxd)
+                For Count3 = 0 To ByteTxd - 1 Step 2
+                    InData(Count3 \ 2 + ByteRxd) = CUInt(TxdByte(Count3))
+                    InData(Count3 \ 2 + ByteRxd) = (InData(Count3 \ 2 + ByteRxd) << 8) + TxdByte(Count3 + 1)
+                Next Count3
+                ReadWriteData = True
+
+            End If
+            If ReadWriteData Then
+                debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "校验成功")
+            Else
+                debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "校验失败#######################################################################################################################")
+            End If
+
+            If Not ReadWriteData Then
+                ReTryNum = ReTryNum - 1
+                If ReTryNum <= 0 Then GoTo L1
+                GoTo L02
+            End If
+        Else
+            Exit Function
+        End If
+
+
+        ' ByteNum is reset so the next chunk's reply length is recomputed from its own Count4.
+        ' Functions 1, 5 and 6 never continue to another chunk.
+        If DataLeng > maxCode Then
+            If FunNum <> 1 And FunNum <> 5 And FunNum <> 6 Then
+                ByteRxd = ByteRxd + maxCode
+                DataLeng = DataLeng - maxCode
+                ByteNum = 0
+                GoTo L03
+            End If
+
+        End If
+' The result ends up here: ComData_Err mirrors the outcome and Com_Hold is released.
+L1:    '系统出错
+
+        If Not ReadWriteData Then
+            ComData_Err = True
+        Else
+            ComData_Err = False
+        End If
+        Com_Hold = False
+        Exit Function
+    End Function
+
+    ''' <summary>
+    ''' Elapsed fires on a thread-pool thread. The handler only raises Tmr_Rxd_Flag and stops
+    ''' itself, so each arming gives one timeout that the wait loops poll.
+    ''' </summary>
+    Public Shared WithEvents Tmr_Rxd As New Timers.Timer
+    Public Shared Sub Tmr_Rxd_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Tmr_Rxd.Elapsed
+        Tmr_Rxd_Flag = True
+        Tmr_Rxd.Enabled = False
     End Sub
 
 End Class

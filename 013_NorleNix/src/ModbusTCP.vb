@@ -75,7 +75,7 @@ Public Class ModbusTCP
         End Set
     End Property
 
-    Public Sub New(ByVal ip As String, ByVal port As UInt16)
+    Public Sub New(ByVal ip As String, Optional ByVal port As UInt16 = 502)
         _ip = ip
         _port = port
     End Sub
