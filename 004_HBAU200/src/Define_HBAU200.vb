@@ -69,7 +69,6 @@ Module Define_HBAU200
 
 #Region "配置文件定义"
 
-    Public InData() As UShort
     Public ReadModdataCount As Integer
     Public Structure _Config_string
         Dim 控制器描述1 As String
@@ -124,8 +123,6 @@ Module Define_HBAU200
     Public DisCurve As Curve
 
 #End Region
-
-    Public Tmr_Rxd_Flag As Boolean
 
     Public Read_BCU_Flag As Boolean
 

@@ -7,7 +7,7 @@ Partial Public Class Frm_BAUData
     ''' Localization runs before the version captions are filled and before the alarm captions are
     ''' copied. Moving Linguister later would leave the copied alarm texts in the designer language.
     ''' </summary>
-    Private Sub FrmBcuData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBcuData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Timer1.Enabled = True
         ' RMonitorConfig is raised for as long as this form is open. The FormClosed handler clears
         ' it again, so the two assignments must stay paired.
@@ -56,7 +56,7 @@ Partial Public Class Frm_BAUData
     ''' matches neither branch, so its static captions stay as designed.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.SChinese Then
+        If Language = _Language.简体中文 Then
             Label36.Text = "系统状态"
             Label12.Text = "SOC"
             Label28.Text = "总电压"
@@ -161,7 +161,7 @@ Partial Public Class Frm_BAUData
             Label115.Text = "SD卡"
             Label98.Text = "剩余容量"
             Label83.Text = "总容量"
-        ElseIf Language <> _Language.TChinese Then
+        ElseIf Language <> _Language.繁体中文 Then
             Label36.Text = "System Status"
             Label12.Text = "SOC"
             Label28.Text = "Voltage"
@@ -273,7 +273,7 @@ Partial Public Class Frm_BAUData
     ''' <summary>
     ''' Clears the flag raised in the Load handler once the form has closed.
     ''' </summary>
-    Private Sub FrmBcuData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmBcuData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
 
@@ -316,9 +316,9 @@ Partial Public Class Frm_BAUData
     ''' throws rather than returning an empty caption.
     ''' </summary>
     Private Function GetStr(_UseStr As UseStr) As String
-        If Language = _Language.SChinese Then
+        If Language = _Language.简体中文 Then
             Return UseStr_C(_UseStr)
-        ElseIf Language = _Language.TChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)
@@ -420,7 +420,7 @@ Partial Public Class Frm_BAUData
     ''' <summary>
     ''' Output 8 follows the same pattern as outputs 1 to 7, with RemoteControl set to 8.
     ''' </summary>
-    Private Sub BtnA_8_Click(sender As Object, e As EventArgs)
+    Private Sub BtnA_8_Click(sender As Object, e As EventArgs) Handles BtnA_8.Click
         RemoteContorlFlag = 1
         ComCmd.RemoteControl = 8
         WorkNum = 8
@@ -429,19 +429,19 @@ Partial Public Class Frm_BAUData
     ''' <summary>
     ''' Off for output 8: same output number as BtnA_8, with the flag cleared.
     ''' </summary>
-    Private Sub BtnB_8_Click(sender As Object, e As EventArgs)
+    Private Sub BtnB_8_Click(sender As Object, e As EventArgs) Handles BtnB_8.Click
         RemoteContorlFlag = 0
         ComCmd.RemoteControl = 8 '取消远程控制
         WorkNum = 8
     End Sub
 
-    Private Sub BtnA_9_Click(sender As Object, e As EventArgs)
+    Private Sub BtnA_9_Click(sender As Object, e As EventArgs) Handles BtnA_9.Click
         RemoteContorlFlag = 1
         ComCmd.RemoteControl = 9
         WorkNum = 8
     End Sub
 
-    Private Sub BtnB_9_Click(sender As Object, e As EventArgs)
+    Private Sub BtnB_9_Click(sender As Object, e As EventArgs) Handles BtnB_9.Click
         RemoteContorlFlag = 0
         ComCmd.RemoteControl = 9 '取消远程控制
         WorkNum = 8
@@ -451,13 +451,13 @@ Partial Public Class Frm_BAUData
     ''' Output 10 is the highest number written to RemoteControl, matching the "(1-10)" output
     ''' range.
     ''' </summary>
-    Private Sub BtnA_10_click(sender As Object, e As EventArgs)
+    Private Sub BtnA_10_click(sender As Object, e As EventArgs) Handles BtnA_10.Click
         RemoteContorlFlag = 1
         ComCmd.RemoteControl = 10
         WorkNum = 8
     End Sub
 
-    Private Sub BtnB_10_click(sender As Object, e As EventArgs)
+    Private Sub BtnB_10_click(sender As Object, e As EventArgs) Handles BtnB_10.Click
         RemoteContorlFlag = 0
         ComCmd.RemoteControl = 10 '取消远程控制
         WorkNum = 8

@@ -57,14 +57,14 @@ Public Class Frm_Battery
 
     Public Sub Linguister()
         ' Any language other than the two Chinese variants falls back to English.
-        If Language = _Language.chinese Then
+        If Language = _Language.简体中文 Then
             GroupBox7.Text = "电池堆管理"
             EditConfig_1.CName = "最少并机电池簇数"
             EditConfig_2.CName = "电池簇压差阈值"
             EditConfig_3.CName = "电池簇电流差阈值"
             EditConfig_4.CName = "充电状态电流阈值"
             EditConfig_5.CName = "放电状态电流阈值"
-        ElseIf Language = _Language.chinese_t Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox7.Text = "電池堆管理"
             EditConfig_1.CName = "最少並機電池簇數"
             EditConfig_2.CName = "電池簇壓差閾值"

@@ -22,6 +22,33 @@ Partial Public Class Frm_BcuData
     Friend WithEvents LabelIn4 As System.Windows.Forms.Label
     Friend WithEvents Label127 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxIn4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' Alarm captions as they stood right after the language was applied at load.
@@ -105,7 +132,7 @@ Partial Public Class Frm_BcuData
     ''' The English branch leaves Label12 untouched.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then 'chinese
+        If Common.Language = Common._Language.简体中文 Then 'chinese
             'Main Form
 
             Label36.Text = "BMS状态"
@@ -216,7 +243,7 @@ Partial Public Class Frm_BcuData
             Button1.Text = "均衡手动开启"
             Label127.Text = "是否允许合闸"
 
-        ElseIf Common.Language = Common._Language.TradChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Label36.Text = "BMS状态"
 
             Label12.Text = "SOC"
@@ -446,9 +473,9 @@ Partial Public Class Frm_BcuData
     ''' than Chinese and TradChinese falls through to the English table.
     ''' </summary>
     Private Function GetStr(ByVal _UseStr As UseStr) As String
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Return UseStr_C(_UseStr)
-        ElseIf Common.Language = Common._Language.TradChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)

@@ -235,7 +235,7 @@ Partial Public Class Frm_Module
 
     Public Sub Linguister()
         ' Any Language value other than Chinese or Taiwan falls through to English.
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             GroupBox7.Text = "模块选项"
             CheckBox1.Text = "密码设置"
 
@@ -272,7 +272,7 @@ Partial Public Class Frm_Module
             Label17.Text = "DNS地址"
             Label18.Text = "MAC地址"
             Label22.Text = "端口号"
-        ElseIf Language = _Language.Taiwan Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox7.Text = "模塊選項"
             CheckBox1.Text = "密碼設置"
 
@@ -411,7 +411,7 @@ Partial Public Class Frm_Module
         WriteModaddr = EditConfig_1.CValue
     End Sub
 
-    Private Sub Frm_Module_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Module_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         '切换到Frm_Module界面时，读取模块选项
         If Me.Visible = True Then
             ' ReadValueFlag picks the direction. True loads the controls from ConfigList; False
@@ -432,7 +432,7 @@ Partial Public Class Frm_Module
         warnFrmShow = False
     End Sub
 
-    Private Sub Panel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel6.Paint
 
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class Frm_Module
 
     End Sub
 
-    Private Sub EditConfig_1_Load(sender As Object, e As EventArgs)
+    Private Sub EditConfig_1_Load(sender As Object, e As EventArgs) Handles EditConfig_1.Load
 
     End Sub
 

@@ -57,6 +57,50 @@ Partial Public Class Frm_Module
     Friend WithEvents txt_Port3 As System.Windows.Forms.TextBox
     Friend WithEvents txt_Port2 As System.Windows.Forms.TextBox
     Friend WithEvents txt_Port1 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox42 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox44 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox45 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox46 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox47 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox49 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox50 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox51 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox52 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox53 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
 #Region "对本窗口控件的直接操作"
 
@@ -68,7 +112,7 @@ Partial Public Class Frm_Module
     ''' or disabled. Every change of Enabled either loads or saves, depending on the flag at that
     ''' moment.
     ''' </summary>
-    Private Sub Frm_Module_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Module_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         '查看窗体是否启用
         '应该是启用的时候给界面赋原来的值
         If NorleNix.Common.ReadValueFlag Then
@@ -87,7 +131,7 @@ Partial Public Class Frm_Module
     ''' Saving here writes edits even when Enabled never changes. If the form was disabled first,
     ''' WriteValue runs again on close.
     ''' </summary>
-    Private Sub Frm_Module_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Module_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '窗体关闭之后自动保存
         WriteValue()
     End Sub
@@ -96,7 +140,7 @@ Partial Public Class Frm_Module
     ''' Load only reads and never saves. A form closed right after opening therefore writes back the
     ''' values just loaded.
     ''' </summary>
-    Private Sub Frm_Module_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Module_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Linguister()
         ' ReadValue runs after Linguister, so the loaded values are the last thing set during
         ' Load.

@@ -42,7 +42,7 @@ Public Class frm_Adjust
         ' The reading is two 16-bit words, high word at index 86 and low at 85. For example, 1 and
         ' 10000 give 65536 + 10000 = 75536 Ω. All ones is shown as "+ + +" rather than as a
         ' number.
-        A = RealTimeData_BAU(86) * 65536 + RealTimeData_BAU(85)
+        A = CUInt(RealTimeData_BAU(86)) * 65536 + RealTimeData_BAU(85)
         If A = 4294967295 Then  'FFFFFFFF
             Label55.Text = "+ + +"
         Else
@@ -50,7 +50,7 @@ Public Class frm_Adjust
         End If
 
         Dim B As UInt32
-        B = RealTimeData_BAU(88) * 65536 + RealTimeData_BAU(87)
+        B = CUInt(RealTimeData_BAU(88)) * 65536 + RealTimeData_BAU(87)
         If B = 4294967295 Then  'FFFFFFFF
             Label13.Text = "+ + +"
         Else
@@ -153,7 +153,7 @@ Public Class frm_Adjust
     End Sub
 
     Private Sub Linguister()
-        If Language = Common._Language.CH_ Then
+        If Language = Common._Language.简体中文 Then
             GroupBox1.Text = "数据校准"
             GroupBox6.Text = "温度传感器"
             Label48.Text = "温度01电阻"
@@ -164,7 +164,7 @@ Public Class frm_Adjust
             Button27.Text = "一键设置"
 
             Button50.Text = "恢复默认校准值"
-        ElseIf Language = Common._Language.TW Then
+        ElseIf Language = Common._Language.繁体中文 Then
             GroupBox1.Text = "數據校準"
             GroupBox6.Text = "溫度傳感器"
             Label48.Text = "溫度01電阻"
