@@ -211,9 +211,9 @@ Module Common
             writer.WriteElementString("User1", OperatePW(0, 0))
             writer.WriteElementString("User2", OperatePW(0, 1))
             writer.WriteElementString("Admin", OperatePW(1, 0))
-            writer.WriteElementString("BaudRate", Define.COM.BaudRate)
-            writer.WriteElementString("Parity", Define.COM.Parity)
-            debugPrint("@@@@@@@@@@@@保存Parity为" & Define.COM.Parity)
+            writer.WriteElementString("BaudRate", COM.BaudRate)
+            writer.WriteElementString("Parity", COM.Parity)
+            debugPrint("@@@@@@@@@@@@保存Parity为" & COM.Parity)
             If debugFlag And debugLogFile Then
                 writer.WriteElementString("Log", "True")
             Else
@@ -765,7 +765,7 @@ L02:
                     Do Until Tmr_Rxd_Flag
                         If Not TCPClient Is Nothing Then
                             If TCPClient.ReadSuccess = True Then
-                                TxdByte = TCPClient.ReadData()
+                                TxdByte = TCPClient.ReadData
                                 Exit Do
                             End If
                         End If
@@ -1062,7 +1062,7 @@ L1:  '系统出错
     End Function
     Public Function ReadMoudleInfo2() As Boolean
         If CAN Then
-            Return CAN_BOOT.CAN_ModInfo(ModAddr, 50000, 40)
+            Return HBMU300.CAN_BOOT_HBMU300.CAN_ModInfo(ModAddr, 50000, 40)
         Else
             ' Function 4, 40 registers from 50000. That is within the 93/120 chunk limit, so one
             ' frame is sent.
@@ -1144,7 +1144,7 @@ L1:  '系统出错
             ContrPassword = InData(0)
             ' On mismatch, the result depends only on the dialog.
             If ContrPassword <> SoftPassword Then
-                If New InPW().ShowDialog = Windows.Forms.DialogResult.OK Then
+                If New Dialogs.InPW().ShowDialog = Windows.Forms.DialogResult.OK Then
                     Return ReadPWResult.密码正确
                 Else
                     Return ReadPWResult.密码错误

@@ -26,13 +26,13 @@ Module Define
 
     '***********************************全局变量
 
-    Public WithEvents CurrentContr As Common '当前控制器
+    Public WithEvents CurrentContr As NorleNix.Common '当前控制器
 
     ''' <summary>
     ''' Unlike CurrentContr, which stays Nothing until assigned, this one exists from startup;
     ''' WithEvents handlers move to whatever instance is assigned later.
     ''' </summary>
-    Public WithEvents CurrentMonitorContr As New Common '当前监视控制器
+    Public WithEvents CurrentMonitorContr As New NorleNix.Common '当前监视控制器
 
     Public RunTimeH As UInt16 '当前工作时
     Public RunTimeM As UInt16 '当前工作分

@@ -54,4 +54,11 @@ Module Enums
         保留0 = 39 ' %M39
         总数 = 40
     End Enum
+    ''' <summary>
+    ''' Values of Common.OperatePower as NorleNix's InPW sets them: 0 no password entered, 2 wrong password.
+    ''' </summary>
+    Public Enum _OperatePower
+        NoPassWord = 0
+        PassWordError = 2
+    End Enum
 End Module

@@ -19,7 +19,7 @@ Partial Public Class FrmMain
     Friend WithEvents txt_Port As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripComboBox8 As System.Windows.Forms.ToolStripComboBox
 
-    Private Sub HBUC200ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HBUC200ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HBUC200ToolStripMenuItem.Click
         ' Cancel leaves the current controller, tree and connection untouched. Everything below
         ' runs only on OK.
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
@@ -43,7 +43,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HBMU300ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HBMU300ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HBMU300ToolStripMenuItem.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
             CloseCAN()
             打印PToolStripMenuItem.Visible = False
@@ -62,7 +62,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub TSM_HBAU200_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TSM_HBAU200_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSM_HBAU200.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
             CloseCAN()
             打印PToolStripMenuItem.Visible = False
@@ -84,7 +84,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub CAN连接ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CAN连接ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CAN连接ToolStripMenuItem.Click
         Dim chx = ToolStripComboBox8.SelectedIndex
         ' The driver copy happens only while the combo is still enabled, that is, before the first
         ' connect. Index 0 takes the Chuangxin folder, index 1 the ZLG folder, and any other index
@@ -97,14 +97,14 @@ Partial Public Class FrmMain
         ElseIf chx = 1 And ToolStripComboBox8.Enabled = True Then
             CopyAndReplaceFile(Application.StartupPath + "\ZLG\ControlCAN.dll", Application.StartupPath + "\ControlCAN.dll")
         End If
-        Call OpenClose_CAN()
+        Call HBMU300.CAN_BOOT_HBMU300.OpenClose_CAN()
         ' Locking the combo fixes the driver choice for the session, so later clicks only call
         ' OpenClose_CAN.
         ToolStripComboBox8.Enabled = False
     End Sub
 
 
-    Private Sub txt_Port_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_Port_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Port.KeyPress
         ' Digits and control keys such as Backspace pass. Pasted text never reaches KeyPress, so
         ' the TextChanged clamp is still needed.
         If Not Char.IsDigit(e.KeyChar) AndAlso Not Char.IsControl(e.KeyChar) Then
@@ -117,7 +117,7 @@ Partial Public Class FrmMain
     ''' The box is clamped to 1..65535, and anything that does not parse becomes 502. Writing Text
     ''' here raises this event again, but the second pass is already in range, so it stops there.
     ''' </summary>
-    Private Sub txt_Port_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt_Port_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Port.TextChanged
         Dim portValue As Integer
         ' Integer.TryParse fails on an empty box and on digit strings beyond Integer range. Both
         ' fall to 502, so 99999999999 gives 502, not 65535.
@@ -148,14 +148,15 @@ Partial Public Class FrmMain
         ' Either flag means the device may be open. Both are cleared, so a second call does
         ' nothing.
         If _CAN_StartStatus Or _CAN_ConnectStatus Then
-            CAN.VCI_CloseDevice(_CAN_DeviceType, _CAN_DeviceInd)
+            VCI_CloseDevice(_CAN_DeviceType, _CAN_DeviceInd)
             _CAN_StartStatus = False
             _CAN_ConnectStatus = False
         End If
     End Sub
 
-    Private Sub TSM_HBCU300_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TSM_HBCU300_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSM_HBCU300.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
+            CloseCAN()
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then fr.Close()
             InitValue(0) = "HBCU300"
@@ -172,8 +173,9 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub LANNENIXToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LANNENIXToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LANNENIXToolStripMenuItem.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
+            CloseCAN()
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then fr.Close()
             InitValue(0) = "LANNENIX"
@@ -191,8 +193,9 @@ Partial Public Class FrmMain
 
 
 
-    Private Sub HBMU30032ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HBMU30032ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HBMU30032ToolStripMenuItem.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
+            CloseCAN()
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then fr.Close()
             InitValue(0) = "HBMU300-32"
@@ -223,12 +226,12 @@ Partial Public Class FrmMain
             Throw New FileNotFoundException("Source file not found.", sourceFilePath)
         End If
     End Sub
-    Private Sub ToolStripComboBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripComboBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox8.Click
         ' The raw list index is stored as the device selection.
         _CAN_Device = ToolStripComboBox8.SelectedIndex
     End Sub
 
-    Private Sub HPBU10048ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HPBU10048ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HPBU10048ToolStripMenuItem.Click
         If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
             CloseCAN()
             打印PToolStripMenuItem.Visible = False
@@ -236,7 +239,7 @@ Partial Public Class FrmMain
             InitValue(0) = "HPBMU100-48"
             CurrentContr = New QUAMERA.QUAMERA(InitValue(0), True)
             CurrentContr.LoadTree(TreeView1)
-            Me.Text = "JALLATIA-" + ContrConfigName + "-64  V" + Application.ProductVersion
+            Me.Text = "JALLATIA-" + ContrConfigName + "  V" + Application.ProductVersion
             ComCheck()
             ToolStripTextBox4.Visible = False : ToolStripLabel4.Visible = False : ToolStripTextBox4.Text = ""
             Label2.Text = "HPBMU100-48"
