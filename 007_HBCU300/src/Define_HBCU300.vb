@@ -5,11 +5,6 @@
 Module Define_HBCU300
 
     Public ReadVTMaxCount As UShort = 500
-    ''' <summary>
-    ''' Declared without bounds, so this is Nothing until it is assigned or sized with ReDim.
-    ''' </summary>
-    Public InData() As UShort
-    Public Tmr_Rxd_Flag As Boolean        '是否通讯
     Public ReadModdataCount As Integer ' 读不同数据组数计数
     Public Read_Config_Flag As Boolean   ' 是否扫描配置完成
 
@@ -98,12 +93,7 @@ Module Define_HBCU300
         Public 控制器描述1 As String
         Public 控制器描述2 As String
     End Structure
-    Public Const EventAddr As UInteger = 10000
     Public Const EventCount As UShort = 398
-    ''' <summary>
-    ''' This is Nothing until it is sized or assigned, so check it before indexing.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
     Public Structure _EventRecord
         Public EventType As String
         Public EventItem As String

@@ -162,7 +162,7 @@ Module Common_HBCU300
                 End If
 
                 If USB_Com = True Then
-                    If USB_HID_HBCU300.WriteReport(OutData) = 0 Then
+                    If USB_HID.WriteReport(OutData) = 0 Then
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteDataUSB发送数据失败")
                         GoTo comerr
                     End If
@@ -238,7 +238,7 @@ Module Common_HBCU300
                 Loop
                 If USB_Com = True Then
                     While Tmr_Rxd_Flag = False
-                        If USB_HID_HBCU300.ReadReport(OutData) = True Then
+                        If USB_HID.ReadReport(OutData) = True Then
                             Exit While
                         End If
                         System.Windows.Forms.Application.DoEvents()
@@ -287,27 +287,27 @@ Module Common_HBCU300
                         ' InData grows with Preserve so each chunk lands after the previous ones.
                         ' Each pair of bytes is joined big-endian into one word, so 10 registers
                         ' at TempSLIndex 120 fill InData(120..129).
-                        ReDim Preserve Define_HBCU300.InData(TempSL2 / 2 - 1 + TempSLIndex)
+                        ReDim Preserve Common.InData(TempSL2 / 2 - 1 + TempSLIndex)
                         If OutData(ByteNum - 2) = CRCL And OutData(ByteNum - 1) = CRCH Then
                             For t = 0 To TempSL2 - 1 Step 2
-                                Define_HBCU300.InData(t / 2 + TempSLIndex) = OutData(t + DataStartIndex)
-                                Define_HBCU300.InData(t / 2 + TempSLIndex) = (Define_HBCU300.InData(t / 2 + TempSLIndex) << 8) + OutData(t + DataStartIndex + 1)
+                                Common.InData(t / 2 + TempSLIndex) = OutData(t + DataStartIndex)
+                                Common.InData(t / 2 + TempSLIndex) = (Common.InData(t / 2 + TempSLIndex) << 8) + OutData(t + DataStartIndex + 1)
                             Next t
                             ResultOK = True
                         End If
                     ElseIf TempSL2 = 1 Then
-                        ReDim Preserve Define_HBCU300.InData(0)
+                        ReDim Preserve Common.InData(0)
                         If OutData(ByteNum - 2) = CRCL And OutData(ByteNum - 1) = CRCH Then
-                            Define_HBCU300.InData(0) = OutData(DataStartIndex)
+                            Common.InData(0) = OutData(DataStartIndex)
                             ResultOK = True
                         End If
                     End If
                 ElseIf TCP_IP = True Then
-                    ReDim Preserve Define_HBCU300.InData(TempSL2 / 2 - 1 + TempSLIndex)
+                    ReDim Preserve Common.InData(TempSL2 / 2 - 1 + TempSLIndex)
                     Dim t As UInt16
                     For t = 0 To TempSL2 - 1 Step 2
-                        Define_HBCU300.InData(t \ 2 + TempSLIndex) = OutData(t)
-                        Define_HBCU300.InData(t \ 2 + TempSLIndex) = (Define_HBCU300.InData(t \ 2 + TempSLIndex) << 8) + OutData(t + 1)
+                        Common.InData(t \ 2 + TempSLIndex) = OutData(t)
+                        Common.InData(t \ 2 + TempSLIndex) = (Common.InData(t \ 2 + TempSLIndex) << 8) + OutData(t + 1)
                     Next t
                     ResultOK = True
                 End If
@@ -464,9 +464,9 @@ comerr:
         If Index > Str_C.Length - 1 Then
             Return "******"
         End If
-        If Language = _Language.Simplified_Chinese Then
+        If Language = _Language.简体中文 Then
             Return Str_C(Index)
-        ElseIf Language = _Language.Traditional_Chinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return Str_TW(Index)
         Else
             Return Str_E(Index)
@@ -599,7 +599,7 @@ comerr:
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic发送数据" & Chr(9) & ByteArray2HexString(OutData))
 
                 If USB_Com = True Then
-                    If USB_HID_HBCU300.WriteReport(OutData) = 0 Then
+                    If USB_HID.WriteReport(OutData) = 0 Then
                         GoTo comerr
                     End If
                 Else
@@ -666,14 +666,14 @@ comerr:
 
                 If USB_Com = True Then
                     Do
-                        If USB_HID_HBCU300.ReadReport(OutData) = True Then
+                        If USB_HID.ReadReport(OutData) = True Then
                             ' If bytes 1..6 are all zero, the report is read once more after 200
                             ' ms.
                             If OutData(1) = 0 And OutData(2) = 0 And OutData(3) = 0 And OutData(4) = 0 And OutData(5) = 0 And OutData(6) = 0 Then
                                 Thread.Sleep(200)
 
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic 收到全0数据, 则等待200ms再接收一次")
-                                USB_HID_HBCU300.ReadReport(OutData)
+                                USB_HID.ReadReport(OutData)
                             End If
 
                             Exit Do
@@ -881,9 +881,9 @@ comerr:
     End Sub
 
     Function Info(ByVal inftxt As ParaSet_HBCU300.info_Text) As String
-        If Language = _Language.Simplified_Chinese Then
+        If Language = _Language.简体中文 Then
             Return ParaSet_HBCU300.info_Text_C(inftxt)
-        ElseIf Language = _Language.Traditional_Chinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return ParaSet_HBCU300.info_Text_TW(inftxt)
         Else
             Return ParaSet_HBCU300.info_Text_E(inftxt)
@@ -904,7 +904,7 @@ comerr:
         If ReadWriteData(ModAddr, &H3, 2001, 1, 0, -1, 100) = False Then
             Return ReadPWResult.通讯失败
         Else
-            Define_HBCU300.ContrPassword = Define_HBCU300.InData(0)
+            Define_HBCU300.ContrPassword = Common.InData(0)
 
             If Define_HBCU300.ContrPassword <> SoftPassword Then
                 Dim Pw As New InPW
@@ -923,5 +923,23 @@ comerr:
 
     Public Sub RestoreInitPassword()
 
+    End Sub
+
+    ''' <summary>
+    ''' One child node of "BMU数据" per BMU of the count RealTimeData(104) (at most 32, the BMUs
+    ''' FrmBmuDetail knows); its Tag is the BMU index FrmBmuDetail shows.
+    ''' </summary>
+    Public Sub UpdateBAUTreeNode()
+        If Tree Is Nothing Then Exit Sub
+        If Tree.InvokeRequired Then
+            Tree.Invoke(New MethodInvoker(AddressOf UpdateBAUTreeNode))
+            Exit Sub
+        End If
+        Dim found() As TreeNode = Tree.Nodes.Find("BMU数据", True)
+        If found.Length = 0 Then Exit Sub
+        found(0).Nodes.Clear()
+        For i As Integer = 1 To Math.Min(CInt(Define_HBCU300.RealTimeData(104)), 32)
+            found(0).Nodes.Add("BMU" & i, "BMU" & i).Tag = i - 1
+        Next
     End Sub
 End Module

@@ -98,7 +98,7 @@ Partial Public Class FrmBcuData
     ''' <summary>
     ''' Undoes the RMonitorConfig flag set in Load.
     ''' </summary>
-    Private Sub FrmBcuData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmBcuData_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
 
@@ -106,7 +106,7 @@ Partial Public Class FrmBcuData
     ''' Load sets RMonitorConfig to True. FrmBcuData_FormClosed sets it back to False, so the two
     ''' must stay paired.
     ''' </summary>
-    Private Sub FrmBcuData_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmBcuData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The timer is started before the communication flags are set. Both happen inside Load, on
         ' the UI thread, so the timer cannot tick before this method finishes.
         Timer1.Enabled = True
@@ -155,7 +155,7 @@ Partial Public Class FrmBcuData
     Private Sub Linguister()
         ' Units such as V, A, °C, kΩ, kWh and Ah are identical in both branches. Only the names
         ' around them are translated.
-        If Language = _Language.Chinese Then '中文简体
+        If Language = _Language.简体中文 Then '中文简体
             '数据组
             Label36.Text = "BMS状态"
             Label12.Text = "SOC"
@@ -311,7 +311,7 @@ Partial Public Class FrmBcuData
 
             'bms故障复位按钮
             Button1.Text = "BMS故障复位"
-        ElseIf Language <> _Language.TraditionalChinese Then '英文
+        ElseIf Language <> _Language.繁体中文 Then '英文
             '数据组
             Label36.Text = "BMS Status"
             Label12.Text = "SOC"
@@ -488,9 +488,9 @@ Partial Public Class FrmBcuData
 
     End Enum
 
-    Dim UseStr_C() As String
-    Dim UseStr_TW() As String
-    Dim UseStr_E() As String
+    Dim UseStr_C() As String = {"可编程输入口1", "可编程输入口2", "可编程输入口3", "可编程输入口4", "可编程输入口5", "可编程输入口6", "可编程输入口7", "主正继电器闭合输入", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "可编程输出口5", "可编程输出口6", "可编程输出口7", "可编程输出口8", "严重报警", "中度报警", "轻度报警", "无报警"}
+    Dim UseStr_TW() As String = {"可編程輸入口1", "可編程輸入口2", "可編程輸入口3", "可編程輸入口4", "可編程輸入口5", "可編程輸入口6", "可編程輸入口7", "主正繼電器閉合輸入", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "可編程輸出口5", "可編程輸出口6", "可編程輸出口7", "可編程輸出口8", "嚴重報警", "中度報警", "輕度報警", "無報警"}
+    Dim UseStr_E() As String = {"Input 1", "Input 2", "Input 3", "Input 4", "Input 5", "Input 6", "Input 7", "Main Positive Relay Closed", "Output 1", "Output 2", "Output 3", "Output 4", "Output 5", "Output 6", "Output 7", "Output 8", "Serious Alarm", "Moderate Alarm", "Mild Alarm", "No Alarm"}
 
     ''' <summary>
     ''' The array is chosen by Language, and the enum value is used directly as the index. An array
@@ -498,9 +498,9 @@ Partial Public Class FrmBcuData
     ''' Linguister calls this.
     ''' </summary>
     Private Function GetStr(ByVal _UseStr As UseStr) As String
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Return UseStr_C(_UseStr)
-        ElseIf Language = _Language.TraditionalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)
@@ -657,7 +657,7 @@ Partial Public Class FrmBcuData
     ''' <summary>
     ''' Port 8, on, using the same flag, port and WorkNum pattern as ports 1 to 7.
     ''' </summary>
-    Private Sub BtnA_8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnA_8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnA_8.Click
         RemoteContorlFlag = 1
         ComCmd.RemoteControl = 8
         WorkNum = 8
@@ -666,7 +666,7 @@ Partial Public Class FrmBcuData
     ''' <summary>
     ''' Port 8, off.
     ''' </summary>
-    Private Sub BtnB_8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnB_8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnB_8.Click
         RemoteContorlFlag = 0
         ComCmd.RemoteControl = 8
         WorkNum = 8
@@ -676,7 +676,7 @@ Partial Public Class FrmBcuData
     ''' Sends port number 9, one past the eight outputs, with the on flag and the same WorkNum
     ''' value.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         RemoteContorlFlag = 1
         ComCmd.RemoteControl = 9
         WorkNum = 8

@@ -202,7 +202,7 @@ Public Class FrmBmuDetail
 
     Private Sub Linguister()
         Select Case Language
-            Case _Language.SimpChinese
+            Case _Language.简体中文
                 Label2.Text = "通信失败"
                 GroupBox3.Text = "电芯电压"
                 GroupBox1.Text = "电芯温度"
@@ -215,7 +215,7 @@ Public Class FrmBmuDetail
                 LabelIn1.Text = "输入口1"
 
             ' The designer texts are left unchanged for this language.
-            Case _Language.Others
+            Case _Language.繁体中文
 
             Case Else
                 Label2.Text = "Comm. Fail"

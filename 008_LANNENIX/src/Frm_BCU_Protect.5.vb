@@ -12,7 +12,7 @@ Partial Public Class Frm_BCU_Protect
         ' Tag is Nothing, the group title is blank in those branches.
         Dim Name As String = Me.Tag
         Me.GroupBox3.Text = Name
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox7.Text = "报警1"
             Me.Label1.Text = "报警类型"
             Me.Label2.Text = "报警动作"
@@ -45,7 +45,7 @@ Partial Public Class Frm_BCU_Protect
             Me.EditConfig_11.CName = "返回延时值"
             Me.EditConfig_12.CName = "超限检测最小电流"
 
-        ElseIf Common.Language = Common._Language.Tchinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox7.Text = "報警1"
             Me.Label1.Text = "報警類型"
             Me.Label2.Text = "報警動作"

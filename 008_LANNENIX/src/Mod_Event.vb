@@ -113,9 +113,9 @@ Module Mod_Event
         If ReadWriteData(Common.ModAddr, &H3%, EventAddr + 0, 2, 0, -1, 100) = False Then
             Return False
         End If
-        Mem_Ptr = CShort(Define_HBCU300.InData(0))
+        Mem_Ptr = CShort(Common.InData(0))
         ' Temp_Ptr is only used as the split point for the reordering after the read.
-        Temp_Ptr = CShort(Define_HBCU300.InData(1))
+        Temp_Ptr = CShort(Common.InData(1))
         ' With no records the array becomes empty rather than Nothing. The call still succeeds,
         ' but ReadOverEvent is not raised.
         If Mem_Ptr = 0 Then
@@ -136,16 +136,16 @@ Module Mod_Event
         For Mem1 = 0 To Mem_Ptr * OneMemLen - 1 Step OneMemLen '这里要注意滚动的计算 
             ' The high byte of word 0 selects the event type. The low byte indexes Event_Info, and
             ' it is only used for types 1 to 3.
-            Mod_Event.EventRecord(Mem).EventType = GetDisplayStr(Mod_Event.Event_Type_C, Mod_Event.Event_Type_TW, Mod_Event.Event_Type_E, Define_HBCU300.InData(Mem1 + 0) >> 8)
-            Select Case (Define_HBCU300.InData(Mem1 + 0) >> 8)
+            Mod_Event.EventRecord(Mem).EventType = GetDisplayStr(Mod_Event.Event_Type_C, Mod_Event.Event_Type_TW, Mod_Event.Event_Type_E, Common.InData(Mem1 + 0) >> 8)
+            Select Case (Common.InData(Mem1 + 0) >> 8)
                 Case 0
                     Mod_Event.EventRecord(Mem).EventItem = ""
                 Case 1
-                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Define_HBCU300.InData(Mem1 + 0) And &HFFUS)
+                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Common.InData(Mem1 + 0) And &HFFUS)
                 Case 2
-                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Define_HBCU300.InData(Mem1 + 0) And &HFFUS)
+                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Common.InData(Mem1 + 0) And &HFFUS)
                 Case 3
-                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Define_HBCU300.InData(Mem1 + 0) And &HFFUS)
+                    Mod_Event.EventRecord(Mem).EventItem = GetDisplayStr(Mod_Event.Event_Info_C, Mod_Event.Event_Info_TW, Mod_Event.Event_Info_E, Common.InData(Mem1 + 0) And &HFFUS)
                 Case Else
                     Mod_Event.EventRecord(Mem).EventItem = ""
             End Select
@@ -153,55 +153,55 @@ Module Mod_Event
             ' Each of words 1 to 3 packs two fields, low byte first: year and month, day and hour,
             ' minute and second. Right(..., 2) keeps every field to two digits. For example, word
             ' 2 = &H0E05 gives day "05" and hour "14".
-            Mod_Event.EventRecord(Mem).EventTime = "20" & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 1) And &HFFUS, "00"), 2) & "-" & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 1) >> 8, "00"), 2) & "-" & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 2) And &HFFUS, "00"), 2) & " " & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 2) >> 8, "00"), 2) & ":" & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 3) And &HFFUS, "00"), 2) & ":" & Strings.Right(Format(Define_HBCU300.InData(Mem1 + 3) >> 8, "00"), 2)
+            Mod_Event.EventRecord(Mem).EventTime = "20" & Strings.Right(Format(Common.InData(Mem1 + 1) And &HFFUS, "00"), 2) & "-" & Strings.Right(Format(Common.InData(Mem1 + 1) >> 8, "00"), 2) & "-" & Strings.Right(Format(Common.InData(Mem1 + 2) And &HFFUS, "00"), 2) & " " & Strings.Right(Format(Common.InData(Mem1 + 2) >> 8, "00"), 2) & ":" & Strings.Right(Format(Common.InData(Mem1 + 3) And &HFFUS, "00"), 2) & ":" & Strings.Right(Format(Common.InData(Mem1 + 3) >> 8, "00"), 2)
 
             ' Raw value is in tenths. For example, 7685 becomes "768.5".
-            Mod_Event.EventRecord(Mem).电池簇总电压 = Format(Define_HBCU300.InData(Mem1 + 4) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).电池簇总电压 = Format(Common.InData(Mem1 + 4) / 10, "0.0")
             ' Current goes through Cint16 before scaling, unlike the unsigned fields above. For
             ' example, 15 becomes "1.5".
-            Mod_Event.EventRecord(Mem).电流 = Format(Cint16(Define_HBCU300.InData(Mem1 + 5)) / 10, "0.0")
-            Mod_Event.EventRecord(Mem).SOC = Format(Define_HBCU300.InData(Mem1 + 6) / 10, "0.0")
-            Mod_Event.EventRecord(Mem).SOH = Format(Define_HBCU300.InData(Mem1 + 7) / 10, "0.0")
-            Mod_Event.EventRecord(Mem).SOE = Format(Define_HBCU300.InData(Mem1 + 8) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).电流 = Format(Cint16(Common.InData(Mem1 + 5)) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).SOC = Format(Common.InData(Mem1 + 6) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).SOH = Format(Common.InData(Mem1 + 7) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).SOE = Format(Common.InData(Mem1 + 8) / 10, "0.0")
 
-            Mod_Event.EventRecord(Mem).电池簇循环次数 = CStr(Define_HBCU300.InData(Mem1 + 9))
-            Mod_Event.EventRecord(Mem).在线电芯总数 = CStr(Define_HBCU300.InData(Mem1 + 10))
-            Mod_Event.EventRecord(Mem).在线温感总数 = CStr(Define_HBCU300.InData(Mem1 + 11))
+            Mod_Event.EventRecord(Mem).电池簇循环次数 = CStr(Common.InData(Mem1 + 9))
+            Mod_Event.EventRecord(Mem).在线电芯总数 = CStr(Common.InData(Mem1 + 10))
+            Mod_Event.EventRecord(Mem).在线温感总数 = CStr(Common.InData(Mem1 + 11))
             ' Readings of 50000 or more are shown as ">= 50000" instead of the number.
-            If Define_HBCU300.InData(Mem1 + 12) >= 50000 Then
+            If Common.InData(Mem1 + 12) >= 50000 Then
                 Mod_Event.EventRecord(Mem).正极绝缘电阻 = ">= 50000"
             Else
-                Mod_Event.EventRecord(Mem).正极绝缘电阻 = CStr(Define_HBCU300.InData(Mem1 + 12))
+                Mod_Event.EventRecord(Mem).正极绝缘电阻 = CStr(Common.InData(Mem1 + 12))
             End If
-            If Define_HBCU300.InData(Mem1 + 13) >= 50000 Then
+            If Common.InData(Mem1 + 13) >= 50000 Then
                 Mod_Event.EventRecord(Mem).负极绝缘电阻 = ">= 50000"
             Else
-                Mod_Event.EventRecord(Mem).负极绝缘电阻 = CStr(Define_HBCU300.InData(Mem1 + 13))
+                Mod_Event.EventRecord(Mem).负极绝缘电阻 = CStr(Common.InData(Mem1 + 13))
             End If
-            Mod_Event.EventRecord(Mem).P正电压 = Format(Cint16(Define_HBCU300.InData(Mem1 + 14)) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).P正电压 = Format(Cint16(Common.InData(Mem1 + 14)) / 10, "0.0")
 
             ' Raw value is in thousandths. For example, 3312 becomes "3.312".
-            Mod_Event.EventRecord(Mem).单体最高电压 = Format(Define_HBCU300.InData(Mem1 + 15) / 1000, "0.000")
-            Mod_Event.EventRecord(Mem).单体最低电压 = Format(Define_HBCU300.InData(Mem1 + 16) / 1000, "0.000")
-            Mod_Event.EventRecord(Mem).电池平均电压 = Format(Define_HBCU300.InData(Mem1 + 17) / 1000, "0.000")
+            Mod_Event.EventRecord(Mem).单体最高电压 = Format(Common.InData(Mem1 + 15) / 1000, "0.000")
+            Mod_Event.EventRecord(Mem).单体最低电压 = Format(Common.InData(Mem1 + 16) / 1000, "0.000")
+            Mod_Event.EventRecord(Mem).电池平均电压 = Format(Common.InData(Mem1 + 17) / 1000, "0.000")
 
             ' The high byte is the BMU number and the low byte the position within it. For
             ' example, &H0305 becomes "BMU3-5".
-            Mod_Event.EventRecord(Mem).单体最高电压电池编号 = "BMU" & Format((Define_HBCU300.InData(Mem1 + 18) And &HFF00US) >> 8, "0") & "-" & Format(Define_HBCU300.InData(Mem1 + 18) And &HFFUS, "0")
-            Mod_Event.EventRecord(Mem).单体最低电压电池编号 = "BMU" & Format((Define_HBCU300.InData(Mem1 + 19) And &HFF00US) >> 8, "0") & "-" & Format(Define_HBCU300.InData(Mem1 + 19) And &HFFUS, "0")
-            Mod_Event.EventRecord(Mem).单体最高温度 = GetTempValue(Define_HBCU300.InData(Mem1 + 20))
-            Mod_Event.EventRecord(Mem).单体最低温度 = GetTempValue(Define_HBCU300.InData(Mem1 + 21))
-            Mod_Event.EventRecord(Mem).平均温度 = GetTempValue(Define_HBCU300.InData(Mem1 + 22))
-            Mod_Event.EventRecord(Mem).单体最高温度传感器编号 = "BMU" & Format((Define_HBCU300.InData(Mem1 + 23) And &HFF00US) >> 8, "0") & "-" & Format(Define_HBCU300.InData(Mem1 + 23) And &HFFUS, "0")
-            Mod_Event.EventRecord(Mem).单体最低温度传感器编号 = "BMU" & Format((Define_HBCU300.InData(Mem1 + 24) And &HFF00US) >> 8, "0") & "-" & Format(Define_HBCU300.InData(Mem1 + 24) And &HFFUS, "0")
+            Mod_Event.EventRecord(Mem).单体最高电压电池编号 = "BMU" & Format((Common.InData(Mem1 + 18) And &HFF00US) >> 8, "0") & "-" & Format(Common.InData(Mem1 + 18) And &HFFUS, "0")
+            Mod_Event.EventRecord(Mem).单体最低电压电池编号 = "BMU" & Format((Common.InData(Mem1 + 19) And &HFF00US) >> 8, "0") & "-" & Format(Common.InData(Mem1 + 19) And &HFFUS, "0")
+            Mod_Event.EventRecord(Mem).单体最高温度 = GetTempValue(Common.InData(Mem1 + 20))
+            Mod_Event.EventRecord(Mem).单体最低温度 = GetTempValue(Common.InData(Mem1 + 21))
+            Mod_Event.EventRecord(Mem).平均温度 = GetTempValue(Common.InData(Mem1 + 22))
+            Mod_Event.EventRecord(Mem).单体最高温度传感器编号 = "BMU" & Format((Common.InData(Mem1 + 23) And &HFF00US) >> 8, "0") & "-" & Format(Common.InData(Mem1 + 23) And &HFFUS, "0")
+            Mod_Event.EventRecord(Mem).单体最低温度传感器编号 = "BMU" & Format((Common.InData(Mem1 + 24) And &HFF00US) >> 8, "0") & "-" & Format(Common.InData(Mem1 + 24) And &HFFUS, "0")
 
-            Mod_Event.EventRecord(Mem).温度1 = GetTempValue(Define_HBCU300.InData(Mem1 + 25))
-            Mod_Event.EventRecord(Mem).温度2 = GetTempValue(Define_HBCU300.InData(Mem1 + 26))
-            Mod_Event.EventRecord(Mem).温度3 = GetTempValue(Define_HBCU300.InData(Mem1 + 27))
-            Mod_Event.EventRecord(Mem).温度4 = GetTempValue(Define_HBCU300.InData(Mem1 + 28))
-            Mod_Event.EventRecord(Mem).供电电压 = Format(Cint16(Define_HBCU300.InData(Mem1 + 29)) / 10, "0.0")
-            Mod_Event.EventRecord(Mem).高压连接器最高温度 = GetTempValue(Define_HBCU300.InData(Mem1 + 30))
-            Mod_Event.EventRecord(Mem).高压连接器最高温度编号 = "BMU" & Format((Define_HBCU300.InData(Mem1 + 31) And &HFF00US) >> 8, "0") & "-" & Format(Define_HBCU300.InData(Mem1 + 31) And &HFFUS, "0")
+            Mod_Event.EventRecord(Mem).温度1 = GetTempValue(Common.InData(Mem1 + 25))
+            Mod_Event.EventRecord(Mem).温度2 = GetTempValue(Common.InData(Mem1 + 26))
+            Mod_Event.EventRecord(Mem).温度3 = GetTempValue(Common.InData(Mem1 + 27))
+            Mod_Event.EventRecord(Mem).温度4 = GetTempValue(Common.InData(Mem1 + 28))
+            Mod_Event.EventRecord(Mem).供电电压 = Format(Cint16(Common.InData(Mem1 + 29)) / 10, "0.0")
+            Mod_Event.EventRecord(Mem).高压连接器最高温度 = GetTempValue(Common.InData(Mem1 + 30))
+            Mod_Event.EventRecord(Mem).高压连接器最高温度编号 = "BMU" & Format((Common.InData(Mem1 + 31) And &HFF00US) >> 8, "0") & "-" & Format(Common.InData(Mem1 + 31) And &HFFUS, "0")
             '----------------------------------------------------
             Mem = Mem + 1
         Next Mem1

@@ -118,10 +118,10 @@ Module WorkMain_HBCU300
                             ' RealTimeData(104) sets the read length: 64 words per unit for cells
                             ' and temperatures, and 2 per unit at 1500. For example, a value of 3
                             ' reads 192, 192 and 6 words.
-                            If Not ReadWriteData(ModAddr, 3, 500, Define_HBCU300.RealTimeData(104) * 64) Then WorkNum = 0 : Exit Sub
+                            If Not ReadWriteData(ModAddr, 3, 500, Math.Min(Define_HBCU300.RealTimeData(104) * 64, ReadVTMaxCount)) Then WorkNum = 0 : Exit Sub
                             InData.CopyTo(BmuCellData, 0)
 
-                            If Not ReadWriteData(ModAddr, 3, 1000, Define_HBCU300.RealTimeData(104) * 64) Then WorkNum = 0 : Exit Sub
+                            If Not ReadWriteData(ModAddr, 3, 1000, Math.Min(Define_HBCU300.RealTimeData(104) * 64, ReadVTMaxCount)) Then WorkNum = 0 : Exit Sub
                             InData.CopyTo(BmuTempData, 0)
 
                             If Not ReadWriteData(ModAddr, 3, 1500, Define_HBCU300.RealTimeData(104) * 2) Then WorkNum = 0 : Exit Sub
@@ -179,7 +179,7 @@ Module WorkMain_HBCU300
                             Exit Sub
                         Case ReadPWResult.密码错误
                             ComCmd.WConfig = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
                         Case Else
@@ -257,7 +257,7 @@ Module WorkMain_HBCU300
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Case ReadPWResult.密码错误
                             ComCmd.ClrEventLog = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
                         Case Else
                             If Not ClearEvent() Then
@@ -364,7 +364,7 @@ Module WorkMain_HBCU300
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Case ReadPWResult.密码错误
                             ComCmd.ClrMoreEventLog = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
                         Case Else
                             ComCmd.ClrMoreEventLog = False
