@@ -160,7 +160,7 @@ Module Common_880
 
 
                 If USB_Com Then
-                    If USB_HID_880.WriteReport(OutData) = 0 Then
+                    If USB_HID.WriteReport(OutData) = 0 Then
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteDataUSB发送数据失败", False)
                         Exit Do
                     End If
@@ -185,7 +185,7 @@ Module Common_880
                     Do
                         ' Ticks are 100 ns. No USB read is tried before 110 ms, and the wait gives
                         ' up after 1 s, falling through to the CRC check below.
-                        If (Now.Ticks - start_ticks) > 1100000 AndAlso USB_HID_880.ReadReport(InDataBak) Then Exit Do
+                        If (Now.Ticks - start_ticks) > 1100000 AndAlso USB_HID.ReadReport(InDataBak) Then Exit Do
                         If (Now.Ticks - start_ticks) > 10000000 Then
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Usb超时接收", False)
                             Exit Do
@@ -291,9 +291,9 @@ Err_Pt:
             Return "******"
         Else
             Select Case Language
-                Case _Language.Chinese
+                Case _Language.简体中文
                     Return Str_C(Index)
-                Case _Language.Chinese_TW
+                Case _Language.繁体中文
                     Return Str_TW(Index)
                 Case Else
                     Return Str_E(Index)
@@ -432,7 +432,7 @@ Err_Pt:
 
                 If USB_Com Then
 
-                    If USB_HID_880.WriteReport(OutData) = 0 Then
+                    If USB_HID.WriteReport(OutData) = 0 Then
 
                         Exit Do
                     End If
@@ -455,13 +455,13 @@ Err_Pt:
                 If USB_Com Then
 
                     Do
-                        If USB_HID_880.ReadReport(OutData) Then
+                        If USB_HID.ReadReport(OutData) Then
                             ' An all-zero header is read again once after 200 ms.
                             If OutData(1) = 0 And OutData(2) = 0 And OutData(3) = 0 And OutData(4) = 0 And OutData(5) = 0 And OutData(6) = 0 Then
                                 Threading.Thread.Sleep(200)
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic 收到全0数据, 则等待200ms再接收一次", False)
                                 '收到全0数据, 则等待200ms再接收一次
-                                USB_HID_880.ReadReport(OutData)
+                                USB_HID.ReadReport(OutData)
                             End If
                             Exit Do
                         End If
@@ -544,9 +544,9 @@ Err_Pt:
     '获取所需文字在各国语言中的翻译
     Public Function Info(ByVal inftxt As ParaSet_880.info_Text) As String
         Select Case Language
-            Case _Language.Chinese
+            Case _Language.简体中文
                 Return ParaSet_880.info_Text_C(inftxt)
-            Case _Language.Chinese_TW
+            Case _Language.繁体中文
                 Return ParaSet_880.info_Text_TW(inftxt)
             ' Any language other than the two Chinese variants falls back to English.
             Case Else
@@ -557,9 +557,9 @@ Err_Pt:
         ' Clearing first keeps repeated calls from duplicating items.
         Combo.Items.Clear()
         Select Case Language
-            Case _Language.Chinese
+            Case _Language.简体中文
                 Combo.Items.AddRange(Str_C)
-            Case _Language.Chinese_TW
+            Case _Language.繁体中文
                 Combo.Items.AddRange(Str_TW)
             Case Else
                 Combo.Items.AddRange(Str_E)

@@ -15,14 +15,13 @@ Module Define_880
            BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400 As BigConfig
     '寄存器数据
     '临时数组
-    Public InData() As UShort
     ''' <summary>
     ''' Visual Basic array bounds are last indexes, so these arrays hold 13 and 31 elements, not 12
     ''' and 30.
     ''' </summary>
     Public RealTimeByteData(12) As UShort
     Public JZSJData(30) As UShort
-    Public JZDataBuf(30) As UShort
+    Public JZDataBuf(30) As Integer
     Public JZCSData(30) As UShort
     '读写控制器密码
     Public ContrPassword As UShort = 318

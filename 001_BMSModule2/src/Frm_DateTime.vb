@@ -9,7 +9,7 @@ Imports BMS_Module2.ParaSet_880
 Partial Public Class Frm_DateTime
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_DateTime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_DateTime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = (True)
         RMonitorConfig = True
 
@@ -51,7 +51,7 @@ Partial Public Class Frm_DateTime
 
         ' A language not listed here keeps the designer's texts.
         Select Case Language
-            Case NorleNix.Common._Language.Chinese
+            Case NorleNix.Common._Language.简体中文
                 GroupBox2.Text = "通讯设置"
                 Groupbox11.Text = "日期/时间 "
                 Groupbox12.Text = "设置模块日期/时间"
@@ -113,7 +113,7 @@ Partial Public Class Frm_DateTime
                 Button12.Text = "设置"
                 Button19.Text = "设置"
 
-            Case NorleNix.Common._Language.Taiwan
+            Case NorleNix.Common._Language.繁体中文
                 GroupBox2.Text = "通訊設置"
                 Groupbox11.Text = "日期/時間 "
                 Groupbox12.Text = "設置模塊日期/時間"
@@ -175,7 +175,7 @@ Partial Public Class Frm_DateTime
                 Button12.Text = "設置"
                 Button19.Text = "設置"
 
-            Case NorleNix.Common._Language.English
+            Case NorleNix.Common._Language.英文
                 GroupBox2.Text = "Communications Options"
                 Groupbox11.Text = "Date/Time "
                 Groupbox12.Text = "Set Value"

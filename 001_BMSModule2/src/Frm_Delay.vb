@@ -56,7 +56,7 @@ Public Class Frm_Delay
 
 
     Private Sub Linguister()
-        If Language = _Language.cs_Chinese Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "交流电延时"
             EditConfig_1.CName = "S1电压正常延时"
             EditConfig_2.CName = "S1电压异常延时"
@@ -65,7 +65,7 @@ Public Class Frm_Delay
             EditConfig_5.CName = "S3电压正常延时"
             EditConfig_6.CName = "S3电压异常延时"
 
-        ElseIf Language = _Language.cs_ChnFan Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "交流電延時"
             EditConfig_1.CName = "S1電壓正常延時"
             EditConfig_2.CName = "S1電壓异常延時"

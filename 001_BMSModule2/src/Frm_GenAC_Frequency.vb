@@ -96,7 +96,7 @@ Public Class Frm_GenAC_Frequency
     End Sub
 
     Private Sub Linguister()
-        If Language = _Language.Zh_CN Then
+        If Language = _Language.简体中文 Then
 
             Me.GroupBox1.Text = "交流电频率"
             Me.EditConfig_7.CName = "额定频率"
@@ -106,7 +106,7 @@ Public Class Frm_GenAC_Frequency
             Me.CheckBox2.Text = "欠频设置"
             Me.EditConfig_4.CName = "设置值"
             Me.EditConfig_5.CName = "返回值"
-        ElseIf Language = _Language.Zh_TW Then
+        ElseIf Language = _Language.繁体中文 Then
 
             Me.GroupBox1.Text = "交流電頻率"
             Me.EditConfig_7.CName = "額定頻率"

@@ -69,7 +69,7 @@ Public Class Frm_Power_880_2
         Label8.Text = RealTimeData(154) * 65536.0 + RealTimeData(153)
 
     End Sub
-    Private Function GetValuePh(ByVal value As UInt16) As String
+    Friend Shared Function GetValuePh(ByVal value As UInt16) As String
         ' The two sentinel values map to fixed markers. Anything else is read as tenths of a
         ' degree, so 123 gives "12.3°".
         If value = &H7FFF Then
@@ -82,7 +82,7 @@ Public Class Frm_Power_880_2
 
 
     Private Sub Linguister()
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox2.Text = "电参量显示"
             GroupBox5.Text = "累计"
             Label86.Text = "当前已连续供电时间"
@@ -92,7 +92,7 @@ Public Class Frm_Power_880_2
             Label97.Text = "累计无功电能(kvarh)"
             Label101.Text = "累计合闸次数(主路)"
             Label3.Text = "累计合闸次数(旁路)"
-        ElseIf Language = _Language.Taiwan Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox2.Text = "電參量顯示"
             GroupBox5.Text = "累計 "
             Label86.Text = "當前已連續供電時間"

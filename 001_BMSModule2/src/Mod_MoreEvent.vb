@@ -113,7 +113,7 @@ Module Mod_MoreEvent
                 If Not ReadWriteData(ModAddr, 3, MoreEventAddr + 2 + (Counter * ItemLength), RecordCount, 0, -1, 100) Then
                     Return False
                 End If
-                WorkMain_880.SetProgressBarValue(40 + ((Counter + 1) * 10))
+                WorkMain_880.SetProgressBarValue(40 + ((Counter + 1) * 50 \ CurrentRec))
 
                 MoreEventTypeCode = InData(0)
                 With MoreEventRecord_Big(Counter)

@@ -397,17 +397,21 @@ Partial Public Class frmWatch880
                 Label10.Text = GetStr(UseStr.故障报警) & "(0)"
             End If
 
-            With ParaSet_880
+            If BigConfig_2200.ConfigList(Config_2200.同步切换使能).ModValue = 1 Then
+                Input_C = Input_Sync_C : Input_TW = Input_Sync_TW : Input_E = Input_Sync_E : Output_C = Output_Sync_C : Output_TW = Output_Sync_TW : Output_E = Output_Sync_E
+            Else
+                Input_C = Input_NoSync_C : Input_TW = Input_NoSync_TW : Input_E = Input_NoSync_E : Output_C = Output_NoSync_C : Output_TW = Output_NoSync_TW : Output_E = Output_NoSync_E
+            End If
 
                 '可编程输入 3000
-                LabelIn1.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(0).ModValue)
-                LabelIn2.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(2).ModValue)
-                LabelIn3.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(4).ModValue)
-                LabelIn4.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(6).ModValue)
-                LabelIn5.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(8).ModValue)
-                LabelIn6.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(10).ModValue)
-                LabelIn7.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(12).ModValue)
-                LabelIn8.Text = GetDisplayStr(.Input_C, .Input_TW, .Input_E, Define_880.BigConfig_3000.ConfigList(14).ModValue)
+                LabelIn1.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(0).ModValue)
+                LabelIn2.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(2).ModValue)
+                LabelIn3.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(4).ModValue)
+                LabelIn4.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(6).ModValue)
+                LabelIn5.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(8).ModValue)
+                LabelIn6.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(10).ModValue)
+                LabelIn7.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(12).ModValue)
+                LabelIn8.Text = GetDisplayStr(Input_C, Input_TW, Input_E, Define_880.BigConfig_3000.ConfigList(14).ModValue)
 
                 LabelInS1.Text = GetStr(UseStr.MS1开关合闸状态)
                 LabelInS2.Text = GetStr(UseStr.MS2开关合闸状态)
@@ -434,18 +438,18 @@ Partial Public Class frmWatch880
                 SetInput(12, 5, PictureBoxInS2Bypass)
 
                 '可编程输出
-                LabelOut1.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(1).ModValue)
-                LabelOut2.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(3).ModValue)
-                LabelOut3.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(5).ModValue)
-                LabelOut4.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(7).ModValue)
-                LabelOut5.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(9).ModValue)
-                LabelOut6.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(11).ModValue)
-                LabelOut7.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(13).ModValue)
-                LabelOut8.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(15).ModValue)
-                LabelOut9.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(17).ModValue)
-                LabelOut10.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(19).ModValue)
-                LabelOut11.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(21).ModValue)
-                LabelOut12.Text = GetDisplayStr(.Output_C, .Output_TW, .Output_E, Define_880.BigConfig_3200.ConfigList(23).ModValue)
+                LabelOut1.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(1).ModValue)
+                LabelOut2.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(3).ModValue)
+                LabelOut3.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(5).ModValue)
+                LabelOut4.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(7).ModValue)
+                LabelOut5.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(9).ModValue)
+                LabelOut6.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(11).ModValue)
+                LabelOut7.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(13).ModValue)
+                LabelOut8.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(15).ModValue)
+                LabelOut9.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(17).ModValue)
+                LabelOut10.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(19).ModValue)
+                LabelOut11.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(21).ModValue)
+                LabelOut12.Text = GetDisplayStr(Output_C, Output_TW, Output_E, Define_880.BigConfig_3200.ConfigList(23).ModValue)
 
                 Label68.Text = GetStr(UseStr.LO输出)
                 Label67.Text = GetStr(UseStr.NO输出)
@@ -482,7 +486,6 @@ Partial Public Class frmWatch880
                 RemoteOutput(Define_880.BigConfig_3200.ConfigList(19).ModValue, BtnA_10, BtnB_10)
 
 
-            End With
 
             ' Controller identity is shown only while connected. The offline branch replaces all
             ' of it with "---".

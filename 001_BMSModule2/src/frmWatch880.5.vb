@@ -178,7 +178,7 @@ Partial Public Class frmWatch880
         Button18.Text = GetStr(UseStr.S2主用)
 
         ' Any language other than the two Chinese settings gets the English branch.
-        If Language = _Language.SimpChinese Then
+        If Language = _Language.简体中文 Then
             Label18.Text = "负载"
             Label51.Text = "备用"
             Label52.Text = "主用"
@@ -255,7 +255,7 @@ Partial Public Class frmWatch880
             Label57.Text = GetStr(UseStr.警告报警)
             Label10.Text = GetStr(UseStr.故障报警)
 
-        ElseIf Language = _Language.TradationalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Label18.Text = "負載"
             Label51.Text = "備用"
             Label52.Text = "主用"
@@ -408,9 +408,9 @@ Partial Public Class frmWatch880
     ''' </summary>
     Private Function GetStr(ByVal _UseStr As UseStr) As String
         Dim str As String = ""
-        If Language = _Language.SimpChinese Then
+        If Language = _Language.简体中文 Then
             str = UseStr_C(_UseStr)
-        ElseIf Language = _Language.TradationalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             str = UseStr_TW(_UseStr)
         Else
             str = UseStr_E(_UseStr)

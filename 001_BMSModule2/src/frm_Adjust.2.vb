@@ -33,7 +33,7 @@ Partial Public Class frm_Adjust
     Friend WithEvents NumericUpDown15 As System.Windows.Forms.NumericUpDown
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         Call ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a write is still pending. Every handler here sets it to a
         ' target address after filling JZDataBuf, so it blocks the other buttons until it is
@@ -60,7 +60,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_880.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_880.info_Text.提示))
         End If
     End Sub
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -77,7 +77,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = Addr_Adjust_9000 + 13
         Err.Clear()
     End Sub
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -128,7 +128,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(3) = &HFFFF
         ComCmd.WriteJZData = Addr_Adjust_9000 + 13
     End Sub
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -149,7 +149,7 @@ Partial Public Class frm_Adjust
         End If
 
     End Sub
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -164,7 +164,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = Addr_Adjust_9000 + 17
 
     End Sub
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -186,7 +186,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Only the password prompt is shown here; JZCSFlag is not checked, unlike the ratio writes.
     ''' </summary>
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -197,7 +197,7 @@ Partial Public Class frm_Adjust
 
         ComCmd.WriteJZData = Addr_ModuleInfo + 10
     End Sub
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         Call ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then '有其它命令未完成
             Exit Sub
@@ -290,10 +290,26 @@ Partial Public Class frm_Adjust
         InitXSValue()
         LoadXSValue()
     End Sub
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         Call ShowPassWordInPutAdjust()
         InitXSValue()
         LoadXSValue()
 
+    End Sub
+
+    Private Sub frm_Adjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Calibration needs the factors at 9000 (JZCSData) and the live readings (RealTimeData).
+        JZCSFlag = False
+        ComCmd.ReadJZData = True
+        ComCmd.RMonitorConfig = True
+        Linguister()
+        If Mains_U12 = 0 Then InitXSValue()
+        LoadXSValue()
+    End Sub
+
+    Private Sub frm_Adjust_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ComCmd.ReadJZData = False
+        ComCmd.RMonitorConfig = False
+        SaveXSValue()
     End Sub
 End Class

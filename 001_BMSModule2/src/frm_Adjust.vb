@@ -10,7 +10,7 @@ Partial Public Class frm_Adjust
     ''' that is rejected or cannot be computed keeps &amp;HFFFF, while the other slots still get
     ''' their factors.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a block is already queued. Returning here keeps JZDataBuf
         ' from being replaced before that block is written.
@@ -120,11 +120,10 @@ Partial Public Class frm_Adjust
     ''' JZCSData index used in the formula. A zero reading or a cleared JZCSFlag leaves silently
     ''' with nothing queued.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
-        ShowPassWordInPutAdjust()
         If RealTimeData(0) = 0 Or JZCSFlag = False Then Exit Sub
 
         ReDim JZDataBuf(0)
@@ -138,7 +137,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -153,7 +152,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -172,7 +171,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Each S2 button writes at the offset equal to its JZCSData index: 10, 11, 12, 4, 5, 6.
     ''' </summary>
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -187,7 +186,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -202,7 +201,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -220,7 +219,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' The offset is 4, the same start address that the S2 set-all and default blocks use.
     ''' </summary>
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ShowPassWordInPutAdjust()
 
 
@@ -235,7 +234,7 @@ Partial Public Class frm_Adjust
         End If
 
     End Sub
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -251,7 +250,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -272,7 +271,7 @@ Partial Public Class frm_Adjust
     ''' Set-all for S2, with the block starting at offset 4. Slots 0–2 map to offsets 4–6 and slots
     ''' 6–8 map to offsets 10–12. These match JZCSData(4..6) and JZCSData(10..12).
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -370,7 +369,7 @@ Partial Public Class frm_Adjust
     ''' the same in every language.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.SimChinese Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "数据校准"
             GroupBox2.Text = "S1"
 
@@ -419,7 +418,7 @@ Partial Public Class frm_Adjust
             Button25.Text = "设置"
             Button26.Text = "设置"
             Button50.Text = "恢复默认校准值"
-        ElseIf Language = _Language.TraChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "數據校準"
             GroupBox2.Text = "S1"
 
@@ -525,7 +524,7 @@ Partial Public Class frm_Adjust
     ''' Resets S2 to the defaults. It uses the same 9-slot layout from offset 4, so offsets 4–6 and
     ''' 10–12 get 1000 and offsets 7–9 (S1) get &amp;HFFFF.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -554,7 +553,7 @@ Partial Public Class frm_Adjust
     ''' Example: entry 5.0 → 50, and with a held value of 1000 and a reading of 50 the factor stays
     ''' 1000. The write goes to offset 13, which matches JZCSData(13).
     ''' </summary>
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 
@@ -574,7 +573,7 @@ Partial Public Class frm_Adjust
     ''' Same scaling by 10 as the button above. The offset is 14, which matches JZCSData(14) and
     ''' RealTimeData(41).
     ''' </summary>
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         ShowPassWordInPutAdjust()
         If WriteJZData <> 0 Then Return
 

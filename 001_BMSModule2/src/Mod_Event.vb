@@ -72,7 +72,7 @@ Module Mod_Event
         EventLen = 19
         ReadEventlogF = False
         '取事件总数
-        If Common.ReadWriteData(NorleNix.Common.ModAddr, 3, EventAddr, 2, 0, -1, 100) = False Then Exit Function
+        If ReadWriteData(NorleNix.Common.ModAddr, 3, EventAddr, 2, 0, -1, 100) = False Then Exit Function
         TotalData = InData(0)
         LoopNum = InData(1)
         ' The product is checked as Integer because the block length and loop bound below are
@@ -138,10 +138,10 @@ Module Mod_Event
 			EventRecord(RecIndex).Frequency2 = Format(InData(PTMPos + 14) / 100, "0.00")
 			
 			' Power factor is in hundredths and passes through Cint16 before scaling.
-			EventRecord(RecIndex).PF = Format(Common.Cint16(InData(PTMPos + 15)) / 100, "0.00")
+			EventRecord(RecIndex).PF = Format(SharedFun.Cint16(InData(PTMPos + 15)) / 100, "0.00")
 			' Power spans two registers, high word at offset 17 and low word at 16. For example,
 			' high 1 and low 0 give 65536, shown as "6553.6".
-			EventRecord(RecIndex).kW = Format(Common.Cint32(InData(PTMPos + 17) * 65536.0 + InData(PTMPos + 16)) / 10, "0.0")
+			EventRecord(RecIndex).kW = Format(SharedFun.Cint32(InData(PTMPos + 17) * 65536.0 + InData(PTMPos + 16)) / 10, "0.0")
 
 
             ' Register 18 holds S1 status in its low byte and S2 status in its high byte.
