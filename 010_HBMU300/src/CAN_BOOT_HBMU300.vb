@@ -1,6 +1,6 @@
 Imports NorleNix.Common
 
-Module CAN_BOOT_HBMU300
+Public Module CAN_BOOT_HBMU300
     ''' <summary>
     ''' Command codes go into bits 16-23 of the CAN ID, and replies carry the same code.
     ''' </summary>

@@ -1,8 +1,8 @@
 Imports NorleNix
 Imports NorleNix.Common
 Imports NorleNix.PicDefine
-Module Common_HBMU300
-    Public ComCmd As Cmd
+Public Module Common_HBMU300
+    Public HBMU300Cmd As Cmd
     ''' <summary>
     ''' 接收通讯超时定时器
     ''' </summary>
@@ -459,6 +459,9 @@ Module Common_HBMU300
         If ReadWritePic(ModAddr, 10, &H803F000, CInt(Len(PicHexStr) / 2), PicHexStr) = False Then
             Return False
         End If
+        Tmr_Rxd_Flag = False
+        Tmr_Rxd.Interval = 100
+        Tmr_Rxd.Enabled = True
         Do While Tmr_Rxd_Flag = False
             Application.DoEvents()
         Loop

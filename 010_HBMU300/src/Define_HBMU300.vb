@@ -1,5 +1,4 @@
-Module Define_HBMU300
-    Public InData As UInt16()
+Public Module Define_HBMU300
 
 
     ''' <summary>

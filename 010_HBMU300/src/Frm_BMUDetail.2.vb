@@ -14,7 +14,7 @@ Partial Public Class Frm_BMUDetail
     ''' Refreshes the detail view from the shared real-time buffers on each tick and rebuilds the
     ''' cell layout when the configured cell counts change.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Protected Overridable Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         SharedFun.Cint8(247)
 
         ' Both panels are hidden and the readouts blanked while the link reports an error or the

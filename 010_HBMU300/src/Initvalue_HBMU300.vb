@@ -1,4 +1,4 @@
-Module Initvalue_HBMU300
+Public Module Initvalue_HBMU300
     ''' <summary>
     ''' 模块的预设值
     ''' </summary>

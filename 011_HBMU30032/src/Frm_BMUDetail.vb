@@ -2,12 +2,12 @@ Imports NorleNix.SharedFun
 Imports NorleNix.Common
 Imports UserControl
 Partial Public Class Frm_BMUDetail
-    Inherits System.Windows.Forms.Form
+    Inherits HBMU300.Frm_BMUDetail
 
     ''' <summary>
     ''' Refreshes the whole detail screen from the latest RealTimeData on each timer tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Protected Overrides Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim avgVolt As Double
         Dim avgTemp As Double
 

@@ -4,7 +4,7 @@ Imports NorleNix.SharedFun
 Partial Public Class frm_Adjust
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button74_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) '写入电池温度校准数据
+    Private Sub Button74_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button74.Click '写入电池温度校准数据
         ' While WriteJZData is nonzero a write is still pending, so a repeated click does nothing.
         ' It becomes nonzero only at the end of this method, after all sixteen channels have
         ' passed.

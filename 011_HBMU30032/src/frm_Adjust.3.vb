@@ -52,7 +52,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(15) = 1000
         ' Set the command only after all sixteen values are filled. Later clicks treat a nonzero
         ' value as a pending write.
-        NorleNix.Common.ComCmd.WriteJZData = &H2318
+        NorleNix.Common.ComCmd.WriteJZData = &H2338
         Err.Clear()
     End Sub
 

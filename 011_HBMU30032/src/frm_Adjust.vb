@@ -194,7 +194,7 @@ Partial Public Class frm_Adjust
         ' Each reading takes two entries of BmuNTCData: the low part at index*2 and the high part
         ' at index*2+1, weighted by 65536. For example, index 3 with a high part of 1 and a low
         ' part of 500 gives 65536 + 500 = 66036.
-        BmuData = BmuNTCData(index * 2 + 1) * 65536 + BmuNTCData(index * 2)
+        BmuData = BmuNTCData(index * 2 + 1) * 65536.0 + BmuNTCData(index * 2)
 
         ' A reading of zero or of all 32 bits set, or JZCSFlag being False, stops here with a
         ' message. Ruling out zero also keeps the divisor on the next calculation from being zero.
@@ -229,37 +229,37 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Each button passes its own control and its button number minus one as the index.
     ''' </summary>
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
 
         Call Adjust_Temp(Me.numUpDown1, 0)
 
     End Sub
-    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
         Call Adjust_Temp(Me.numUpDown2, 1)
 
     End Sub
-    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn3.Click
         Call Adjust_Temp(Me.numUpDown3, 2)
 
     End Sub
-    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn4.Click
         Call Adjust_Temp(Me.numUpDown4, 3)
 
     End Sub
-    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5.Click
         Call Adjust_Temp(Me.numUpDown5, 4)
 
     End Sub
-    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn6.Click
         Call Adjust_Temp(Me.numUpDown6, 5)
 
     End Sub
-    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn7.Click
         Call Adjust_Temp(Me.numUpDown7, 6)
 
     End Sub
 
-    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8.Click
         Call Adjust_Temp(Me.numUpDown8, 7)
 
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class frm_Adjust
     ''' Sets all 16 factors to 1000 and queues them. The command 9000 is the same one Adjust_Temp
     ''' uses for index 0, so here only the buffer length of 16 instead of 1 tells the two apart.
     ''' </summary>
-    Private Sub Button73_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button73_Click(sender As System.Object, e As System.EventArgs) Handles Button73.Click
 
         ' Same busy check as in Adjust_Temp, so a pending write is never replaced.
         If ComCmd.WriteJZData <> 0 Then Exit Sub

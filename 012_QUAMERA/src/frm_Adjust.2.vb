@@ -136,73 +136,73 @@ Partial Public Class frm_Adjust
     ''' Each btnN passes numUpDownN with the zero-based channel N-1. That index selects both the
     ''' coefficient and the pair of ADC words.
     ''' </summary>
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
         Adjust_Temp(numUpDown1, 0)
 
     End Sub
 
-    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
         Adjust_Temp(numUpDown2, 1)
 
     End Sub
 
-    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn3.Click
         Adjust_Temp(numUpDown3, 2)
 
     End Sub
 
-    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn4.Click
         Adjust_Temp(numUpDown4, 3)
 
 
     End Sub
 
-    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5.Click
         Adjust_Temp(numUpDown5, 4)
     End Sub
 
-    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn6.Click
         Adjust_Temp(numUpDown6, 5)
     End Sub
 
-    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn7.Click
         Adjust_Temp(numUpDown7, 6)
 
     End Sub
 
-    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8.Click
         Adjust_Temp(numUpDown8, 7)
 
     End Sub
-    Private Sub btn9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn9.Click
         Adjust_Temp(numUpDown9, 8)
 
     End Sub
-    Private Sub btn10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn10.Click
         Adjust_Temp(numUpDown10, 9)
 
     End Sub
-    Private Sub btn11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn11.Click
         Adjust_Temp(numUpDown11, 10)
 
     End Sub
-    Private Sub btn12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn12.Click
         Adjust_Temp(numUpDown12, 11)
 
     End Sub
-    Private Sub btn13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn13.Click
         Adjust_Temp(numUpDown13, 12)
 
     End Sub
-    Private Sub btn14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn14.Click
         Adjust_Temp(numUpDown14, 13)
 
     End Sub
-    Private Sub btn15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn15.Click
         Adjust_Temp(numUpDown15, 14)
 
     End Sub
-    Private Sub btn16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn16.Click
         Adjust_Temp(numUpDown16, 15)
 
     End Sub
@@ -212,7 +212,7 @@ Partial Public Class frm_Adjust
     ''' Queues all 16 factors back to 1000. Unlike Adjust_Temp, this returns silently when a write
     ''' is pending or JZCSFlag is not set.
     ''' </summary>
-    Private Sub Button73_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button73_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button73.Click
         If ComCmd.WriteJZData <> 0 Then
             Return
         End If

@@ -5,7 +5,7 @@ Partial Public Class frm_Adjust
     Inherits System.Windows.Forms.Form
 
     'JZData写入
-    Private Sub Button74_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button74_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button74.Click
         ' Runs only while WriteJZData is 0; a click while it is nonzero does nothing and shows no
         ' message.
         If ComCmd.WriteJZData = 0 Then
@@ -13,7 +13,7 @@ Partial Public Class frm_Adjust
             ' Both are overwritten for every channel.
             Dim temp1 As UInt32, temp2 As Integer
             '电压1
-            temp1 = (BmuNTCData(1) * 65536) + BmuNTCData(0)
+            temp1 = (BmuNTCData(1) * 65536.0) + BmuNTCData(0)
             ' A zero reading would divide by zero, and an all-ones word pair is refused as well.
             ' Either one, or JZCSFlag being False, ends the click before the write is requested.
             ' The reading is built from word 2i+1 as the high half and word 2i as the low half: 1
@@ -51,7 +51,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压2
-            temp1 = (BmuNTCData(3) * 65536) + BmuNTCData(2)
+            temp1 = (BmuNTCData(3) * 65536.0) + BmuNTCData(2)
             ' Same checks as channel 1, using words 3 and 2. JZCSFlag is not changed inside this
             ' method, so only channel 1 can stop on it.
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
@@ -71,7 +71,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压3
-            temp1 = (BmuNTCData(5) * 65536) + BmuNTCData(4)
+            temp1 = (BmuNTCData(5) * 65536.0) + BmuNTCData(4)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -94,7 +94,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压4
-            temp1 = (BmuNTCData(7) * 65536) + BmuNTCData(6)
+            temp1 = (BmuNTCData(7) * 65536.0) + BmuNTCData(6)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -112,7 +112,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压5
-            temp1 = (BmuNTCData(9) * 65536) + BmuNTCData(8)
+            temp1 = (BmuNTCData(9) * 65536.0) + BmuNTCData(8)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -130,7 +130,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压6
-            temp1 = (BmuNTCData(11) * 65536) + BmuNTCData(10)
+            temp1 = (BmuNTCData(11) * 65536.0) + BmuNTCData(10)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -148,7 +148,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压7
-            temp1 = (BmuNTCData(13) * 65536) + BmuNTCData(12)
+            temp1 = (BmuNTCData(13) * 65536.0) + BmuNTCData(12)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压8
-            temp1 = (BmuNTCData(15) * 65536) + BmuNTCData(14)
+            temp1 = (BmuNTCData(15) * 65536.0) + BmuNTCData(14)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压9
-            temp1 = (BmuNTCData(17) * 65536) + BmuNTCData(16)
+            temp1 = (BmuNTCData(17) * 65536.0) + BmuNTCData(16)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -202,7 +202,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压10
-            temp1 = (BmuNTCData(19) * 65536) + BmuNTCData(18)
+            temp1 = (BmuNTCData(19) * 65536.0) + BmuNTCData(18)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -220,7 +220,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压11
-            temp1 = (BmuNTCData(21) * 65536) + BmuNTCData(20)
+            temp1 = (BmuNTCData(21) * 65536.0) + BmuNTCData(20)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -238,7 +238,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压12
-            temp1 = (BmuNTCData(23) * 65536) + BmuNTCData(22)
+            temp1 = (BmuNTCData(23) * 65536.0) + BmuNTCData(22)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -256,7 +256,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压13
-            temp1 = (BmuNTCData(25) * 65536) + BmuNTCData(24)
+            temp1 = (BmuNTCData(25) * 65536.0) + BmuNTCData(24)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -274,7 +274,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压14
-            temp1 = (BmuNTCData(27) * 65536) + BmuNTCData(26)
+            temp1 = (BmuNTCData(27) * 65536.0) + BmuNTCData(26)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -292,7 +292,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压15
-            temp1 = (BmuNTCData(29) * 65536) + BmuNTCData(28)
+            temp1 = (BmuNTCData(29) * 65536.0) + BmuNTCData(28)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -310,7 +310,7 @@ Partial Public Class frm_Adjust
                 End If
             End If
             '电压16
-            temp1 = (BmuNTCData(31) * 65536) + BmuNTCData(30)
+            temp1 = (BmuNTCData(31) * 65536.0) + BmuNTCData(30)
             If temp1 = 0 Or temp1 = &HFFFFFFFFUI Or JZCSFlag = False Then
                 MsgBox(Info(info_Text.误差太大_不能写入), vbInformation Or vbOKOnly, Info(info_Text.提示))
                 Exit Sub
@@ -335,15 +335,15 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub btn17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn17.Click
         ' The index passed is the control number minus one, so temperature controls 17 to 28 map
         ' to 16 to 27, continuing after the indices 0 to 15 used for the sixteen channels above.
         Adjust_Temp(numUpDown17, 16)
     End Sub
-    Private Sub btn18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn18.Click
         Adjust_Temp(numUpDown18, 17)
     End Sub
-    Private Sub btn19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn19.Click
         Adjust_Temp(numUpDown19, 18)
     End Sub
     Private Sub btn20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn20.Click
@@ -372,5 +372,17 @@ Partial Public Class frm_Adjust
     End Sub
     Private Sub btn28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn28.Click
         Adjust_Temp(numUpDown28, 27)
+    End Sub
+    Private Sub btn29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn29.Click
+        Adjust_Temp(numUpDown29, 28)
+    End Sub
+    Private Sub btn30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn30.Click
+        Adjust_Temp(numUpDown30, 29)
+    End Sub
+    Private Sub btn31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn31.Click
+        Adjust_Temp(numUpDown31, 30)
+    End Sub
+    Private Sub btn32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn32.Click
+        Adjust_Temp(numUpDown32, 31)
     End Sub
 End Class

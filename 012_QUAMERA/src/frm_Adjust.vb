@@ -86,7 +86,7 @@ Partial Public Class frm_Adjust
     ''' unless it is already 5. ReadJZData is set here and cleared in frmAdjust_FormClosing, so it
     ''' is True only while this form is open.
     ''' </summary>
-    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadXSValue()
         Linguister()
         If WorkNum <> 5 Then
@@ -245,7 +245,7 @@ Partial Public Class frm_Adjust
     ''' 65536 + 500 = 66036.
     ''' </summary>
     Private Sub TempLabelShowText(ByRef lb As Label, ByVal hIndex As UInt16, ByVal lInxex As UInt16)
-        Dim vsInt As UInt32 = BmuNTCData(hIndex) * 65536 + BmuNTCData(lInxex)
+        Dim vsInt As UInt32 = BmuNTCData(hIndex) * 65536.0 + BmuNTCData(lInxex)
 
         ' 4294967295 is UInt32.MaxValue. It is reached only when both words are 65535, and that
         ' reading is shown as "+ + +" instead of a number.
@@ -423,7 +423,7 @@ Partial Public Class frm_Adjust
     ''' Clears the ReadJZData flag set in frmAdjust_Load, then copies the spin-box values back to
     ''' the Shared fields. Edits reach the next opening only through this save.
     ''' </summary>
-    Private Sub frmAdjust_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmAdjust_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ComCmd.ReadJZData = False
         SaveXSValue()
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class frm_Adjust
     ''' </summary>
     Private Sub Linguister()
 
-        If Language = _Language.zh_CN Then
+        If Language = _Language.简体中文 Then
 
             Me.GroupBox1.Text = "数据校准"
             ' Each group box covers 16 sensors in order, and the last one holds the four sensors
@@ -457,7 +457,7 @@ Partial Public Class frm_Adjust
             SetBtnShowText(("设置"))
             Me.Button88.Text = "恢复默认校准值"
 
-        ElseIf Language = _Language.zh_TW Then
+        ElseIf Language = _Language.繁体中文 Then
 
             Me.GroupBox1.Text = "數據校準"
             Me.GroupBox2.Text = "溫度傳感器1-16"
