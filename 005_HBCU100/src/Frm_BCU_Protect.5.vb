@@ -11,7 +11,7 @@ Partial Public Class Frm_BCU_Protect
         ' placeholder heading, even in the English branch.
         tag = CType(Me.Tag, String)
 
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
 
             ' Every listed tag is shown unchanged in both Chinese branches. The grouping only
             ' decides which names count as known.
@@ -44,8 +44,8 @@ Partial Public Class Frm_BCU_Protect
             Label2.Text = "报警动作"
             ' Items.AddRange appends rather than replaces, so a second call to Linguister lists
             ' every choice twice. All three levels share the same type and action lists.
-            ComboBox1.Items.AddRange(ParaSet_HBCU100.AlarmType_C)
-            ComboBox2.Items.AddRange(ParaSet_HBCU100.AlarmAction_C)
+            ComboBox1.Items.AddRange(ParaSet_HBCU200.AlarmType_C)
+            ComboBox2.Items.AddRange(ParaSet_HBCU200.AlarmAction_C)
             ' The value boxes are not numbered by level. Level 1 uses 4, 5, 6, 0, level 2 uses 3,
             ' 2, 1, 7 and level 3 uses 10, 9, 8, 11. Each runs in the order set value, action
             ' delay, return value, return delay.
@@ -61,8 +61,8 @@ Partial Public Class Frm_BCU_Protect
             ' the lower-numbered ones the action, the reverse of level 1.
             Label4.Text = "报警类型"
             Label3.Text = "报警动作"
-            ComboBox4.Items.AddRange(ParaSet_HBCU100.AlarmType_C)
-            ComboBox3.Items.AddRange(ParaSet_HBCU100.AlarmAction_C)
+            ComboBox4.Items.AddRange(ParaSet_HBCU200.AlarmType_C)
+            ComboBox3.Items.AddRange(ParaSet_HBCU200.AlarmAction_C)
             EditConfig_3.CName = "设置值"
             EditConfig_2.CName = "动作延时值"
             EditConfig_1.CName = "返回值"
@@ -72,8 +72,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label6.Text = "报警类型"
             Label5.Text = "报警动作"
-            ComboBox6.Items.AddRange(ParaSet_HBCU100.AlarmType_C)
-            ComboBox5.Items.AddRange(ParaSet_HBCU100.AlarmAction_C)
+            ComboBox6.Items.AddRange(ParaSet_HBCU200.AlarmType_C)
+            ComboBox5.Items.AddRange(ParaSet_HBCU200.AlarmAction_C)
             EditConfig_10.CName = "设置值"
             EditConfig_9.CName = "动作延时值"
             EditConfig_8.CName = "返回值"
@@ -82,7 +82,7 @@ Partial Public Class Frm_BCU_Protect
             ' EditConfig_12 is set once and belongs to none of the three fault levels.
             EditConfig_12.CName = "超限检测最小电流"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Chinese_TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
 
             ' Captions match the Chinese branch. Only the combo lists differ, coming from the _TW
             ' arrays.
@@ -114,8 +114,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label1.Text = "报警类型"
             Label2.Text = "报警动作"
-            ComboBox1.Items.AddRange(ParaSet_HBCU100.AlarmType_TW)
-            ComboBox2.Items.AddRange(ParaSet_HBCU100.AlarmAction_TW)
+            ComboBox1.Items.AddRange(ParaSet_HBCU200.AlarmType_TW)
+            ComboBox2.Items.AddRange(ParaSet_HBCU200.AlarmAction_TW)
             EditConfig_4.CName = "设置值"
             EditConfig_5.CName = "动作延时值"
             EditConfig_6.CName = "返回值"
@@ -126,8 +126,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label4.Text = "报警类型"
             Label3.Text = "报警动作"
-            ComboBox4.Items.AddRange(ParaSet_HBCU100.AlarmType_TW)
-            ComboBox3.Items.AddRange(ParaSet_HBCU100.AlarmAction_TW)
+            ComboBox4.Items.AddRange(ParaSet_HBCU200.AlarmType_TW)
+            ComboBox3.Items.AddRange(ParaSet_HBCU200.AlarmAction_TW)
             EditConfig_3.CName = "设置值"
             EditConfig_2.CName = "动作延时值"
             EditConfig_1.CName = "返回值"
@@ -137,8 +137,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label6.Text = "报警类型"
             Label5.Text = "报警动作"
-            ComboBox6.Items.AddRange(ParaSet_HBCU100.AlarmType_TW)
-            ComboBox5.Items.AddRange(ParaSet_HBCU100.AlarmAction_TW)
+            ComboBox6.Items.AddRange(ParaSet_HBCU200.AlarmType_TW)
+            ComboBox5.Items.AddRange(ParaSet_HBCU200.AlarmAction_TW)
             EditConfig_10.CName = "设置值"
             EditConfig_9.CName = "动作延时值"
             EditConfig_8.CName = "返回值"
@@ -200,8 +200,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label1.Text = "Alarm Type"
             Label2.Text = "Alarm Action"
-            ComboBox1.Items.AddRange(ParaSet_HBCU100.AlarmType_E)
-            ComboBox2.Items.AddRange(ParaSet_HBCU100.AlarmAction_E)
+            ComboBox1.Items.AddRange(ParaSet_HBCU200.AlarmType_E)
+            ComboBox2.Items.AddRange(ParaSet_HBCU200.AlarmAction_E)
             EditConfig_4.CName = "Set Val"
             EditConfig_5.CName = "Act Delay"
             EditConfig_6.CName = "Return Val"
@@ -212,8 +212,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label4.Text = "Alarm Type"
             Label3.Text = "Alarm Action"
-            ComboBox4.Items.AddRange(ParaSet_HBCU100.AlarmType_E)
-            ComboBox3.Items.AddRange(ParaSet_HBCU100.AlarmAction_E)
+            ComboBox4.Items.AddRange(ParaSet_HBCU200.AlarmType_E)
+            ComboBox3.Items.AddRange(ParaSet_HBCU200.AlarmAction_E)
             EditConfig_3.CName = "Set Val"
             EditConfig_2.CName = "Act Delay"
             EditConfig_1.CName = "Return Val"
@@ -223,8 +223,8 @@ Partial Public Class Frm_BCU_Protect
 
             Label6.Text = "Alarm Type"
             Label5.Text = "Alarm Action"
-            ComboBox6.Items.AddRange(ParaSet_HBCU100.AlarmType_E)
-            ComboBox5.Items.AddRange(ParaSet_HBCU100.AlarmAction_E)
+            ComboBox6.Items.AddRange(ParaSet_HBCU200.AlarmType_E)
+            ComboBox5.Items.AddRange(ParaSet_HBCU200.AlarmAction_E)
             EditConfig_10.CName = "Set Val"
             EditConfig_9.CName = "Act Delay"
             EditConfig_8.CName = "Return Val"
@@ -236,10 +236,9 @@ Partial Public Class Frm_BCU_Protect
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only if attached with AddHandler. It fires on
-    ''' hiding as well as showing, and only showing does anything.
+    ''' It fires on hiding as well as showing, and only showing does anything.
     ''' </summary>
-    Private Sub Frm_BCU_Protect_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_BCU_Protect_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible = True Then
 
             ' ReadValueFlag picks the direction each time the form appears. True loads values into

@@ -10,11 +10,6 @@ Module Define_HBCU200
         '曲线结构
         Dim Points() As Point '标记点5个
     End Structure
-    ''' <summary>
-    ''' Declared without bounds, so this is Nothing until it is sized with ReDim, and indexing it
-    ''' earlier throws.
-    ''' </summary>
-    Public InData() As UShort  ' Rxd_Buffer接收缓冲       [2000]='a'
     Public Tmr_Rxd_Flag As Boolean     '延时接收定时标志
     Public ReadModdataCount As Integer    '读数据计次
     Public Read_Config_Flag As Boolean ' 读取系统参数，设置参数标志
@@ -88,36 +83,6 @@ Module Define_HBCU200
         Public Curve_Caption As String  ' 设备名称
     End Structure
 
-    Public Structure _EventRecord
-        Public EventType As String
-        Public EventItem As String
-        Public EventDate As String
-        Public EventTime As String
-        Public 市电UAB As String
-        Public 市电UBC As String
-        Public 市电UCA As String
-        Public 市电频率 As String
-        Public 发电UAB As String
-        Public 发电UBC As String
-        Public 发电UCA As String
-        Public 发电频率 As String
-        Public A相电流 As String
-        Public B相电流 As String
-        Public C相电流 As String
-        Public 水温温度值 As String
-        Public 油压值 As String
-        Public 液位值 As String
-        Public 转速 As String
-        Public 电池电压 As String
-        Public 有功功率 As String
-    End Structure
-    '事件
-    Public Const EventAddr As UInteger = 10000
-    Public Const EventCount As UShort = 398
-    ''' <summary>
-    ''' Nothing until sized with ReDim; there is no fixed link to EventCount here.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
     Public Config_string As _Config_string
     Public Structure _Config_string
         Public 控制器描述1 As String

@@ -16,12 +16,12 @@ Partial Public Class FrmBcuData
     ''' GetStr indexes these arrays by UseStr value, so each must hold an entry at every index from
     ''' 0 to 14.
     ''' </summary>
-    Private UseStr_C() As String
+    Private UseStr_C() As String = {"可编程输入口1", "可编程输入口2", "可编程输入口4", "主正继电器闭合输入", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "可编程输出口5", "可编程输出口6", "可编程输出口7", "一级故障报警", "二级故障报警", "三级故障报警", "无报警"}
     ''' <summary>
-    ''' This array is read when Language is _Language.Polish.
+    ''' This array is read when Language is _Language.繁体中文.
     ''' </summary>
-    Private UseStr_TW() As String
-    Private UseStr_E() As String
+    Private UseStr_TW() As String = {"可編程輸入口1", "可編程輸入口2", "可編程輸入口4", "主正繼電器閉合輸入", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "可編程輸出口5", "可編程輸出口6", "可編程輸出口7", "一級故障報警", "二級故障報警", "三級故障報警", "無報警"}
+    Private UseStr_E() As String = {"Input 1", "Input 2", "Input 4", "Main Positive Relay Closed", "Output 1", "Output 2", "Output 3", "Output 4", "Output 5", "Output 6", "Output 7", "Level 1 Fault Alarm", "Level 2 Fault Alarm", "Level 3 Fault Alarm", "No Alarm"}
 
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
@@ -172,7 +172,7 @@ Partial Public Class FrmBcuData
     ''' become the no-alarm reference captured in Load, so this must run before that capture.
     ''' </summary>
     Private Sub Linguister()
-        If (Language = _Language.chinese) Then
+        If (Language = _Language.简体中文) Then
             Label36.Text = "BMS状态"
             Label12.Text = "SOC"
             Label28.Text = "总电压"
@@ -298,7 +298,7 @@ Partial Public Class FrmBcuData
             Label1.Text = GetStr(UseStr.三级故障报警)
             Button1.Text = "均衡手动开启"
 
-        ElseIf Language = _Language.Polish Then
+        ElseIf Language = _Language.繁体中文 Then
             Label36.Text = "BMS状态"
             Label12.Text = "SOC"
             Label28.Text = "总电压"
@@ -556,9 +556,9 @@ Partial Public Class FrmBcuData
     ''' throws NullReferenceException.
     ''' </summary>
     Private Function GetStr(ByVal _UseStr As UseStr) As String
-        If (Language = _Language.chinese) Then
+        If (Language = _Language.简体中文) Then
             Return UseStr_C(_UseStr)
-        ElseIf (Language = _Language.Polish) Then
+        ElseIf (Language = _Language.繁体中文) Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)
@@ -689,12 +689,12 @@ Partial Public Class FrmBcuData
 
     ''' <summary>
     ''' Sends the opposite of the current balancing state. If bit 15 of RealTimeByteData(14), as
-    ''' tested by BitState, is set, the flag is 0; otherwise it is 1. A press therefore stops
+    ''' tested by BitUshortN, is set, the flag is 0; otherwise it is 1. A press therefore stops
     ''' balancing when it is reported on and starts it when reported off. The result depends on how
     ''' fresh RealTimeByteData is at the moment of the click.
     ''' </summary>
-    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs)
-        If BitState(RealTimeByteData(14), 15) Then
+    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        If BitUshortN(RealTimeByteData(14), 15) Then
             RemoteContorlFlag = 0
         Else
             RemoteContorlFlag = 1

@@ -45,10 +45,19 @@ Partial Public Class Frm_BCU_Protect
     Friend WithEvents EditConfig_12 As UserControl.EditConfig_
 
     ''' <summary>
+    ''' The protection block this form edits: HBCU200's own unless the opener (HBCU100) sets its block.
+    ''' </summary>
+    Public BigConfig_2500 As BigConfig = Define_HBCU200.BigConfig_2500
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
     ''' Runs on every change of Enabled, whether the form is being enabled or disabled, because the
     ''' Enabled value is not checked here.
     ''' </summary>
-    Private Sub Frm_BCU_Protect_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_BCU_Protect_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' The shared flag's value at the moment of the change decides the direction: true reads
         ' values into the form, false writes them out.
         If NorleNix.Common.ReadValueFlag Then
@@ -63,11 +72,11 @@ Partial Public Class Frm_BCU_Protect
     ''' Writes on every close without checking ReadValueFlag, so the values on screen are always
     ''' written back.
     ''' </summary>
-    Private Sub Frm_BCU_Protect_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_BCU_Protect_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_BCU_Protect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_BCU_Protect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
         ' SetInitVal runs before ReadValue, so anything ReadValue sets replaces the initial values
         ' rather than being overwritten by them.

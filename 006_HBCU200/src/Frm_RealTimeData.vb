@@ -35,9 +35,9 @@ Public Class Frm_RealTimeData
         Button4.Enabled = True
         Button2.Enabled = False
         Button3.Enabled = False
-        If NorleNix.Common.Language = NorleNix.Common._Language.chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Label1.Text = "开始记录"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Label1.Text = "開始記錄"
         Else
             Label1.Text = "Start Record"
@@ -85,9 +85,9 @@ Public Class Frm_RealTimeData
                 Button4.Enabled = False
                 Button2.Enabled = True
                 Button3.Enabled = True
-                If NorleNix.Common.Language = NorleNix.Common._Language.chinese Then
+                If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
                     Label1.Text = "停止记录"
-                ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+                ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
                     Label1.Text = "停止記錄"
                 Else
                     Label1.Text = "End Record"
@@ -249,9 +249,9 @@ Public Class Frm_RealTimeData
         Button4.Enabled = False
         Button2.Enabled = True
         Button3.Enabled = True
-        If NorleNix.Common.Language = NorleNix.Common._Language.chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Label1.Text = "停止记录"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Label1.Text = "停止記錄"
         Else
             Label1.Text = "End Record"
@@ -273,7 +273,7 @@ Public Class Frm_RealTimeData
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.chinese Then  '中文
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then  '中文
             Text = "实时数据"
             GroupBox18.Text = "实时数据"
             Label1.Text = "状态"
@@ -318,7 +318,7 @@ Public Class Frm_RealTimeData
             Button4.Text = "结束"
             Button2.Text = "导出到CSV"
             Button3.Text = "删除"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then '繁体
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then '繁体
             Me.Text = "實時數據"
             GroupBox18.Text = "實時數據"
             Label1.Text = "狀態"

@@ -29,7 +29,7 @@ Public Class HBCU200
         TV.Nodes.Clear()
         TV.BeginUpdate()
         Select Case Common.Language
-            Case _Language.Chinese
+            Case _Language.简体中文
                 ' Node keys (Names) are the Chinese strings in every language branch and only the
                 ' display text changes. TreeViewEvents dispatches on Name, so a key must match its
                 ' Case label exactly.
@@ -96,9 +96,10 @@ Public Class HBCU200
                 With TV.Nodes(2).Nodes
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                     .Add("通讯设置", "通讯设置")
+                    .Add("数据校准", "数据校准")
                 End With
 
-            Case _Language.English_USA
+            Case _Language.繁体中文
                 TV.Nodes.Add("参数配置", "Parameter Config")
                 With TV.Nodes.Item(0).Nodes
                     .Add("模块设置", "Module Set")
@@ -158,6 +159,7 @@ Public Class HBCU200
                 With TV.Nodes(2).Nodes
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                     .Add("通讯设置", "通讯设置")
+                    .Add("数据校准", "数据校准")
 
                 End With
 
@@ -218,6 +220,7 @@ Public Class HBCU200
                 With TV.Nodes(2).Nodes
                     .Add("日期/时间及累计数据", "Date/Time and Accumulation")
                     .Add("通讯设置", "Communication")
+                    .Add("数据校准", "Data Calibration")
                 End With
         End Select
         TV.EndUpdate()
@@ -590,7 +593,7 @@ Public Class HBCU200
             ' Only the first three version parts are compared, so a file that differs from the
             ' software only in the fourth part is still loaded.
             If Ver1 < Ver2 Then
-                MsgBox(Info(info_Text.SoftVersionLow) + "V" + SplitSver2(0) + "." + SplitSver2(1) + "." + SplitSver2(2) + "." + SplitSver2(3), MsgBoxStyle.Information)
+                MsgBox(Info(info_Text.配置版本过高_升级上位机至) + "V" + SplitSver2(0) + "." + SplitSver2(1) + "." + SplitSver2(2) + "." + SplitSver2(3), MsgBoxStyle.Information)
                 Return False
             End If
 

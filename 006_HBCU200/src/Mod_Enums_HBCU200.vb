@@ -1761,7 +1761,7 @@ Module Mod_Enums_HBCU200
     ''' value, so Config_ChargeAndSoc (4) starts at 2400. Reordering members breaks that
     ''' correspondence. The current-limit block at 3500 and the block at 4500 have no member here.
     ''' </summary>
-    Public Enum BigConfig
+    Public Enum BigConfig_Index
         Config_Module = 0
         Config_Battery
         Config_Input

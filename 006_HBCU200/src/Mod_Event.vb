@@ -2,7 +2,7 @@ Imports NorleNix
 Imports NorleNix.CAN
 Imports NorleNix.SharedFun
 
-Module Mod_Event
+Public Module Mod_Event
     ''' <summary>
     ''' Word EventAddr holds the record count and EventAddr + 1 the value read as Recel. Records
     ''' follow from EventAddr + 2.
@@ -41,7 +41,7 @@ Module Mod_Event
         连接器最高温度编号
     End Enum
 
-    Structure _EventRecord
+    Public Structure _EventRecord
         Dim EventType As String
         Dim EventItem As String
         Dim EventTime As String
@@ -98,7 +98,7 @@ Module Mod_Event
                                                                     "高压采集故障", "主正继电器粘连", "主负继电器粘连", "主从通信报警",
                                                                     "CAN2通信失败", "485_1通信失败", "485_2通信失败", "绝缘模块通信失败",
                                                                     "最大充电电流超限", "最大放电电流超限", "环境温度过高", "预充失败",
-                                                                    "连接器温度过高", "连接器温感开路", "放电温度过高", "放电温度过低"}
+                                                                    "连接器温度过高", "连接器温感开路", "放电温度过高", "放电温度过低", "停机输入"}
     Public Event_Info_E() As String = {"Reserved", "Bat. Over Voltage", "Bat. Under Voltage", "Cell Over Voltage", "Cell Under Voltage",
                                                                         "Cell Unbalance", "Charge Over Temp.", "Charge Under Temp.", "Temp. Unbalance",
                                                                         "Fast Temp. Raise", "Low SOC", "Charge Over Current", "Discharge Over Current",
@@ -143,17 +143,17 @@ Module Mod_Event
         ' Datalen is Int16 arithmetic, so a count above 1260 overflows.
         For i = 0 To Reclen * Datalen - 1 Step Datalen
             '事件类型 event type
-            EventRecord(j).EventType = GetDisplayStr(Event_Type_C, Event_Type_TW, Event_Type_E, InData(i + 0) >> 8)
+            EventRecord(j).EventType = GetLanString(InData(i + 0) >> 8, Event_Type_C, Event_Type_TW, Event_Type_E)
             '事件信息　event info
             Select Case InData(i + 0) >> 8
                 Case 0
                     EventRecord(j).EventItem = ""
                 Case 1
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
                 Case 2
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
                 Case 3
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
             End Select
             '日期和时间 date and time
             EventRecord(j).EventTime = "20" & Right(Format(InData(i + Event_Index.年月) And &HFF, "00"), 2) & "-" & Right(Format(CType(InData(i + Event_Index.年月), UInt16) >> 8, "00"), 2) & "-" & Right(Format(InData(i + Event_Index.日时) And &HFF, "00"), 2) & " " & Right(Format(CType(InData(i + Event_Index.日时), UInt16) >> 8, "00"), 2) & ":" & Right(Format(InData(i + Event_Index.分秒) And &HFF, "00"), 2) & ":" & Right(Format(CType(InData(i + Event_Index.分秒), UInt16) >> 8, "00"), 2)
@@ -235,17 +235,17 @@ Module Mod_Event
         j = 0
         For i = 0 To Reclen * Datalen - 1 Step Datalen
             '事件类型 event type
-            EventRecord(j).EventType = GetDisplayStr(Event_Type_C, Event_Type_TW, Event_Type_E, InData(i + 0) >> 8)
+            EventRecord(j).EventType = GetLanString(InData(i + 0) >> 8, Event_Type_C, Event_Type_TW, Event_Type_E)
             '事件信息　event info
             Select Case InData(i + 0) >> 8
                 Case 0
                     EventRecord(j).EventItem = ""
                 Case 1
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
                 Case 2
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
                 Case 3
-                    EventRecord(j).EventItem = GetDisplayStr(Event_Info_C, Event_Info_TW, Event_Info_E, InData(i + 0) And &HFF)
+                    EventRecord(j).EventItem = GetLanString(InData(i + 0) And &HFF, Event_Info_C, Event_Info_TW, Event_Info_E)
             End Select
             '日期和时间 date and time
             EventRecord(j).EventTime = "20" & Right(Format(InData(i + Event_Index.年月) And &HFF, "00"), 2) & "-" & Right(Format(CType(InData(i + Event_Index.年月), UInt16) >> 8, "00"), 2) & "-" & Right(Format(InData(i + Event_Index.日时) And &HFF, "00"), 2) & " " & Right(Format(CType(InData(i + Event_Index.日时), UInt16) >> 8, "00"), 2) & ":" & Right(Format(InData(i + Event_Index.分秒) And &HFF, "00"), 2) & ":" & Right(Format(CType(InData(i + Event_Index.分秒), UInt16) >> 8, "00"), 2)

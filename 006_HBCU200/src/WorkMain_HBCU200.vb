@@ -318,7 +318,7 @@ Module WorkMain_HBCU200
                             MsgBox(Info(ParaSet_HBCU200.info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(ParaSet_HBCU200.info_Text.提示))
                         Case ReadPWResult.密码错误
                             ComCmd.ClrEventLog = False
-                            ProgressBarShow()
+                            ProgressBarShow(-1)
                             MsgBox(Info(ParaSet_HBCU200.info_Text.密码错误), MsgBoxStyle.Information, Info(ParaSet_HBCU200.info_Text.提示))
                         Case Else
                             If Not ClearEvent() Then
@@ -454,7 +454,7 @@ Module WorkMain_HBCU200
 
                         Case ReadPWResult.密码错误
                             ComCmd.ClrMoreEventLog = False
-                            ProgressBarShow()
+                            ProgressBarShow(-1)
                             MsgBox(Info(ParaSet_HBCU200.info_Text.密码错误), MsgBoxStyle.Information, Info(ParaSet_HBCU200.info_Text.提示))
 
                         Case Else
