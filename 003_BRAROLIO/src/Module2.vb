@@ -1,3 +1,6 @@
+' The tests (tests/BRAROLIO) drive CAN_BOOT and FrmMain through these Friend members.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Tests")>
+
 ''' <summary>
 ''' Shared state of the boot loader: the CAN device chosen, the modules found by the scan (one entry per grid
 ''' row), the wait flag of CAN_BOOT's timer, the block CRC and the texts in Chinese and English.
