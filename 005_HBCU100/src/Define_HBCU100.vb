@@ -1,11 +1,6 @@
 Option Strict Off
 Option Explicit On
 Module Define_HBCU100
-    ''' <summary>
-    ''' Declared without bounds, so this is Nothing until allocated and indexing it before then
-    ''' throws.
-    ''' </summary>
-    Public InData() As UShort
     Public Tmr_Rxd_Flag As Boolean
     Public ReadModdataCount As Integer
     ''' <summary>

@@ -887,7 +887,7 @@ Partial Public Class Frm_BCU_Protect
                 EditConfig_2.CNumMax = 6000
                 EditConfig_2.CNumMin = 0
                 EditConfig_2.CNumPoint = 1
-                EditConfig_2.CRange = "(0-300.0)s"
+                EditConfig_2.CRange = "(0-6000.0)s"
                 EditConfig_2.CTrackMax = 60000
                 EditConfig_2.CTrackMin = 0
                 EditConfig_2.CUnit = "s"

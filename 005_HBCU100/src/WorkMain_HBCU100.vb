@@ -199,7 +199,7 @@ Module WorkMain_HBCU100
 
                         Case ReadPWResult.密码错误
                             ComCmd.WConfig = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(ParaSet_HBCU100.info_Text.密码错误), MsgBoxStyle.Information, Info(ParaSet_HBCU100.info_Text.提示))
                             Exit Select
 
@@ -308,7 +308,7 @@ Module WorkMain_HBCU100
 
                         Case ReadPWResult.密码错误
                             ComCmd.ClrEventLog = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(ParaSet_HBCU100.info_Text.密码错误), MsgBoxStyle.Information, Info(ParaSet_HBCU100.info_Text.提示))
                             Exit Select
 
@@ -458,7 +458,7 @@ Module WorkMain_HBCU100
 
                         Case ReadPWResult.密码错误
                             ComCmd.ClrMoreEventLog = False
-                            ProgressBar.Visible = False
+                            Common.ProgressBar.Visible = False
                             MsgBox(Info(ParaSet_HBCU100.info_Text.密码错误), MsgBoxStyle.Information, Info(ParaSet_HBCU100.info_Text.提示))
                             Exit Select
 
