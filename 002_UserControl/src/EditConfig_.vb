@@ -13,10 +13,10 @@ Public Class EditConfig_
     Public Event CValueChange(ByVal sender As Object, ByVal e As EventArgs)
 
     Private lblName As New Label With {.AutoSize = False, .Location = New Point(0, 6), .Size = New Size(130, 18)}
-    Private trkValue As New TrackBar With {.AutoSize = False, .Location = New Point(130, 0), .Size = New Size(240, 29), .TickStyle = TickStyle.None}
-    Private numValue As New NumericUpDown With {.Location = New Point(375, 4), .Size = New Size(80, 21)}
-    Private lblUnit As New Label With {.AutoSize = True, .Location = New Point(458, 6)}
-    Private lblRange As New Label With {.AutoSize = True, .Location = New Point(495, 6)}
+    Private trkValue As New TrackBar With {.AutoSize = False, .Location = New Point(130, 0), .Size = New Size(200, 29), .TickStyle = TickStyle.None}
+    Private numValue As New NumericUpDown With {.Location = New Point(345, 4), .Size = New Size(80, 21)}
+    Private lblUnit As New Label With {.AutoSize = True, .Location = New Point(428, 6)}
+    Private lblRange As New Label With {.AutoSize = True, .Location = New Point(470, 6)}
     Private lblView As New Label With {.AutoSize = True, .Location = New Point(600, 6), .Text = "CView"}
     Private _value As Long
     Private _scale As Long = 1
@@ -48,7 +48,7 @@ Public Class EditConfig_
             If value = _value Then Return
             _value = value
             ShowValue()
-            If _style = CVType.CView Then lblView.Text = numValue.Text & lblUnit.Text
+            If _style = CVType.CView Then lblView.Text = numValue.Value.ToString("F" & numValue.DecimalPlaces) & lblUnit.Text
             RaiseEvent CValueChange(Me, EventArgs.Empty)
         End Set
     End Property

@@ -1,13 +1,13 @@
-''' <summary>An IPv4 address entered as four parts of 0-255.</summary>
+''' <summary>An IPv4 address entered as four parts of 0-255 (a part reads at most 255).</summary>
 Public Class IpAddr
     Inherits System.Windows.Forms.UserControl
 
-    Private parts(3) As NumericUpDown
+    Private parts(3) As TextBox
 
     Public Sub New()
         Me.Size = New Size(151, 21)
         For i As Integer = 0 To 3
-            parts(i) = New NumericUpDown With {.Maximum = 255, .Location = New Point(i * 38, 0), .Size = New Size(34, 21)}
+            parts(i) = New TextBox With {.MaxLength = 3, .Text = "0", .Location = New Point(i * 38, 0), .Size = New Size(32, 21)}
             Me.Controls.Add(parts(i))
             If i < 3 Then Me.Controls.Add(New Label With {.Text = ".", .AutoSize = True, .Location = New Point(i * 38 + 33, 4)})
         Next
@@ -15,10 +15,10 @@ Public Class IpAddr
 
     Private Property Part(ByVal i As Integer) As Long
         Get
-            Return CLng(parts(i).Value)
+            Return Math.Min(CLng(Val(parts(i).Text)), 255)
         End Get
         Set(ByVal value As Long)
-            parts(i).Value = Math.Min(Math.Max(value, 0), 255)
+            parts(i).Text = Math.Min(Math.Max(value, 0), 255).ToString()
         End Set
     End Property
 
