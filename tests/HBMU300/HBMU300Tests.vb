@@ -9,7 +9,7 @@ Imports HBMU300.Define_HBMU300
 Public Class HBMU300Tests
     Implements IDisposable
 
-    Private StandIn As Process
+    Private Sim As StandIn
     Private Contr As Common
     Private ReadOnly Tv As New TreeView
 
@@ -23,40 +23,20 @@ Public Class HBMU300Tests
         Common.ComCmd.WriteJZData = 0 : Common.ComCmd.ReadJZData = False : Common.ComCmd.RdetailData = False : Common.ComCmd.RMonitorConfig = False : Common.ComCmd.times = 0
     End Sub
 
-    ''' <summary>Starts the stand-in with registers/TYPE.txt (extra: more options) and connects over Modbus TCP.</summary>
+    ''' <summary>Starts the stand-in with registers/TYPE.txt (extra: more options), joined over Modbus TCP.</summary>
     Private Sub Start(ByVal type As String, Optional ByVal extra As String = "")
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim dir As String = Path.Combine(root, "stubs", "ControllerStandIn")
-        StandIn = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "bin", "Debug", "net48", "ControllerStandIn.exe") & """ """ & Path.Combine(dir, "registers", type & ".txt") & """ -tcp " & port & " " & extra) With
-            {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-        StandIn.StandardOutput.ReadLine() ' "ready"
-        Common.TCPClient = New ModbusTCP("127.0.0.1", port)
-        Common.TCPClient.Connect()
-        Dim t = Now.AddSeconds(5)
-        Do Until Common.TCPClient.Connected OrElse Now > t
-            Threading.Thread.Sleep(10)
-        Loop
+        Sim = New StandIn(Path.Combine(StandIn.Root, "stubs", "ControllerStandIn", "registers", type & ".txt"), False, extra)
+        Common.Frm_MDI.Show() ' its children load only when it is shown
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Common.fr IsNot Nothing Then Common.fr.Close() : Common.fr = Nothing
         Common.Frm_MDI.Close()
-        If StandIn Is Nothing Then Return
-        Common.TCPClient.DisConnect()
-        StandIn.StandardInput.Close()
-        If Not StandIn.WaitForExit(3000) Then StandIn.Kill()
+        If Sim IsNot Nothing Then Sim.Dispose()
     End Sub
 
     Private Function Ask(ByVal cmd As String) As String
-        StandIn.StandardInput.WriteLine(cmd)
-        Return StandIn.StandardOutput.ReadLine()
+        Return Sim.Command(cmd)
     End Function
 
     ''' <summary>Runs the polling cycle at step n.</summary>
