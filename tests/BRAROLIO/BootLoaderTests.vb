@@ -29,6 +29,7 @@ Public Class BootLoaderTests
         rig = New StandIn(Path.Combine(dir, "none.txt"), extra:="-can " & port & " -canboot 170,1 -image " & dir)
         Environment.SetEnvironmentVariable("STANDIN_CAN_PORT", port.ToString())
         Dim cfg As New VCI_INIT_CONFIG With {.AccMask = -1, .Filter_Renamed = 1, .Timing0 = 1, .Timing1 = &H1C}
+        VCI_CloseDevice(4, 0) ' a device left open keeps the port it was opened with
         Assert.Equal(1UI, VCI_OpenDevice(4, 0, 0))
         Assert.Equal(1UI, VCI_InitCAN(4, 0, 0, cfg))
         Assert.Equal(1UI, VCI_StartCAN(4, 0, 0))
