@@ -72,8 +72,8 @@ Public Class HAT880
 
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' No AutoSize here: under Mono a maximized MDI child with AutoSize GrowAndShrink lays itself
+        ' out without end, and the master's DoEvents never returns.
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

@@ -1,0 +1,181 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports NorleNix
+Imports BMS_Module2
+Imports BMS_Module2.Define_880
+
+''' <summary>The 880 part (001) against the controller stand-in over the USB HID stand-in (registers/HAT880.txt).</summary>
+Public Class HAT880Tests
+    Implements IDisposable
+
+    Private ReadOnly StandIn As Process
+    Private ReadOnly Contr As HAT880
+    Private ReadOnly Tv As New TreeView
+
+    Public Sub New()
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(root, "stubs"))
+            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Dim dir As String = Path.Combine(root, "stubs", "ControllerStandIn")
+        StandIn = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "bin", "Debug", "net48", "ControllerStandIn.exe") & """ """ & Path.Combine(dir, "registers", "HAT880.txt") & """ -usb " & port) With
+            {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        StandIn.StandardOutput.ReadLine() ' "ready"
+        ' The USB stand-in keeps one link; point it at this stand-in.
+        Environment.SetEnvironmentVariable("STANDIN_USB_PORT", CStr(port))
+        GetType(USB_HID).GetField("Link", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+        Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        Common.Frm_MDI.Show() ' so that a child's Load runs when it is shown
+        Common.ProgressBar = New ToolStripProgressBar
+        Common.ButtonCancel = New Button
+        Common.LableModeName = New Label
+        Common.TopLable = New Label
+        Common.USB_Com = True : Common.TCP_IP = False : Common.Com_Err = False
+        Common.ModAddr = 1
+        Common.OperatePower = 1
+        Common.ComCmd.WriteJZData = 0 ' a queued write left by another test
+        Contr = New HAT880("HAT880", True)
+        Contr.LoadTree(Tv)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Common.fr IsNot Nothing Then Common.fr.Close()
+        Common.Frm_MDI.Close()
+        Common.USB_Com = False
+        StandIn.StandardInput.Close()
+        If Not StandIn.WaitForExit(3000) Then StandIn.Kill()
+    End Sub
+
+    Private Function Ask(ByVal cmd As String) As String
+        StandIn.StandardInput.WriteLine(cmd)
+        Return StandIn.StandardOutput.ReadLine()
+    End Function
+
+    Private Sub CycleStep(ByVal n As Integer)
+        Common.WorkNum = n - 1
+        Contr.Main_Cycle()
+    End Sub
+
+    ''' <summary>Opens the form of tree node (top, child) and returns it.</summary>
+    Private Function Open(ByVal top As Integer, ByVal child As Integer) As Form
+        Contr.TreeViewEvents(New TreeViewEventArgs(Tv.Nodes(top).Nodes(child)))
+        Return Common.fr
+    End Function
+
+    ''' <summary>Runs a private handler of the form (Timer1_Tick, a button's Click).</summary>
+    Private Sub Run(ByVal f As Form, ByVal handler As String)
+        f.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub Tree_EachNodeOpensItsForm()
+        Dim types() As Type = {GetType(Frm_Delay), GetType(Frm_GenAC_Frequency), GetType(frmWatch880), GetType(Frm_Power_880), GetType(Frm_Power_880_2),
+                               GetType(Frm_Event), GetType(Frm_DataAnalysis), GetType(Frm_DateTime), GetType(frm_Adjust)}
+        Dim i As Integer = 0
+        For Each top As TreeNode In Tv.Nodes
+            For Each n As TreeNode In top.Nodes
+                Contr.TreeViewEvents(New TreeViewEventArgs(n))
+                Assert.IsType(types(i), Common.fr)
+                i += 1
+            Next
+        Next
+        Assert.Equal(types.Length, i)
+    End Sub
+
+    <Fact>
+    Public Sub Watch_ShowsTheClockAndTheInputFunctions()
+        Dim f As frmWatch880 = Open(1, 0)
+        CycleStep(2)
+        Run(f, "Timer1_Tick")
+        Assert.Equal("2026-12-15(2) 10:20:30", f.Label21.Text)
+        Assert.StartsWith("00", f.LabelIn1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Power_ShowsTheElectricalQuantities()
+        Dim f As Frm_Power_880 = Open(1, 1)
+        CycleStep(2)
+        Run(f, "Timer1_Tick")
+        Assert.Equal({"220", "380", "50.00", "120°", "123.4", "33.0", "0.97"}, {f.label32.Text, f.label35.Text, f.label41.Text, f.label39.Text, f.Label64.Text, f.Label171.Text, f.Label162.Text})
+    End Sub
+
+    <Fact>
+    Public Sub RemoteAuto_SetsItsCoil()
+        Dim f As frmWatch880 = Open(1, 0)
+        Run(f, "Button12_Click")
+        Contr.Main_Cycle()
+        Assert.Equal("1", Ask("get coil 15004"))
+    End Sub
+
+    <Fact>
+    Public Sub Clock_WrittenFromTheDateTimePage()
+        Dim f As Frm_DateTime = Open(2, 0)
+        f.DateTimePicker1.Value = #3/4/2027#
+        f.DateTimePicker2.Value = #3/4/2027 11:22:33 AM#
+        Run(f, "TimeSet_Command_Click")
+        Contr.Main_Cycle()
+        Assert.Equal("27 3 4 2 11 22 33", Ask("get holding 1100 7"))
+    End Sub
+
+    <Fact>
+    Public Sub Calibration_WritesTheS1Factor()
+        Dim f As frm_Adjust = Open(2, 1)
+        CycleStep(2)
+        CycleStep(5)
+        Assert.True(Common.JZCSFlag)
+        f.NumericUpDown4.Value = 399
+        Run(f, "Button4_Click")
+        Contr.Main_Cycle()
+        Assert.Equal("1050", Ask("get holding 9001"))
+    End Sub
+
+    <Fact>
+    Public Sub Calibration_FactorAbove65535IsMarkedTooFarOff()
+        ' The factor was stored in a UShort before the 700..1300 check and threw.
+        Dim f As frm_Adjust = Open(2, 1)
+        Common.JZCSFlag = True
+        JZCSData(7) = 1000
+        RealTimeData(3) = 1
+        f.NumericUpDown1.Value = 100
+        Run(f, "Button11_Click")
+        Assert.Equal(&HFFFF, JZDataBuf(6))
+        Assert.Equal(Info(ParaSet_880.info_Text.误差太大_不能写入), f.Err.GetError(f.NumericUpDown1))
+    End Sub
+
+    <Fact>
+    Public Sub EventLog_ReadIntoTheFormThenCleared()
+        Dim f As Frm_Event = Open(1, 3)
+        Assert.True(Mod_Event.ReadEventlogF())
+        f.UI_ReadLog()
+        Assert.Equal(1, f.DataGridView1.Rows.Count)
+        Assert.Equal("2026-12-15 10:20:30", f.DataGridView1.Rows(0).Cells(2).Value)
+        Assert.True(Mod_Event.ClearEvent())
+        Assert.Equal("0", Ask("get holding 10000"))
+    End Sub
+
+    <Fact>
+    Public Sub SecondLog_ReadsMoreThanSixRecords()
+        ' The progress value passed 100 from the 7th record and the read failed.
+        Ask("holding 30000 8 0")
+        Assert.True(Mod_MoreEvent.ReadMoreEventlog_Big())
+        Assert.Equal(8, Mod_MoreEvent.MoreEventRecord_Big.Length)
+    End Sub
+
+    <Fact>
+    Public Sub SaveFile_LoadFile_RoundTrip()
+        Open(0, 0)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "hat880test.hgm")
+        BigConfig_2800.ConfigList(3).IndataValue = 77
+        Assert.True(Contr.SaveFile(file))
+        BigConfig_2800.ConfigList(3).IndataValue = 1
+        Assert.True(Contr.LoadFile(file))
+        Assert.Equal(77, CInt(BigConfig_2800.ConfigList(3).IndataValue))
+    End Sub
+End Class
