@@ -174,12 +174,10 @@ Partial Class Frm_BAUData
     Private Labellv3FaultAlarm As String
 
     ''' <summary>
-    ''' These arrays have no bounds, so each is Nothing until it is assigned. Reading Length or any
-    ''' index before then throws. The declaration fixes no size or order for them, so whatever code
-    ''' fills them sets both.
+    ''' One text per UseStr member, in the enum's order.
     ''' </summary>
-    Private UseStr_C() As String
-    Private UseStr_TW() As String
-    Private UseStr_E() As String
+    Private UseStr_C() As String = {"可编程输入口1", "可编程输入口2", "可编程输入口3", "可编程输入口4", "可编程输入口5", "可编程输入口6", "可编程输入口7", "可编程输入口8", "可编程输入口9", "可编程输入口10", "可编程输入口11", "可编程输入口12", "主正继电器闭合输入", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "可编程输出口5", "可编程输出口6", "可编程输出口7", "可编程输出口8", "可编程输出口9", "可编程输出口10", "一级故障报警", "二级故障报警", "三级故障报警", "无报警"}
+    Private UseStr_TW() As String = {"可編程輸入口1", "可編程輸入口2", "可編程輸入口3", "可編程輸入口4", "可編程輸入口5", "可編程輸入口6", "可編程輸入口7", "可編程輸入口8", "可編程輸入口9", "可編程輸入口10", "可編程輸入口11", "可編程輸入口12", "主正繼電器閉合輸入", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "可編程輸出口5", "可編程輸出口6", "可編程輸出口7", "可編程輸出口8", "可編程輸出口9", "可編程輸出口10", "一級故障報警", "二級故障報警", "三級故障報警", "無報警"}
+    Private UseStr_E() As String = {"Input 1", "Input 2", "Input 3", "Input 4", "Input 5", "Input 6", "Input 7", "Input 8", "Input 9", "Input 10", "Input 11", "Input 12", "Main Positive Relay Closed", "Output 1", "Output 2", "Output 3", "Output 4", "Output 5", "Output 6", "Output 7", "Output 8", "Output 9", "Output 10", "Level 1 Fault Alarm", "Level 2 Fault Alarm", "Level 3 Fault Alarm", "No Alarm"}
 
 End Class

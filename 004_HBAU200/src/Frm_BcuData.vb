@@ -81,12 +81,12 @@ Partial Public Class Frm_BcuData
         三级故障报警
         无报警
     End Enum
-    Private UseStr_C() As String
-    Private UseStr_TW() As String
-    Private UseStr_E() As String
+    Private UseStr_C() As String = {"可编程输入口1", "可编程输入口2", "可编程输入口3", "可编程输入口4", "主正继电器闭合输入", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "可编程输出口5", "可编程输出口6", "可编程输出口7", "一级故障报警", "二级故障报警", "三级故障报警", "无报警"}
+    Private UseStr_TW() As String = {"可編程輸入口1", "可編程輸入口2", "可編程輸入口3", "可編程輸入口4", "主正繼電器閉合輸入", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "可編程輸出口5", "可編程輸出口6", "可編程輸出口7", "一級故障報警", "二級故障報警", "三級故障報警", "無報警"}
+    Private UseStr_E() As String = {"Input 1", "Input 2", "Input 3", "Input 4", "Main Positive Relay Closed", "Output 1", "Output 2", "Output 3", "Output 4", "Output 5", "Output 6", "Output 7", "Level 1 Fault Alarm", "Level 2 Fault Alarm", "Level 3 Fault Alarm", "No Alarm"}
 #End Region
 
-    Private Sub FrmBcuData_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmBcuData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Timer1 is a Windows Forms timer, so its Tick runs on the UI thread and cannot fire until
         ' this handler returns. Linguister still finishes before the first tick.

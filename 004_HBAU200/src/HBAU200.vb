@@ -1,6 +1,8 @@
 Imports System.Xml
 Imports NorleNix
 
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
+
 ''' <summary>
 ''' Controller class of the HBAU200 (battery array unit): builds the tree, opens the screen of the
 ''' selected node, runs the polling cycle and saves/loads the configuration as .hgm XML.
@@ -100,9 +102,9 @@ Public Class HBAU200
         If fr Is Nothing Then Exit Sub
 
         fr.Text = e.Node.Text
+        ' No AutoSize: under Mono an auto-sized maximized MDI child lays itself out without end, and
+        ' the DoEvents loops of ReadWriteData never return.
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
