@@ -41,6 +41,7 @@ Partial Class frm_Adjust
         Me.Label38.SetBounds(10, 22, 60, 20) : Me.GroupBox5.Controls.Add(Me.Label38)
         Me.Label49.SetBounds(10, 22, 60, 20) : Me.GroupBox7.Controls.Add(Me.Label49)
         Me.LblC_11.SetBounds(10, 52, 60, 20) : Me.GroupBox7.Controls.Add(Me.LblC_11)
+        Me.DateTimePicker1.Format = DateTimePickerFormat.Short
         Me.DateTimePicker1.SetBounds(75, 50, 120, 20) : Me.GroupBox7.Controls.Add(Me.DateTimePicker1)
         '一键设置、恢复默认
         Me.Button11.SetBounds(75, 200, 100, 28) : Me.Button8.SetBounds(185, 200, 100, 28) : Me.GroupBox2.Controls.AddRange(New Control() {Me.Button11, Me.Button8})
