@@ -2,6 +2,11 @@ Imports NorleNix.SharedFun
 
 Partial Public Class Frm_BAUData
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     ''' <summary>
     ''' Shows RealTimeData_BAU, read by the polling cycle: 0 system status, 1 charge state, 2 SOC,
     ''' 3 voltage, 4 current (signed), 5 SOH (all x0.1), 6 rated capacity, 7-13 cell voltages with

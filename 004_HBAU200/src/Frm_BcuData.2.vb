@@ -3,13 +3,18 @@ Imports NorleNix.SharedFun
 
 Partial Public Class Frm_BcuData
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     ''' <summary>
     ''' Shows RealTimeData_BCU, the selected HBCU's data relayed by the unit: 0 status, 1 charge
     ''' state, 2 SOC, 3 voltage, 4 current (signed), 5 SOH (x0.1), 6 cycles, 7 charge-side voltage,
     ''' 8 closing allowed, 9-14 cell voltages, (15-48 balancing), 49-58 cell count and temperatures,
     ''' 59-61 limits, 62-63 insulation, 64 ambient temperature, 65-80 energy and capacity (32-bit),
-    ''' 81 inputs, 82 outputs (bits), 83-85 SD card, 86-91 module time, 92-94 alarm words,
-    ''' 95-101 output functions (9 = remote control).
+    ''' 81 inputs, 82 outputs (bits), 83-85 SD card, 92-94 alarm words,
+    ''' 95-101 output functions (9 = remote control), 102-107 module time.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Dim d() As UShort = RealTimeData_BCU
@@ -57,7 +62,7 @@ Partial Public Class Frm_BcuData
         Label114.Text = d(83)
         Label117.Text = d(84)
         Label121.Text = d(85)
-        Label21.Text = TimeStr(d, 86)
+        Label21.Text = TimeStr(d, 102)
         ShowAlarm(d(92), ListBox1, Label57, Labellv1FaultAlarm, GetStr(UseStr.无报警))
         ShowAlarm(d(93), ListBox2, Label10, Labellv2FaultAlarm, GetStr(UseStr.无报警))
         ShowAlarm(d(94), ListBox3, Label1, Labellv3FaultAlarm, GetStr(UseStr.无报警))
