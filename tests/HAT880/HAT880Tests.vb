@@ -1,44 +1,19 @@
-Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports NorleNix
 Imports BMS_Module2
 Imports BMS_Module2.Define_880
 
-''' <summary>The 880 part (001) against the controller stand-in over the USB HID stand-in (registers/HAT880.txt).</summary>
+''' <summary>The 880 part (001) against the controller stand-in over a serial pty pair (registers/HAT880.txt).</summary>
 Public Class HAT880Tests
     Implements IDisposable
 
-    Private ReadOnly StandIn As Process
+    Private ReadOnly Stand As New StandIn(Path.Combine(StandIn.Root, "stubs/ControllerStandIn/registers/HAT880.txt"), True)
     Private ReadOnly Contr As HAT880
     Private ReadOnly Tv As New TreeView
 
     Public Sub New()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim dir As String = Path.Combine(root, "stubs", "ControllerStandIn")
-        StandIn = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "bin", "Debug", "net48", "ControllerStandIn.exe") & """ """ & Path.Combine(dir, "registers", "HAT880.txt") & """ -usb " & port) With
-            {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-        StandIn.StandardOutput.ReadLine() ' "ready"
-        ' The USB stand-in keeps one link; point it at this stand-in.
-        Environment.SetEnvironmentVariable("STANDIN_USB_PORT", CStr(port))
-        GetType(USB_HID).GetField("Link", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
-        Common.Frm_MDI = New Form With {.IsMdiContainer = True}
         Common.Frm_MDI.Show() ' so that a child's Load runs when it is shown
-        Common.ProgressBar = New ToolStripProgressBar
-        Common.ButtonCancel = New Button
-        Common.LableModeName = New Label
-        Common.TopLable = New Label
-        Common.USB_Com = True : Common.TCP_IP = False : Common.Com_Err = False
-        Common.ModAddr = 1
         Common.OperatePower = 1
         Common.ComCmd.WriteJZData = 0 ' a queued write left by another test
         Contr = New HAT880("HAT880", True)
@@ -48,14 +23,11 @@ Public Class HAT880Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         If Common.fr IsNot Nothing Then Common.fr.Close()
         Common.Frm_MDI.Close()
-        Common.USB_Com = False
-        StandIn.StandardInput.Close()
-        If Not StandIn.WaitForExit(3000) Then StandIn.Kill()
+        Stand.Dispose()
     End Sub
 
     Private Function Ask(ByVal cmd As String) As String
-        StandIn.StandardInput.WriteLine(cmd)
-        Return StandIn.StandardOutput.ReadLine()
+        Return Stand.Command(cmd)
     End Function
 
     Private Sub CycleStep(ByVal n As Integer)
