@@ -133,11 +133,12 @@ Public Class HAT880Tests
     End Sub
 
     <Fact>
-    Public Sub SecondLog_ReadsMoreThanSixRecords()
+    Public Sub SecondLog_ReadsMoreThanSixRecordsIntoTheForm()
         ' The progress value passed 100 from the 7th record and the read failed.
+        Dim f As Frm_DataAnalysis = Open(1, 4)
         Ask("holding 30000 8 0")
         Assert.True(Mod_MoreEvent.ReadMoreEventlog_Big())
-        Assert.Equal(8, Mod_MoreEvent.MoreEventRecord_Big.Length)
+        Assert.Equal(8, f.ListGrid.Rows.Count)
     End Sub
 
     <Fact>
