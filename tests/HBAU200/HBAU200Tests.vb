@@ -100,6 +100,10 @@ Public Class HBAU200Tests
         Tick(bcu)
         Assert.Equal("768.0", bcu.Label91.Text)
         Assert.Equal(12, BMU_Cell_Counts(0))
+
+        Assert.Equal("ok", Ask("holding 68 2"))
+        CycleStep(2)
+        Assert.Equal(2, Node(1, 0).Nodes.Count)
     End Sub
 
     <Fact>
