@@ -62,6 +62,21 @@ Public Class HAT880Tests
     End Sub
 
     <Fact>
+    Public Sub Configuration_ReadIntoTheDelayFormAndItsEditWrittenBack()
+        Dim f As Frm_Delay = Open(0, 0)
+        Ask("holding 2000 30")
+        Assert.True(WorkMain_880.ReadModConfig())
+        Common.ReadValueFlag = True
+        f.Enabled = False
+        Assert.Equal(30, CInt(f.EditConfig_1.CValue))
+        f.EditConfig_1.CValue = 40
+        Common.ReadValueFlag = False
+        f.Enabled = True
+        Assert.True(WorkMain_880.WriteConfig())
+        Assert.Equal("40", Ask("get holding 2000"))
+    End Sub
+
+    <Fact>
     Public Sub Watch_ShowsTheClockAndTheInputFunctions()
         Dim f As frmWatch880 = Open(1, 0)
         CycleStep(2)
