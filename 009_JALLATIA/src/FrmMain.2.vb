@@ -1,5 +1,6 @@
 Imports NorleNix
 Imports NorleNix.Common
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
 
 ''' <summary>
 ''' 主窗体的启动、通讯选择、轮询、读写配置、打开/保存和语言切换。
@@ -123,6 +124,24 @@ Partial Public Class FrmMain
             ComCheck()
             ToolStripTextBox4.Visible = False : ToolStripLabel4.Visible = False : ToolStripTextBox4.Text = ""
             Label2.Text = "HBCU100"
+            ModAddr = Val(ModAddrToolStripComboBox.Text)
+            ComCmd.ReadUcode = False
+            WorkNum = 0
+        End If
+    End Sub
+
+    Private Sub HAT880ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HAT880ToolStripMenuItem.Click
+        If MsgBox(Common.Info(info_Text.新建), MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(info_Text.警告)) = MsgBoxResult.Ok Then
+            CloseCAN()
+            打印PToolStripMenuItem.Visible = False
+            If fr IsNot Nothing Then fr.Close()
+            InitValue(0) = "HAT880"
+            CurrentContr = New BMS_Module2.HAT880(InitValue(0), True)
+            CurrentContr.LoadTree(TreeView1)
+            Me.Text = "JALLATIA-" + ContrConfigName + "  V" + Application.ProductVersion
+            ComCheck()
+            ToolStripTextBox4.Visible = False : ToolStripLabel4.Visible = False : ToolStripTextBox4.Text = ""
+            Label2.Text = "HAT880"
             ModAddr = Val(ModAddrToolStripComboBox.Text)
             ComCmd.ReadUcode = False
             WorkNum = 0

@@ -30,7 +30,7 @@ Partial Class FrmMain
         Me.HBMU300ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HBMU30032ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HPBU10048ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BMSModule2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HAT880ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.打印PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -86,7 +86,7 @@ Partial Class FrmMain
         '
         'NewToolStripMenuItem
         '
-        Me.NewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HBUC200ToolStripMenuItem, Me.HBCU100ToolStripMenuItem, Me.TSM_HBAU200, Me.TSM_HBCU300, Me.LANNENIXToolStripMenuItem, Me.HBMU300ToolStripMenuItem, Me.HBMU30032ToolStripMenuItem, Me.HPBU10048ToolStripMenuItem, Me.BMSModule2ToolStripMenuItem})
+        Me.NewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HBUC200ToolStripMenuItem, Me.HBCU100ToolStripMenuItem, Me.TSM_HBAU200, Me.TSM_HBCU300, Me.LANNENIXToolStripMenuItem, Me.HBMU300ToolStripMenuItem, Me.HBMU30032ToolStripMenuItem, Me.HPBU10048ToolStripMenuItem, Me.HAT880ToolStripMenuItem})
         Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
         Me.NewToolStripMenuItem.Text = "新建(&N)"
         '
@@ -157,10 +157,10 @@ Partial Class FrmMain
         Me.HPBU10048ToolStripMenuItem.Name = "HPBU10048ToolStripMenuItem"
         Me.HPBU10048ToolStripMenuItem.Text = "HPBMU100-48"
         '
-        'BMSModule2ToolStripMenuItem
+        'HAT880ToolStripMenuItem
         '
-        Me.BMSModule2ToolStripMenuItem.Name = "BMSModule2ToolStripMenuItem"
-        Me.BMSModule2ToolStripMenuItem.Text = "880"
+        Me.HAT880ToolStripMenuItem.Name = "HAT880ToolStripMenuItem"
+        Me.HAT880ToolStripMenuItem.Text = "HAT880"
         '
         'ReadToolStripMenuItem
         '
@@ -353,7 +353,7 @@ Partial Class FrmMain
     Friend WithEvents HBMU300ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HBMU30032ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HPBU10048ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BMSModule2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT880ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConnectMenu As System.Windows.Forms.ToolStripMenuItem
