@@ -1,0 +1,119 @@
+Imports System.IO
+Imports System.Reflection
+Imports JALLATIA
+
+''' <summary>
+''' The main program's window (the default FrmMain the program's modules use), driven through its
+''' menus; its message boxes are answered OK and their texts kept in Shown.
+''' </summary>
+Public Class JALLATIATests
+    Implements IDisposable
+
+    Private ReadOnly Shown As New List(Of String)
+    Private Answer As Timer
+    Private standInProc As Process
+    Private f As FrmMain
+
+    ''' <summary>
+    ''' Shows the program's FrmMain of the calling thread (My.Forms keeps one per thread, and its
+    ''' timers run on that thread) and starts answering its message boxes.
+    ''' </summary>
+    Private Sub Open()
+        Answer = New Timer With {.Interval = 100}
+        AddHandler Answer.Tick, Sub()
+                                    For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                        Dim t = m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                        If t IsNot Nothing Then Shown.Add(CStr(t.GetValue(m)))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        Answer.Start()
+        NorleNix.Common.Language = NorleNix.Common._Language.简体中文
+        f = JALLATIA.My.MyProject.Forms.FrmMain
+        f.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Answer IsNot Nothing Then Answer.Stop()
+        If f IsNot Nothing Then f.Close()
+        If standInProc IsNot Nothing Then standInProc.Kill() : standInProc.WaitForExit()
+    End Sub
+
+    Private Shared Sub Pump(ByVal done As Func(Of Boolean), ByVal seconds As Integer)
+        Dim t = Now.AddSeconds(seconds)
+        Do Until done() OrElse Now > t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>Points the TCP port box at a free port (with the controller stand-in on it if type is given).</summary>
+    Private Sub UsePort(ByVal type As String)
+        Dim port = Tests.StandIn.FreePort()
+        If type IsNot Nothing Then
+            standInProc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} -tcp {2}",
+                Path.Combine(Tests.StandIn.Root, "stubs/ControllerStandIn/bin/Debug/net48/ControllerStandIn.exe"), type, port)) With
+                {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            Assert.Equal("ready", standInProc.StandardOutput.ReadLine())
+        End If
+        f.PortToolStripComboBox.Text = "TCP/IP"
+        f.txt_Port.Text = port.ToString()
+    End Sub
+
+
+    <Fact>
+    Public Sub Start_ShowsTheMainWindowWithAMenuItemPerController()
+        Open()
+        Assert.Same(f, NorleNix.Common.Frm_MDI)
+        Assert.True(f.IsMdiContainer)
+        Assert.Equal(9, f.NewToolStripMenuItem.DropDownItems.Count)
+        Assert.Equal(254, f.ModAddrToolStripComboBox.Items.Count)
+        Assert.Contains("TCP/IP", f.PortToolStripComboBox.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAController_FillsTheTreeAndOpensItsFirstPage()
+        Open()
+        f.HPBU10048ToolStripMenuItem.PerformClick()
+        Assert.IsType(Of QUAMERA.QUAMERA)(Define.CurrentContr)
+        Assert.NotEmpty(f.TreeView1.Nodes)
+        Assert.NotEmpty(f.MdiChildren)
+        Assert.StartsWith("JALLATIA-HPBMU100-48  V" & Application.ProductVersion, f.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ReadConfiguration_OverTcp_FromTheStandIn()
+        Open()
+        UsePort("HBAU200")
+        f.TSM_HBAU200.PerformClick()
+        Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
+        NorleNix.Common.ReadValueFlag = False
+        f.ReadToolStripMenuItem.PerformClick()
+        Pump(Function() Shown.Contains("读取配置完成"), 30)
+        Assert.True(NorleNix.Common.ReadValueFlag)
+        Assert.Equal("HBAU200", NorleNix.Common.ContrMonitorName)
+    End Sub
+
+    <Fact>
+    Public Sub ReadConfiguration_WithNoControllerAnswering_IsDroppedAndShownAsACommunicationFault()
+        Open()
+        UsePort(Nothing)
+        f.TSM_HBAU200.PerformClick()
+        NorleNix.Common.ReadValueFlag = False
+        f.ReadToolStripMenuItem.PerformClick()
+        Pump(Function() Not NorleNix.Common.ComCmd.RConfig, 20)
+        Pump(Function() False, 1)
+        Assert.False(NorleNix.Common.ReadValueFlag)
+        Assert.Equal("通讯失败", f.ModConnToolStripStatusLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAController_OnASerialPortThatDoesNotExist_ReportsTheError()
+        Open()
+        f.PortToolStripComboBox.Text = "/dev/ttyNONE"
+        f.TSM_HBAU200.PerformClick()
+        Assert.True(NorleNix.Common.Com_Err)
+        Assert.Equal(2, Shown.Count)
+        f.PortToolStripComboBox.Text = "TCP/IP"
+    End Sub
+End Class
