@@ -1,7 +1,4 @@
-Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports NorleNix
 Imports HBAU200
@@ -11,37 +8,13 @@ Imports HBAU200.Define_HBAU200
 Public Class HBAU200Tests
     Implements IDisposable
 
-    Private ReadOnly StandIn As Process
+    Private ReadOnly Si As New StandIn(Path.Combine(StandIn.Root, "stubs/ControllerStandIn/registers/HBAU200.txt"))
     Private ReadOnly Contr As HBAU200.HBAU200
     Private ReadOnly Tv As New TreeView
 
     Public Sub New()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim dir As String = Path.Combine(root, "stubs", "ControllerStandIn")
-        StandIn = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "bin", "Debug", "net48", "ControllerStandIn.exe") & """ """ & Path.Combine(dir, "registers", "HBAU200.txt") & """ -tcp " & port) With
-            {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-        StandIn.StandardOutput.ReadLine() ' "ready"
-        Common.Frm_MDI = New Form With {.IsMdiContainer = True}
         Common.Frm_MDI.Show()
-        Common.ProgressBar = New ToolStripProgressBar
-        Common.ButtonCancel = New Button
-        Common.LableModeName = New Label
-        Common.TopLable = New Label
-        Common.TCPClient = New ModbusTCP("127.0.0.1", port)
-        Common.TCPClient.Connect()
-        Dim t = Now.AddSeconds(5)
-        Do Until Common.TCPClient.Connected OrElse Now > t
-            Threading.Thread.Sleep(10)
-        Loop
-        Common.TCP_IP = True : Common.USB_Com = False : Common.Com_Err = False
-        Common.ModAddr = 1 : Common._StopBits = 1
+        Common._StopBits = 1
         Contr = New HBAU200.HBAU200("HBAU200", True)
         Contr.LoadTree(Tv)
     End Sub
@@ -50,16 +23,8 @@ Public Class HBAU200Tests
         If Common.fr IsNot Nothing Then Common.fr.Close()
         Common.fr = Nothing
         Common.Frm_MDI.Close()
-        Common.TCPClient.DisConnect()
-        StandIn.StandardInput.Close()
-        If Not StandIn.WaitForExit(3000) Then StandIn.Kill()
+        Si.Dispose()
     End Sub
-
-    ''' <summary>One command to the stand-in ("get holding 2003").</summary>
-    Private Function Ask(ByVal cmd As String) As String
-        StandIn.StandardInput.WriteLine(cmd)
-        Return StandIn.StandardOutput.ReadLine()
-    End Function
 
     ''' <summary>Runs the polling cycle at step n.</summary>
     Private Sub CycleStep(ByVal n As Integer)
@@ -101,7 +66,7 @@ Public Class HBAU200Tests
         Assert.Equal("768.0", bcu.Label91.Text)
         Assert.Equal(12, BMU_Cell_Counts(0))
 
-        Assert.Equal("ok", Ask("holding 68 2"))
+        Assert.Equal("ok", Si.Command("holding 68 2"))
         CycleStep(2)
         Assert.Equal(2, Node(1, 0).Nodes.Count)
     End Sub
@@ -117,7 +82,7 @@ Public Class HBAU200Tests
         f.Enabled = False
         f.Enabled = True
         Assert.True(WriteConfig())
-        Assert.Equal("5", Ask("get holding 2003"))
+        Assert.Equal("5", Si.Command("get holding 2003"))
     End Sub
 
     <Fact>
@@ -129,7 +94,7 @@ Public Class HBAU200Tests
         f.NumericUpDown19.Value = 10000
         f.Button29.PerformClick()
         Contr.Main_Cycle()
-        Assert.Equal("980", Ask("get holding 9000"))
+        Assert.Equal("980", Si.Command("get holding 9000"))
     End Sub
 
     <Fact>
@@ -154,7 +119,7 @@ Public Class HBAU200Tests
         Assert.Equal("5", EventRecord(0).EventItem)
         Assert.Equal("2026-12-15", EventRecord(0).EventDate)
         Assert.True(ClearEvent())
-        Assert.Equal("0", Ask("get holding 10000"))
+        Assert.Equal("0", Si.Command("get holding 10000"))
     End Sub
 
     <Fact>
