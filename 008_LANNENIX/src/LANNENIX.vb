@@ -95,9 +95,9 @@ Public Class LANNENIX
         If fr Is Nothing Then Exit Sub
 
         fr.Text = e.Node.Text
+        ' No AutoSize: under Mono a maximized child that sizes itself to FrmBcuData's top-anchored
+        ' panel never finishes its layout; the maximized form scrolls instead.
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
