@@ -231,6 +231,7 @@ Partial Class FrmMain
         '
         Me.txt_Port.Name = "txt_Port"
         Me.txt_Port.Size = New System.Drawing.Size(50, 25)
+        Me.txt_Port.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         '
         'ToolStripTextBox4
         '
