@@ -15,12 +15,11 @@ Partial Public Class Frm_BMU
         Return GetDisplayStr(Text_C, Text_TW, Text_E, i)
     End Function
 
-    ''' <summary>num1 .. num64 in order.</summary>
-    Private Function Nums() As NumericUpDown()
-        Return Enumerable.Range(1, 64).Select(Function(i) CType(Controls.Find("num" & i, True)(0), NumericUpDown)).ToArray()
-    End Function
+    ''' <summary>num1 .. num64 in order, found once on Load.</summary>
+    Private Nums() As NumericUpDown
 
     Private Sub Frm_BMU_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Nums = Enumerable.Range(1, 64).Select(Function(i) CType(Controls.Find("num" & i, True)(0), NumericUpDown)).ToArray()
         ComboBox1.Items.AddRange({T(0), T(1)})
         EditConfig_1.CName = T(2)
         Label2.Text = T(3)
@@ -40,7 +39,7 @@ Partial Public Class Frm_BMU
     End Sub
 
     Private Sub ReadValue()
-        Dim n() As NumericUpDown = Nums()
+        Dim n() As NumericUpDown = Nums
         With BigConfig_2100
             EditConfig_1.CValue = .ConfigList(0).IndataValue
             ComboBox1.SelectedIndex = .ConfigList(1).IndataValue
@@ -53,7 +52,7 @@ Partial Public Class Frm_BMU
     End Sub
 
     Private Sub WriteValue()
-        Dim n() As NumericUpDown = Nums()
+        Dim n() As NumericUpDown = Nums
         With BigConfig_2100
             .ConfigList(0).IndataValue = EditConfig_1.CValue
             .ConfigList(1).IndataValue = Math.Max(ComboBox1.SelectedIndex, 0)
@@ -66,7 +65,7 @@ Partial Public Class Frm_BMU
 
     ''' <summary>The rows of BMU 1 .. BMU count are shown.</summary>
     Private Sub ShowRows()
-        Dim n() As NumericUpDown = Nums()
+        Dim n() As NumericUpDown = Nums
         For k As Integer = 1 To 32
             n(2 * k - 1).Parent.Visible = (k <= EditConfig_1.CValue)
         Next
