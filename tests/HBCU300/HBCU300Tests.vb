@@ -97,6 +97,19 @@ Public Class HBCU300Tests
     End Sub
 
     <Fact>
+    Public Sub TheBmuScreenEditIsWrittenWhenAnotherScreenOpens()
+        Common.ComCmd.RConfig = True
+        RunStep(3)
+        Open("BMU设置")
+        Assert.Equal(2, Find(Of UserControl.EditConfig_)("EditConfig_1").CValue)
+        Find(Of NumericUpDown)("num1").Value = 20
+        Open("BCU实时数据")
+        Common.ComCmd.WConfig = True
+        RunStep(4)
+        Assert.Equal("20", Cmd("get holding 2103"))
+    End Sub
+
+    <Fact>
     Public Sub AWrongPasswordWritesNothing()
         Common.ComCmd.RConfig = True
         RunStep(3)
