@@ -48,7 +48,8 @@ Public Class BigConfig
         For i As Integer = 0 To Count - 1
             With ConfigList(i)
                 If .IndataValue <> .ModValue Then
-                    If Not Common.ReadWriteData(Common.ModAddr, 6, .Address, .IndataValue, 0, BarStart + BarStep * i \ Count) Then Return False
+                    Common.ProgressBarShow(BarStart + BarStep * i \ Count)
+                    If Not Common.ReadWriteData(Common.ModAddr, 6, .Address, .IndataValue) Then Return False
                     .ModValue = .IndataValue
                 End If
             End With

@@ -9,9 +9,9 @@ Public Class SharedPiecesTests
             Dim block As New BigConfig(New UInt16(4) {}, 2000, 5, "Config_2000")
             Assert.True(block.ReadConfig())
             Assert.Equal(318, CInt(block.ConfigList(1).IndataValue))
-            block.ConfigList(3).IndataValue = 44
+            block.ConfigList(3).IndataValue = 0
             Assert.True(block.WriteConfig(40, 5))
-            Assert.Equal("1 318 3 44 5", s.Command("get holding 2000 5"))
+            Assert.Equal("1 318 3 0 5", s.Command("get holding 2000 5"))
         End Using
     End Sub
 
