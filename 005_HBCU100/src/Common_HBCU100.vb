@@ -1,3 +1,4 @@
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
 ''' <summary>
 ''' Helpers the HBCU100 step machine calls: Info picks a ParaSet_HBCU100 text in the current language.
 ''' </summary>

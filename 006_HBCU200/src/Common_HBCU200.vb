@@ -1,4 +1,5 @@
 Imports NorleNix
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
 
 ''' <summary>
 ''' Helpers the HBCU200 screens call by the name Common_HBCU200.

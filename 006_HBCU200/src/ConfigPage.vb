@@ -156,7 +156,7 @@ End Class
 Public Class Frm_Digit_Protect
     Inherits ConfigPage
     Public Sub New()
-        Block = BigConfig_2500
+        Block = Frm_BCU_Protect.BigConfig_2500
     End Sub
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         Dim prefix As String = CStr(Tag)
@@ -169,7 +169,7 @@ End Class
 Public Class Frm_PRelay_Protect
     Inherits ConfigPage
     Public Sub New()
-        Block = BigConfig_2500
+        Block = Frm_BCU_Protect.BigConfig_2500
         AddSection(Nothing, GetType(Config_2500_BmsProtect), "主正继电器粘连")
     End Sub
 End Class
@@ -177,7 +177,7 @@ End Class
 Public Class Frm_NRelay_Protect
     Inherits ConfigPage
     Public Sub New()
-        Block = BigConfig_2500
+        Block = Frm_BCU_Protect.BigConfig_2500
         AddSection(Nothing, GetType(Config_2500_BmsProtect), "主负继电器粘连")
     End Sub
 End Class

@@ -45,9 +45,10 @@ Partial Public Class Frm_BCU_Protect
     Friend WithEvents EditConfig_12 As UserControl.EditConfig_
 
     ''' <summary>
-    ''' The protection block this form edits: HBCU200's own unless the opener (HBCU100) sets its block.
+    ''' The protection block this form (and Frm_Digit_Protect, Frm_PRelay_Protect, Frm_NRelay_Protect) edits:
+    ''' the controller class sets its own block 2500 here (HBCU200 or HBCU100, the same layout).
     ''' </summary>
-    Public BigConfig_2500 As BigConfig = Define_HBCU200.BigConfig_2500
+    Public Shared BigConfig_2500 As BigConfig
 
     Public Sub New()
         InitializeComponent()

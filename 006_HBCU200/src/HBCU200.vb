@@ -22,6 +22,7 @@ Public Class HBCU200
         ContrMonitorName = _Name
         SetInitvalue()
         Initial_CurvePoint()
+        Frm_BCU_Protect.BigConfig_2500 = BigConfig_2500
     End Sub
     Public Overrides Sub LoadTree(ByRef TV As TreeView)
         ' Clearing first means that reloading the tree, for example after a language change, does
@@ -407,8 +408,8 @@ Public Class HBCU200
         ' The caption uses the display text, so it follows the current language.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' The screens fill the maximized child (docked and anchored contents), so the form does not
+        ' size itself to them: that layout never settles and stops the program under Mono.
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

@@ -139,9 +139,10 @@ Public Module Mod_Event
         '先读取数据内容　read the concent of the data
         If Not ReadWriteData(ModAddr, 3, EventAddr + 2, (Datalen - 2) * Reclen, 0, 10, 90) Then Return False
         j = 0
-        ' Each record is Datalen words, and Event_Index values are offsets within it. Reclen *
-        ' Datalen is Int16 arithmetic, so a count above 1260 overflows.
-        For i = 0 To Reclen * Datalen - 1 Step Datalen
+        ' This format has Datalen - 2 words a record (no connector temperature), as read above, and
+        ' Event_Index values are offsets within it. Reclen * Datalen is Int16 arithmetic, so a count
+        ' above 1260 overflows.
+        For i = 0 To Reclen * (Datalen - 2) - 1 Step Datalen - 2
             '事件类型 event type
             EventRecord(j).EventType = GetLanString(InData(i + 0) >> 8, Event_Type_C, Event_Type_TW, Event_Type_E)
             '事件信息　event info
