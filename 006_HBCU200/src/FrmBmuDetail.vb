@@ -40,8 +40,8 @@ Public Class FrmBmuDetail
             Dim nc As Integer = RealTimeData(Monitor.BMU1电芯个数与温感个数 + b) >> 8
             Dim nt As Integer = RealTimeData(Monitor.BMU1电芯个数与温感个数 + b) And &HFF
             If nc + nt = 0 Then Continue For
-            Dim box As New GroupBox With {.Text = "BMU" & (b + 1), .AutoSize = True}
-            Dim flow As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoSize = True, .MaximumSize = New Size(900, 0)}
+            Dim box As New GroupBox With {.Text = "BMU" & (b + 1), .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
+            Dim flow As New FlowLayoutPanel With {.Location = New Point(3, 18), .AutoSize = True, .MaximumSize = New Size(900, 0)}
             For i As Integer = 1 To nc + nt
                 Dim c As New UserControl.cell With {.CellIndex = IIf(i <= nc, "V" & i, "T" & (i - nc))}
                 If i <= nc Then Cells.Add(c) Else Temps.Add(c)
