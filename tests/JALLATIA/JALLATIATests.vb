@@ -7,7 +7,6 @@ Imports JALLATIA
 ''' menus; its message boxes are answered OK and their texts kept in Shown.
 ''' </summary>
 Public Class JALLATIATests
-    Implements IDisposable
 
     Private ReadOnly Shown As New List(Of String)
     Private Answer As Timer
@@ -15,10 +14,11 @@ Public Class JALLATIATests
     Private f As FrmMain
 
     ''' <summary>
-    ''' Shows the program's FrmMain of the calling thread (My.Forms keeps one per thread, and its
-    ''' timers run on that thread) and starts answering its message boxes.
+    ''' Runs body with the program's FrmMain of the calling thread shown (My.Forms keeps one per
+    ''' thread, and its timers run on that thread), its message boxes answered; then closes it on
+    ''' the same thread, so its polling timer stops before other tests pump that thread's messages.
     ''' </summary>
-    Private Sub Open()
+    Private Sub Run(ByVal body As Action)
         Answer = New Timer With {.Interval = 100}
         AddHandler Answer.Tick, Sub()
                                     For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
@@ -31,12 +31,14 @@ Public Class JALLATIATests
         NorleNix.Common.Language = NorleNix.Common._Language.简体中文
         f = JALLATIA.My.MyProject.Forms.FrmMain
         f.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Answer IsNot Nothing Then Answer.Stop()
-        If f IsNot Nothing Then f.Close()
-        If standInProc IsNot Nothing Then standInProc.Kill() : standInProc.WaitForExit()
+        Try
+            body()
+        Finally
+            Answer.Stop()
+            Define.CurrentContr = Nothing
+            f.Close()
+            If standInProc IsNot Nothing Then standInProc.Kill() : standInProc.WaitForExit()
+        End Try
     End Sub
 
     Private Shared Sub Pump(ByVal done As Func(Of Boolean), ByVal seconds As Integer)
@@ -63,57 +65,62 @@ Public Class JALLATIATests
 
     <Fact>
     Public Sub Start_ShowsTheMainWindowWithAMenuItemPerController()
-        Open()
-        Assert.Same(f, NorleNix.Common.Frm_MDI)
-        Assert.True(f.IsMdiContainer)
-        Assert.Equal(9, f.NewToolStripMenuItem.DropDownItems.Count)
-        Assert.Equal(254, f.ModAddrToolStripComboBox.Items.Count)
-        Assert.Contains("TCP/IP", f.PortToolStripComboBox.Items.Cast(Of String)())
+        Run(Sub()
+            Assert.Same(f, NorleNix.Common.Frm_MDI)
+            Assert.True(f.IsMdiContainer)
+            Assert.Equal(9, f.NewToolStripMenuItem.DropDownItems.Count)
+            Assert.Equal(254, f.ModAddrToolStripComboBox.Items.Count)
+            Assert.Contains("TCP/IP", f.PortToolStripComboBox.Items.Cast(Of String)())
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ChoosingAController_FillsTheTreeAndOpensItsFirstPage()
-        Open()
-        f.HPBU10048ToolStripMenuItem.PerformClick()
-        Assert.IsType(Of QUAMERA.QUAMERA)(Define.CurrentContr)
-        Assert.NotEmpty(f.TreeView1.Nodes)
-        Assert.NotEmpty(f.MdiChildren)
-        Assert.StartsWith("JALLATIA-HPBMU100-48  V" & Application.ProductVersion, f.Text)
+        Run(Sub()
+            f.HPBU10048ToolStripMenuItem.PerformClick()
+            Assert.IsType(Of QUAMERA.QUAMERA)(Define.CurrentContr)
+            Assert.NotEmpty(f.TreeView1.Nodes)
+            Assert.NotEmpty(f.MdiChildren)
+            Assert.StartsWith("JALLATIA-HPBMU100-48  V" & Application.ProductVersion, f.Text)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ReadConfiguration_OverTcp_FromTheStandIn()
-        Open()
-        UsePort("HBAU200")
-        f.TSM_HBAU200.PerformClick()
-        Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
-        NorleNix.Common.ReadValueFlag = False
-        f.ReadToolStripMenuItem.PerformClick()
-        Pump(Function() Shown.Contains("读取配置完成"), 30)
-        Assert.True(NorleNix.Common.ReadValueFlag)
-        Assert.Equal("HBAU200", NorleNix.Common.ContrMonitorName)
+        Run(Sub()
+            UsePort("HBAU200")
+            f.TSM_HBAU200.PerformClick()
+            Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
+            NorleNix.Common.ReadValueFlag = False
+            f.ReadToolStripMenuItem.PerformClick()
+            Pump(Function() Shown.Contains("读取配置完成"), 30)
+            Assert.True(NorleNix.Common.ReadValueFlag)
+            Assert.Equal("HBAU200", NorleNix.Common.ContrMonitorName)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ReadConfiguration_WithNoControllerAnswering_IsDroppedAndShownAsACommunicationFault()
-        Open()
-        UsePort(Nothing)
-        f.TSM_HBAU200.PerformClick()
-        NorleNix.Common.ReadValueFlag = False
-        f.ReadToolStripMenuItem.PerformClick()
-        Pump(Function() Not NorleNix.Common.ComCmd.RConfig, 20)
-        Pump(Function() False, 1)
-        Assert.False(NorleNix.Common.ReadValueFlag)
-        Assert.Equal("通讯失败", f.ModConnToolStripStatusLabel.Text)
+        Run(Sub()
+            UsePort(Nothing)
+            f.TSM_HBAU200.PerformClick()
+            NorleNix.Common.ReadValueFlag = False
+            f.ReadToolStripMenuItem.PerformClick()
+            Pump(Function() Not NorleNix.Common.ComCmd.RConfig, 20)
+            Pump(Function() False, 1)
+            Assert.False(NorleNix.Common.ReadValueFlag)
+            Assert.Equal("通讯失败", f.ModConnToolStripStatusLabel.Text)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ChoosingAController_OnASerialPortThatDoesNotExist_ReportsTheError()
-        Open()
-        f.PortToolStripComboBox.Text = "/dev/ttyNONE"
-        f.TSM_HBAU200.PerformClick()
-        Assert.True(NorleNix.Common.Com_Err)
-        Assert.Equal(2, Shown.Count)
-        f.PortToolStripComboBox.Text = "TCP/IP"
+        Run(Sub()
+            f.PortToolStripComboBox.Text = "/dev/ttyNONE"
+            f.TSM_HBAU200.PerformClick()
+            Assert.True(NorleNix.Common.Com_Err)
+            Assert.Equal(2, Shown.Count)
+            f.PortToolStripComboBox.Text = "TCP/IP"
+            End Sub)
     End Sub
 End Class
