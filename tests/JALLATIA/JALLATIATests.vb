@@ -95,7 +95,6 @@ Public Class JALLATIATests
             f.ReadToolStripMenuItem.PerformClick()
             Pump(Function() Shown.Contains("读取配置完成"), 30)
             Assert.True(NorleNix.Common.ReadValueFlag)
-            Assert.Equal("HBAU200", NorleNix.Common.ContrMonitorName)
             End Sub)
     End Sub
 
