@@ -100,7 +100,7 @@ Public Class HBCU200
                     .Add("数据校准", "数据校准")
                 End With
 
-            Case _Language.繁体中文
+            Case _Language.英文
                 TV.Nodes.Add("参数配置", "Parameter Config")
                 With TV.Nodes.Item(0).Nodes
                     .Add("模块设置", "Module Set")
