@@ -6,37 +6,16 @@ Imports BMS_Module2.Define_880
 
 ''' <summary>The 880 part (001) against the controller stand-in over a serial pty pair (registers/HAT880.txt).</summary>
 Public Class HAT880Tests
-    Implements IDisposable
-
-    Private ReadOnly Stand As New StandIn(Path.Combine(StandIn.Root, "stubs/ControllerStandIn/registers/HAT880.txt"), True)
-    Private ReadOnly Contr As HAT880
-    Private ReadOnly Tv As New TreeView
+    Inherits ControllerTests
 
     Public Sub New()
-        Common.Frm_MDI.Show() ' so that a child's Load runs when it is shown
+        MyBase.New("HAT880", Function() New HAT880("HAT880", True), serial:=True)
         Common.OperatePower = 1
         Common.ComCmd.WriteJZData = 0 ' a queued write left by another test
-        Contr = New HAT880("HAT880", True)
-        Contr.LoadTree(Tv)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.fr IsNot Nothing Then Common.fr.Close()
-        Common.Frm_MDI.Close()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Ask(ByVal cmd As String) As String
-        Return Stand.Command(cmd)
-    End Function
-
-    Private Sub CycleStep(ByVal n As Integer)
-        Common.WorkNum = n - 1
-        Contr.Main_Cycle()
     End Sub
 
     ''' <summary>Opens the form of tree node (top, child) and returns it.</summary>
-    Private Function Open(ByVal top As Integer, ByVal child As Integer) As Form
+    Private Overloads Function Open(ByVal top As Integer, ByVal child As Integer) As Form
         Contr.TreeViewEvents(New TreeViewEventArgs(Tv.Nodes(top).Nodes(child)))
         Return Common.fr
     End Function
@@ -64,7 +43,7 @@ Public Class HAT880Tests
     <Fact>
     Public Sub Configuration_ReadIntoTheDelayFormAndItsEditWrittenBack()
         Dim f As Frm_Delay = Open(0, 0)
-        Ask("holding 2000 30")
+        Unit.Command("holding 2000 30")
         Assert.True(WorkMain_880.ReadModConfig())
         Common.ReadValueFlag = True
         f.Enabled = False
@@ -73,13 +52,13 @@ Public Class HAT880Tests
         Common.ReadValueFlag = False
         f.Enabled = True
         Assert.True(WorkMain_880.WriteConfig())
-        Assert.Equal("40", Ask("get holding 2000"))
+        Assert.Equal("40", Unit.Command("get holding 2000"))
     End Sub
 
     <Fact>
     Public Sub Watch_ShowsTheClockAndTheInputFunctions()
         Dim f As frmWatch880 = Open(1, 0)
-        CycleStep(2)
+        RunStep(2)
         Run(f, "Timer1_Tick")
         Assert.Equal("2026-12-15(2) 10:20:30", f.Label21.Text)
         Assert.StartsWith("00", f.LabelIn1.Text)
@@ -88,7 +67,7 @@ Public Class HAT880Tests
     <Fact>
     Public Sub Power_ShowsTheElectricalQuantities()
         Dim f As Frm_Power_880 = Open(1, 1)
-        CycleStep(2)
+        RunStep(2)
         Run(f, "Timer1_Tick")
         Assert.Equal({"220", "380", "50.00", "120°", "123.4", "33.0", "0.97"}, {f.label32.Text, f.label35.Text, f.label41.Text, f.label39.Text, f.Label64.Text, f.Label171.Text, f.Label162.Text})
     End Sub
@@ -98,7 +77,7 @@ Public Class HAT880Tests
         Dim f As frmWatch880 = Open(1, 0)
         Run(f, "Button12_Click")
         Contr.Main_Cycle()
-        Assert.Equal("1", Ask("get coil 15004"))
+        Assert.Equal("1", Unit.Command("get coil 15004"))
     End Sub
 
     <Fact>
@@ -108,19 +87,19 @@ Public Class HAT880Tests
         f.DateTimePicker2.Value = #3/4/2027 11:22:33 AM#
         Run(f, "TimeSet_Command_Click")
         Contr.Main_Cycle()
-        Assert.Equal("27 3 4 2 11 22 33", Ask("get holding 1100 7"))
+        Assert.Equal("27 3 4 2 11 22 33", Unit.Command("get holding 1100 7"))
     End Sub
 
     <Fact>
     Public Sub Calibration_WritesTheS1Factor()
         Dim f As frm_Adjust = Open(2, 1)
-        CycleStep(2)
-        CycleStep(5)
+        RunStep(2)
+        RunStep(5)
         Assert.True(Common.JZCSFlag)
         f.NumericUpDown4.Value = 399
         Run(f, "Button4_Click")
         Contr.Main_Cycle()
-        Assert.Equal("1050", Ask("get holding 9001"))
+        Assert.Equal("1050", Unit.Command("get holding 9001"))
     End Sub
 
     <Fact>
@@ -144,14 +123,14 @@ Public Class HAT880Tests
         Assert.Equal(1, f.DataGridView1.Rows.Count)
         Assert.Equal("2026-12-15 10:20:30", f.DataGridView1.Rows(0).Cells(2).Value)
         Assert.True(Mod_Event.ClearEvent())
-        Assert.Equal("0", Ask("get holding 10000"))
+        Assert.Equal("0", Unit.Command("get holding 10000"))
     End Sub
 
     <Fact>
     Public Sub SecondLog_ReadsMoreThanSixRecordsIntoTheForm()
         ' The progress value passed 100 from the 7th record and the read failed.
         Dim f As Frm_DataAnalysis = Open(1, 4)
-        Ask("holding 30000 8 0")
+        Unit.Command("holding 30000 8 0")
         Assert.True(Mod_MoreEvent.ReadMoreEventlog_Big())
         Assert.Equal(8, f.ListGrid.Rows.Count)
     End Sub

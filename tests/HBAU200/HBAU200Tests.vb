@@ -6,30 +6,10 @@ Imports HBAU200.Define_HBAU200
 
 ''' <summary>The HBAU200 part against the controller stand-in (stubs/ControllerStandIn, registers/HBAU200.txt).</summary>
 Public Class HBAU200Tests
-    Implements IDisposable
-
-    Private ReadOnly Si As New StandIn(Path.Combine(StandIn.Root, "stubs/ControllerStandIn/registers/HBAU200.txt"))
-    Private ReadOnly Contr As HBAU200.HBAU200
-    Private ReadOnly Tv As New TreeView
+    Inherits ControllerTests
 
     Public Sub New()
-        Common.Frm_MDI.Show()
-        Common._StopBits = 1
-        Contr = New HBAU200.HBAU200("HBAU200", True)
-        Contr.LoadTree(Tv)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.fr IsNot Nothing Then Common.fr.Close()
-        Common.fr = Nothing
-        Common.Frm_MDI.Close()
-        Si.Dispose()
-    End Sub
-
-    ''' <summary>Runs the polling cycle at step n.</summary>
-    Private Sub CycleStep(ByVal n As Integer)
-        Common.WorkNum = n - 1
-        Contr.Main_Cycle()
+        MyBase.New("HBAU200", Function() New HBAU200.HBAU200("HBAU200", True))
     End Sub
 
     Private Function Node(ByVal ParamArray path() As Integer) As TreeNode
@@ -48,7 +28,7 @@ Public Class HBAU200Tests
     <Fact>
     Public Sub LiveData_FillTheOverviewAndOneNodePerHbcuThatReadsItsUnit()
         Contr.TreeViewEvents(New TreeViewEventArgs(Node(1, 0)))
-        CycleStep(2)
+        RunStep(2)
         Assert.Equal(3, Node(1, 0).Nodes.Count)
         Dim bau As Frm_BAUData = Common.fr
         Tick(bau)
@@ -60,14 +40,14 @@ Public Class HBAU200Tests
         Contr.TreeViewEvents(New TreeViewEventArgs(Node(1, 0, 1)))
         Assert.Equal(1, BCU_ModAddr)
         RealTimeData_BCU(3) = 0
-        CycleStep(2)
+        RunStep(2)
         Dim bcu As Frm_BcuData = Common.fr
         Tick(bcu)
         Assert.Equal("768.0", bcu.Label91.Text)
         Assert.Equal(12, BMU_Cell_Counts(0))
 
-        Assert.Equal("ok", Si.Command("holding 68 2"))
-        CycleStep(2)
+        Assert.Equal("ok", Unit.Command("holding 68 2"))
+        RunStep(2)
         Assert.Equal(2, Node(1, 0).Nodes.Count)
     End Sub
 
@@ -82,26 +62,26 @@ Public Class HBAU200Tests
         f.Enabled = False
         f.Enabled = True
         Assert.True(WriteConfig())
-        Assert.Equal("5", Si.Command("get holding 2003"))
+        Assert.Equal("5", Unit.Command("get holding 2003"))
     End Sub
 
     <Fact>
     Public Sub Calibration_WritesTheFactorOfTheFirstSensor()
         Contr.TreeViewEvents(New TreeViewEventArgs(Node(2, 0)))
-        CycleStep(2)
-        CycleStep(5)
+        RunStep(2)
+        RunStep(5)
         Dim f As frm_Adjust = Common.fr
         f.NumericUpDown19.Value = 10000
         f.Button29.PerformClick()
         Contr.Main_Cycle()
-        Assert.Equal("980", Si.Command("get holding 9000"))
+        Assert.Equal("980", Unit.Command("get holding 9000"))
     End Sub
 
     <Fact>
     Public Sub Calibration_ShowsAnOpenSensorAsPlusSigns()
         ' Sensor 2 reads FFFF FFFF: the sum once overflowed Integer and threw.
         Contr.TreeViewEvents(New TreeViewEventArgs(Node(2, 0)))
-        CycleStep(2)
+        RunStep(2)
         Common.ComData_Err = False
         Dim f As frm_Adjust = Common.fr
         Tick(f)
@@ -119,7 +99,7 @@ Public Class HBAU200Tests
         Assert.Equal("5", EventRecord(0).EventItem)
         Assert.Equal("2026-12-15", EventRecord(0).EventDate)
         Assert.True(ClearEvent())
-        Assert.Equal("0", Si.Command("get holding 10000"))
+        Assert.Equal("0", Unit.Command("get holding 10000"))
     End Sub
 
     <Fact>

@@ -4,40 +4,10 @@ Imports HBCU100.Define_HBCU100
 
 ''' <summary>The HBCU100 part against the controller stand-in (registers/HBCU100.txt).</summary>
 Public Class HBCU100Tests
-    Implements IDisposable
-
-    Private ReadOnly Unit As StandIn
-    Private ReadOnly Contr As HBCU100.HBCU100
-    Private ReadOnly Tv As New TreeView
-    Private WithEvents Closer As New Timer With {.Interval = 100, .Enabled = True}
+    Inherits ControllerTests
 
     Public Sub New()
-        Unit = New StandIn("HBCU100")
-        Common.Frm_MDI.Show()
-        Common.fr = Nothing
-        Common.compatibleVersion = 20
-        Common._StopBits = 1
-        Contr = New HBCU100.HBCU100("HBCU100", True)
-        Contr.LoadTree(Tv)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.fr IsNot Nothing Then Common.fr.Close()
-        Common.fr = Nothing
-        Common.Frm_MDI.Close()
-        Closer.Dispose()
-        Unit.Dispose()
-    End Sub
-
-    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.Modal Then f.DialogResult = DialogResult.Cancel
-        Next
-    End Sub
-
-    Private Sub RunStep(ByVal n As Integer)
-        Common.WorkNum = n - 1
-        Contr.Main_Cycle()
+        MyBase.New("HBCU100", Function() New HBCU100.HBCU100("HBCU100", True))
     End Sub
 
     <Fact>

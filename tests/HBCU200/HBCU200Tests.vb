@@ -6,46 +6,10 @@ Imports HBCU200.Define_HBCU200
 
 ''' <summary>The HBCU200 part against the controller stand-in (registers/HBCU200.txt).</summary>
 Public Class HBCU200Tests
-    Implements IDisposable
-
-    Private ReadOnly Unit As StandIn
-    Private ReadOnly Contr As HBCU200.HBCU200
-    Private ReadOnly Tv As New TreeView
-    Private WithEvents Closer As New Timer With {.Interval = 100, .Enabled = True}
+    Inherits ControllerTests
 
     Public Sub New()
-        Unit = New StandIn("HBCU200")
-        Common.Frm_MDI.Show()
-        Common.fr = Nothing
-        Common.compatibleVersion = 20
-        Common._StopBits = 1
-        Contr = New HBCU200.HBCU200("HBCU200", True)
-        Contr.LoadTree(Tv)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.fr IsNot Nothing Then Common.fr.Close()
-        Common.fr = Nothing
-        Common.Frm_MDI.Close()
-        Closer.Dispose()
-        Unit.Dispose()
-    End Sub
-
-    ''' <summary>Answers message boxes and the password dialog with Cancel.</summary>
-    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.Modal Then f.DialogResult = DialogResult.Cancel
-        Next
-    End Sub
-
-    Private Function Open(ByVal key As String) As Form
-        Contr.TreeViewEvents(New TreeViewEventArgs(Tv.Nodes.Find(key, True)(0)))
-        Return Common.fr
-    End Function
-
-    Private Sub RunStep(ByVal n As Integer)
-        Common.WorkNum = n - 1
-        Contr.Main_Cycle()
+        MyBase.New("HBCU200", Function() New HBCU200.HBCU200("HBCU200", True))
     End Sub
 
     Private Shared Function Boxes(ByVal f As Form) As List(Of NumericUpDown)

@@ -6,49 +6,10 @@ Imports NorleNix
 ''' Message boxes and the password dialog are answered by a timer.
 ''' </summary>
 Public Class HBCU300Tests
-    Implements IDisposable
-
-    Private ReadOnly Unit As StandIn
-    Private ReadOnly Ctrl As Common
-    Private ReadOnly Tv As New TreeView
-    Private WithEvents Closer As New Timer With {.Interval = 100, .Enabled = True}
+    Inherits ControllerTests
 
     Public Sub New()
-        Unit = New StandIn("HBCU300")
-        Common.Frm_MDI.Show()
-        Common.fr = Nothing
-        Common._StopBits = 1
-        Ctrl = New LANNENIX.LANNENIX("LANNENIX", True)
-        Ctrl.LoadTree(Tv)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.fr IsNot Nothing Then Common.fr.Close()
-        Common.fr = Nothing
-        Common.Frm_MDI.Close()
-        Closer.Dispose()
-        Unit.Dispose()
-    End Sub
-
-    ''' <summary>Answers every message box and password dialog with Cancel.</summary>
-    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.Modal Then f.DialogResult = DialogResult.Cancel
-        Next
-    End Sub
-
-    Private Function Cmd(ByVal line As String) As String
-        Return Unit.Command(line)
-    End Function
-
-    ''' <summary>Runs step n of the polling cycle once.</summary>
-    Private Sub RunStep(ByVal n As Integer)
-        Common.WorkNum = n - 1
-        Ctrl.Main_Cycle()
-    End Sub
-
-    Private Sub Open(ByVal key As String)
-        Ctrl.TreeViewEvents(New TreeViewEventArgs(Tv.Nodes.Find(key, True)(0)))
+        MyBase.New("HBCU300", Function() New LANNENIX.LANNENIX("LANNENIX", True))
     End Sub
 
     Private Shared Function Find(Of T As Control)(ByVal name As String) As T
@@ -57,7 +18,7 @@ Public Class HBCU300Tests
 
     Private Function SavedValue(ByVal block As String, ByVal n As Integer) As String
         Dim f As String = Path.Combine(Path.GetTempPath(), "hbcu300test.hgm")
-        Assert.True(Ctrl.SaveFile(f))
+        Assert.True(Contr.SaveFile(f))
         Dim x As New Xml.XmlDocument
         x.Load(f)
         Return x.SelectSingleNode("//" & block & "/N" & Format(n, "0000")).Attributes("Value").Value
@@ -93,7 +54,7 @@ Public Class HBCU300Tests
         Common.fr = Nothing
         Common.ComCmd.WConfig = True
         RunStep(4)
-        Assert.Equal("4321", Cmd("get holding 2702"))
+        Assert.Equal("4321", Unit.Command("get holding 2702"))
     End Sub
 
     <Fact>
@@ -106,21 +67,21 @@ Public Class HBCU300Tests
         Open("BCU实时数据")
         Common.ComCmd.WConfig = True
         RunStep(4)
-        Assert.Equal("20", Cmd("get holding 2103"))
+        Assert.Equal("20", Unit.Command("get holding 2103"))
     End Sub
 
     <Fact>
     Public Sub AWrongPasswordWritesNothing()
         Common.ComCmd.RConfig = True
         RunStep(3)
-        Cmd("holding 2001 1234")
+        Unit.Command("holding 2001 1234")
         Open("总电压过高")
         Find(Of UserControl.EditConfig_)("EditConfig_4").CValue = 4321
         Common.fr.Close()
         Common.fr = Nothing
         Common.ComCmd.WConfig = True
         RunStep(4)
-        Assert.Equal("3000", Cmd("get holding 2702"))
+        Assert.Equal("3000", Unit.Command("get holding 2702"))
     End Sub
 
     <Fact>
@@ -128,7 +89,7 @@ Public Class HBCU300Tests
         Dim bmu As TreeNode = Tv.Nodes.Find("BMU数据", True)(0)
         RunStep(2)
         Assert.Equal(2, bmu.Nodes.Count)
-        Cmd("holding 264 3")
+        Unit.Command("holding 264 3")
         RunStep(2)
         Assert.Equal({0, 1, 2}, bmu.Nodes.Cast(Of TreeNode).Select(Function(n) CInt(n.Tag)))
     End Sub
@@ -147,9 +108,9 @@ Public Class HBCU300Tests
 
     <Fact>
     Public Sub TheNinthBmuShowsItsCells()
-        Cmd("holding 264 9")
-        Cmd("holding 271-279 0x100C")
-        Cmd("holding 500-999 3300")
+        Unit.Command("holding 264 9")
+        Unit.Command("holding 271-279 0x100C")
+        Unit.Command("holding 500-999 3300")
         Common.ComCmd.RMonitorConfig = True
         Common.ComCmd.RdetailData = True
         RunStep(2)
@@ -169,7 +130,7 @@ Public Class HBCU300Tests
         Common.ComCmd.ClrEventLog = True
         RunStep(8)
         Assert.Equal(0, grid.Rows.Count)
-        Assert.Equal("0 0", Cmd("get holding 10000 2"))
+        Assert.Equal("0 0", Unit.Command("get holding 10000 2"))
     End Sub
 
     <Fact>
@@ -177,9 +138,9 @@ Public Class HBCU300Tests
         Dim f As String = Path.Combine(Path.GetTempPath(), "hbcu300test.hgm")
         Assert.Equal("0", SavedValue("Config_2700", 3))
         File.WriteAllText(f, File.ReadAllText(f).Replace("<N0003 Value=""0"" />", "<N0003 Value=""2500"" />"))
-        Assert.True(Ctrl.LoadFile(f))
+        Assert.True(Contr.LoadFile(f))
         Assert.Equal("2500", SavedValue("Config_2700", 3))
         File.WriteAllText(f, File.ReadAllText(f).Replace("<Version>" & Application.ProductVersion, "<Version>255.0.0.0"))
-        Assert.False(Ctrl.LoadFile(f))
+        Assert.False(Contr.LoadFile(f))
     End Sub
 End Class
