@@ -12,6 +12,8 @@ Public Class JALLATIATests
     Private Answer As Timer
     Private standInProc As Process
     Private f As FrmMain
+    ''' <summary>What the answering timer types into the password dialog.</summary>
+    Private Password As String
 
     ''' <summary>
     ''' Runs body with the program's FrmMain of the calling thread shown (My.Forms keeps one per
@@ -24,7 +26,12 @@ Public Class JALLATIATests
                                     For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                                         Dim t = m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                         If t IsNot Nothing Then Shown.Add(CStr(t.GetValue(m)))
-                                        m.DialogResult = DialogResult.OK
+                                        If TypeOf m Is NorleNix.Dialogs.InPW Then
+                                            m.Controls.OfType(Of TextBox)().First().Text = Password
+                                            CType(m.AcceptButton, Button).PerformClick()
+                                        Else
+                                            m.DialogResult = DialogResult.OK
+                                        End If
                                     Next
                                 End Sub
         Answer.Start()
@@ -120,6 +127,46 @@ Public Class JALLATIATests
             Assert.True(NorleNix.Common.Com_Err)
             Assert.Equal(2, Shown.Count)
             f.PortToolStripComboBox.Text = "TCP/IP"
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub ReadConfiguration_OverTheSerialPair_FromTheStandIn()
+        Dim link As String = Path.Combine(Path.GetTempPath(), "jallatia" & Tests.StandIn.FreePort())
+        Dim socat = Process.Start("socat", String.Format("pty,raw,echo=0,link={0}a pty,raw,echo=0,link={0}b", link))
+        Try
+            Run(Sub()
+                Pump(Function() File.Exists(link & "b"), 5)
+                standInProc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" HBAU200 -serial {1}b",
+                    Path.Combine(Tests.StandIn.Root, "stubs/ControllerStandIn/bin/Debug/net48/ControllerStandIn.exe"), link)) With
+                    {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+                Assert.Equal("ready", standInProc.StandardOutput.ReadLine())
+                f.PortToolStripComboBox.Text = link & "a"
+                f.TSM_HBAU200.PerformClick()
+                Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
+                f.ReadToolStripMenuItem.PerformClick()
+                Pump(Function() Shown.Contains("读取配置完成"), 30)
+                Assert.Contains("读取配置完成", Shown)
+                End Sub)
+        Finally
+            NorleNix.Common.COM.Close()
+            f.PortToolStripComboBox.Text = "TCP/IP"
+            socat.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WriteConfiguration_AsksForThePasswordAndWritesTheEdit()
+        Run(Sub()
+            UsePort("HBAU200")
+            f.TSM_HBAU200.PerformClick()
+            Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
+            NorleNix.Common.OperatePower = 0
+            HBAU200.Define_HBAU200.BigConfig_2000.ConfigList(2).IndataValue = 77
+            Password = "318"
+            f.WriteToolStripMenuItem.PerformClick()
+            Pump(Function() Shown.Contains("模块配置写入完成"), 60)
+            standInProc.StandardInput.WriteLine("get holding 2002")
+            Assert.Equal("77", standInProc.StandardOutput.ReadLine())
             End Sub)
     End Sub
 End Class
