@@ -312,30 +312,4 @@ Partial Public Class frm_Adjust
         ComCmd.RMonitorConfig = False
         SaveXSValue()
     End Sub
-
-    ' S1 phase voltages U1..U3 and S1 defaults, as the S2 buttons do: a factor goes to the offset of
-    ' its JZCSData index (7, 8, 9); the defaults block starts at offset 1 (S1 line voltages, S2 skipped, S1 phases).
-    Private Sub Button1_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click
-        Call ShowPassWordInPutAdjust()
-        If ComCmd.WriteJZData <> 0 Then Exit Sub
-        Dim k As Integer = Array.IndexOf(New Button() {Button1, Button2, Button3}, sender)
-        Dim Nud As NumericUpDown = New NumericUpDown() {NumericUpDown1, NumericUpDown2, NumericUpDown3}(k)
-        If RealTimeData(3 + k) = 0 Or JZCSFlag = False Then Exit Sub
-        ReDim JZDataBuf(0)
-        JZDataBuf(0) = CDec(Nud.Value) * CDec(JZCSData(7 + k)) / CDec(RealTimeData(3 + k))
-        If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = Addr_Adjust_9000 + 7 + k
-            Err.SetError(Nud, "")
-        Else
-            MsgBox(Info(ParaSet_880.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_880.info_Text.提示))
-        End If
-    End Sub
-
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Call ShowPassWordInPutAdjust()
-        If ComCmd.WriteJZData <> 0 Or JZCSFlag = False Then Exit Sub
-        JZDataBuf = New Integer() {1000, 1000, 1000, &HFFFF, &HFFFF, &HFFFF, 1000, 1000, 1000}
-        ComCmd.WriteJZData = Addr_Adjust_9000 + 1
-        Err.Clear()
-    End Sub
 End Class
