@@ -1,4 +1,3 @@
-Imports System.Xml
 Imports NorleNix.SharedFun
 Imports NorleNix.Dialogs
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
@@ -91,61 +90,16 @@ Public Class HAT880
         ReadValueFlag = False
         fr.Enabled = False
         fr.Enabled = True
-        Dim settings As New XmlWriterSettings With {.Indent = True}
-        Using writer As XmlWriter = XmlWriter.Create(FileName, settings)
-            writer.WriteStartElement("Controller")
-            writer.WriteStartElement("Info")
-            writer.WriteElementString("Version", Application.ProductVersion)
-            writer.WriteElementString("ConName", ContrConfigName)
-            writer.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            writer.WriteEndElement()
-            writer.WriteStartElement("Config")
-            For Each Block In Blocks()
-                writer.WriteStartElement(Block.Name)
-                For i = 0 To Block.ConfigList.Length - 1
-                    writer.WriteStartElement("N" + Format(i + 1, "0000"))
-                    writer.WriteAttributeString("Value", CStr(Block.ConfigList(i).IndataValue))
-                    writer.WriteEndElement()
-                Next
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-            writer.Flush()
-        End Using
+        BigConfig.SaveFile(FileName, IFWriteContrPassword, Blocks())
         Return True
     End Function
 
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New XmlDocument With {.XmlResolver = Nothing}
-        Try
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = (Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1)
-            '只比较前三段版本号：文件比软件新则拒绝
-            Dim SplitSver1() As String = Application.ProductVersion.Split(".")
-            Dim SplitSver2() As String = xmlDoc.SelectSingleNode("//Version").InnerText.Split(".")
-            Dim Ver1 As UInt32 = (CByte(SplitSver1(0)) * 256UI + CByte(SplitSver1(1))) * 256UI + CByte(SplitSver1(2))
-            Dim Ver2 As UInt32 = (CByte(SplitSver2(0)) * 256UI + CByte(SplitSver2(1))) * 256UI + CByte(SplitSver2(2))
-            If Ver1 < Ver2 Then
-                MsgBox(Common.Info(Common.info_Text.配置版本过高_升级上位机至) + "V" + String.Join(".", SplitSver2), MsgBoxStyle.Information)
-                Return False
-            End If
-            For Each Block In Blocks()
-                Dim nodes As XmlNode = xmlDoc.SelectSingleNode("//" + Block.Name)
-                If nodes Is Nothing Then Continue For
-                Dim j As Integer = 0
-                For Each n As XmlNode In nodes.ChildNodes
-                    Block.ConfigList(j).IndataValue = Val(n.Attributes("Value").Value)
-                    j += 1
-                Next
-            Next
-            ReadValueFlag = True
-            fr.Enabled = False
-            fr.Enabled = True
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not BigConfig.LoadFile(FileName, IFWriteContrPassword, Blocks()) Then Return False
+        ReadValueFlag = True
+        fr.Enabled = False
+        fr.Enabled = True
+        Return True
     End Function
 
     Public Overrides Sub Main_Cycle()

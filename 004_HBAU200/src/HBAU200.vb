@@ -1,4 +1,3 @@
-Imports System.Xml
 Imports NorleNix
 
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
@@ -123,64 +122,20 @@ Public Class HBAU200
             fr.Enabled = False
             fr.Enabled = True
         End If
-        Using writer As XmlWriter = XmlWriter.Create(FileName, New XmlWriterSettings With {.Indent = True})
-            writer.WriteStartElement("Controller")
-            writer.WriteStartElement("Info")
-            writer.WriteElementString("Version", Application.ProductVersion)
-            writer.WriteElementString("ConName", ContrConfigName)
-            writer.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            writer.WriteEndElement()
-            writer.WriteStartElement("Config")
-            For Each bc In Blocks()
-                writer.WriteStartElement(bc.Name)
-                Dim i As Integer = 0
-                For Each Config In bc.ConfigList
-                    i += 1
-                    writer.WriteStartElement("N" + Format(i, "0000"))
-                    writer.WriteAttributeString("Value", CStr(Config.IndataValue))
-                    writer.WriteEndElement()
-                Next
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-        End Using
+        BigConfig.SaveFile(FileName, IFWriteContrPassword, Blocks())
         Return True
     End Function
 
     ''' <summary>Loads an .hgm file; a file written by a newer program version is refused.</summary>
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New XmlDocument With {.XmlResolver = Nothing}
-        Try
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = (Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1)
-            Dim fileVer() As String = xmlDoc.SelectSingleNode("//Version").InnerText.Split(".")
-            Dim progVer() As String = Application.ProductVersion.Split(".")
-            Dim Ver1 As UInt32 = (CByte(progVer(0)) * 256UI + CByte(progVer(1))) * 256UI + CByte(progVer(2))
-            Dim Ver2 As UInt32 = (CByte(fileVer(0)) * 256UI + CByte(fileVer(1))) * 256UI + CByte(fileVer(2))
-            If Ver1 < Ver2 Then
-                MsgBox(Info(info_Text.配置版本过高_升级上位机至) + "V" + String.Join(".", fileVer), MsgBoxStyle.Information)
-                Return False
-            End If
-            For Each bc In Blocks()
-                Dim nodes As XmlNode = xmlDoc.SelectSingleNode("//" + bc.Name)
-                If nodes Is Nothing Then Continue For
-                Dim j As Integer = 0
-                For Each n As XmlNode In nodes.ChildNodes
-                    bc.ConfigList(j).IndataValue = Val(n.Attributes("Value").Value)
-                    j += 1
-                Next
-            Next
-            tempPassword = BigConfig_2000.ConfigList(1).IndataValue
-            ReadValueFlag = True
-            If fr IsNot Nothing Then
-                fr.Enabled = False
-                fr.Enabled = True
-            End If
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not BigConfig.LoadFile(FileName, IFWriteContrPassword, Blocks()) Then Return False
+        tempPassword = BigConfig_2000.ConfigList(1).IndataValue
+        ReadValueFlag = True
+        If fr IsNot Nothing Then
+            fr.Enabled = False
+            fr.Enabled = True
+        End If
+        Return True
     End Function
 
     Public Overrides Sub Main_Cycle()

@@ -1,4 +1,3 @@
-Imports System.Xml
 
 ''' <summary>
 ''' Controller HBCU100. Its screens are HBCU200's protection screens (the same block 2500 layout and Tags,
@@ -48,54 +47,17 @@ Public Class HBCU100
         ReadValueFlag = False
         fr.Enabled = False
         fr.Enabled = True
-        Using writer As XmlWriter = XmlWriter.Create(FileName, New XmlWriterSettings With {.Indent = True})
-            writer.WriteStartElement("Controller")
-            writer.WriteStartElement("Info")
-            writer.WriteElementString("Version", Application.ProductVersion)
-            writer.WriteElementString("ConName", ContrConfigName)
-            writer.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            writer.WriteEndElement()
-            writer.WriteStartElement("Config")
-            For Each block In Blocks()
-                writer.WriteStartElement(block.Name)
-                For i As Integer = 0 To block.ConfigList.Length - 1
-                    writer.WriteStartElement("N" + Format(i + 1, "0000"))
-                    writer.WriteAttributeString("Value", CStr(block.ConfigList(i).IndataValue))
-                    writer.WriteEndElement()
-                Next
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-        End Using
+        BigConfig.SaveFile(FileName, IFWriteContrPassword, Blocks())
         Return True
     End Function
 
     ''' <summary>Refuses a file written by a newer program (first three version parts), as HBCU200.LoadFile.</summary>
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New XmlDocument With {.XmlResolver = Nothing}
-        Try
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1
-            Dim fileVer() As String = xmlDoc.SelectSingleNode("//Version").InnerText.Split(".")
-            If New Version(String.Join(".", fileVer, 0, 3)) > New Version(String.Join(".", Application.ProductVersion.Split("."), 0, 3)) Then
-                MsgBox(Info(info_Text.配置版本过高_升级上位机至) + "V" + String.Join(".", fileVer), MsgBoxStyle.Information)
-                Return False
-            End If
-            For Each block In Blocks()
-                Dim node As XmlNode = xmlDoc.SelectSingleNode("//" + block.Name)
-                If node Is Nothing Then Continue For
-                For j As Integer = 0 To node.ChildNodes.Count - 1
-                    block.ConfigList(j).IndataValue = Val(node.ChildNodes(j).Attributes("Value").Value)
-                Next
-            Next
-            tempPassword = BigConfig_2000.ConfigList(1).IndataValue
-            ReadValueFlag = True
-            fr.Enabled = False
-            fr.Enabled = True
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not BigConfig.LoadFile(FileName, IFWriteContrPassword, Blocks()) Then Return False
+        tempPassword = BigConfig_2000.ConfigList(1).IndataValue
+        ReadValueFlag = True
+        fr.Enabled = False
+        fr.Enabled = True
+        Return True
     End Function
 End Class

@@ -1,4 +1,3 @@
-Imports System.Xml
 Imports NorleNix
 
 ''' <summary>
@@ -117,28 +116,7 @@ Public Class LANNENIX
         ' The open form writes its edits into the blocks first.
         ReadValueFlag = False
         If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
-        Dim settings As New XmlWriterSettings()
-        settings.Indent = True
-        Using writer As XmlWriter = XmlWriter.Create(FileName, settings)
-            writer.WriteStartElement("Controller")
-            writer.WriteStartElement("Info")
-            writer.WriteElementString("Version", Application.ProductVersion)
-            writer.WriteElementString("ConName", ContrConfigName)
-            writer.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            writer.WriteEndElement()
-            writer.WriteStartElement("Config")
-            For Each B In Blocks()
-                writer.WriteStartElement(B.Name)
-                For i As Integer = 0 To B.ConfigList.Length - 1
-                    writer.WriteStartElement("N" + Format(i + 1, "0000"))
-                    writer.WriteAttributeString("Value", CStr(B.ConfigList(i).IndataValue))
-                    writer.WriteEndElement()
-                Next
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-        End Using
+        BigConfig.SaveFile(FileName, IFWriteContrPassword, Blocks())
         Return True
     End Function
 
@@ -146,35 +124,11 @@ Public Class LANNENIX
     ''' Loads a file written by SaveFile; a file of a newer program version (first three parts) is refused.
     ''' </summary>
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New XmlDocument()
-        xmlDoc.XmlResolver = Nothing
-        Try
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = (Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1)
-            Dim SplitSver1() As String = Application.ProductVersion.Split(".")
-            Dim SplitSver2() As String = xmlDoc.SelectSingleNode("//Version").InnerText.Split(".")
-            Dim Ver1 As UInt32 = (CByte(SplitSver1(0)) * 256UI + CByte(SplitSver1(1))) * 256UI + CByte(SplitSver1(2))
-            Dim Ver2 As UInt32 = (CByte(SplitSver2(0)) * 256UI + CByte(SplitSver2(1))) * 256UI + CByte(SplitSver2(2))
-            If Ver1 < Ver2 Then
-                MsgBox(Info(info_Text.配置版本过高_升级上位机至) + "V" + String.Join(".", SplitSver2), MsgBoxStyle.Information)
-                Return False
-            End If
-            For Each B In Blocks()
-                Dim nodes As XmlNode = xmlDoc.SelectSingleNode("//" + B.Name)
-                If nodes Is Nothing Then Continue For
-                Dim j As Integer = 0
-                For Each n As XmlNode In nodes.ChildNodes
-                    B.ConfigList(j).IndataValue = Val(n.Attributes("Value").Value)
-                    j += 1
-                Next
-            Next
-            tempPassword = BigConfig_2000.ConfigList(1).IndataValue
-            ReadValueFlag = True
-            If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not BigConfig.LoadFile(FileName, IFWriteContrPassword, Blocks()) Then Return False
+        tempPassword = BigConfig_2000.ConfigList(1).IndataValue
+        ReadValueFlag = True
+        If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
+        Return True
     End Function
 
     Public Overrides Sub Main_Cycle()

@@ -1,4 +1,3 @@
-Imports System.Xml
 
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("HBMU30032")>
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("QUAMERA")>
@@ -67,52 +66,15 @@ Public Class HBMU300
         If Len(FileName) < 5 OrElse LCase(Right(FileName, 4)) <> ".hgm" Then Return False
         ReadValueFlag = False
         If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
-        Dim settings As New XmlWriterSettings With {.Indent = True}
-        Using writer As XmlWriter = XmlWriter.Create(FileName, settings)
-            writer.WriteStartElement("Controller")
-            writer.WriteStartElement("Info")
-            writer.WriteElementString("Version", Application.ProductVersion)
-            writer.WriteElementString("ConName", ContrConfigName)
-            writer.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            writer.WriteEndElement()
-            writer.WriteStartElement("Config")
-            writer.WriteStartElement(BigConfig_BMUConfig.Name)
-            For i As Integer = 0 To BigConfig_BMUConfig.Count - 1
-                writer.WriteStartElement("N" + Format(i + 1, "0000"))
-                writer.WriteAttributeString("Value", CStr(BigConfig_BMUConfig.ConfigList(i).IndataValue))
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-            writer.WriteEndElement()
-        End Using
+        BigConfig.SaveFile(FileName, IFWriteContrPassword, {BigConfig_BMUConfig})
         Return True
     End Function
 
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New XmlDocument With {.XmlResolver = Nothing}
-        Try
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1
-            ' 只比较前三段版本号：文件比本程序新则拒绝
-            Dim fileVer = xmlDoc.SelectSingleNode("//Version").InnerText.Split(".")
-            Dim appVer = Application.ProductVersion.Split(".")
-            If (CInt(appVer(0)) * 256 + CInt(appVer(1))) * 256 + CInt(appVer(2)) < (CInt(fileVer(0)) * 256 + CInt(fileVer(1))) * 256 + CInt(fileVer(2)) Then
-                MsgBox(Info(info_Text.配置版本过高_升级上位机至) + "V" + String.Join(".", fileVer), MsgBoxStyle.Information)
-                Return False
-            End If
-            Dim nodes As XmlNode = xmlDoc.SelectSingleNode("//" + BigConfig_BMUConfig.Name)
-            If nodes IsNot Nothing Then
-                For j As Integer = 0 To nodes.ChildNodes.Count - 1
-                    BigConfig_BMUConfig.ConfigList(j).IndataValue = Val(nodes.ChildNodes(j).Attributes("Value").Value)
-                Next
-            End If
-            ReadValueFlag = True
-            If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not BigConfig.LoadFile(FileName, IFWriteContrPassword, {BigConfig_BMUConfig}) Then Return False
+        ReadValueFlag = True
+        If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
+        Return True
     End Function
 
     Public Overrides Sub Main_Cycle()
