@@ -128,7 +128,11 @@ Public Class HBMU300Tests
         u.Close()
         Start("HBMU300", "-can " & port)
         Environment.SetEnvironmentVariable("STANDIN_CAN_PORT", port.ToString())
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Chuangxin", "ControlCAN.dll"), Path.Combine(Path.GetDirectoryName(GetType(ControlCAN.VCI_CAN_OBJ).Module.FullyQualifiedName), "ControlCAN.dll"), True)
+        ' Delete first, as the program's CopyAndReplaceFile does: copying over the library in place would
+        ' rewrite the pages of the copy Mono has loaded, and the next call into it crashes.
+        Dim lib As String = Path.Combine(Path.GetDirectoryName(GetType(ControlCAN.VCI_CAN_OBJ).Module.FullyQualifiedName), "ControlCAN.dll")
+        File.Delete(lib)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Chuangxin", "ControlCAN.dll"), lib)
         OpenCan()
         Common.CAN = True
         Contr = New HBMU300.HBMU300("HBMU300")
