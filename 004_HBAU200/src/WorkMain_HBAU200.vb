@@ -530,6 +530,7 @@ Module WorkMain_HBAU200
         '==========2000
 
         If BigConfig_2000.ReadConfig Then
+            tempPassword = BigConfig_2000.ConfigList(1).IndataValue
             If WriteConfigNow Then
                 ProgressBarShow(5)
             Else

@@ -63,6 +63,7 @@ Public Class HBAU200Tests
         f.Enabled = True
         Assert.True(WriteConfig())
         Assert.Equal("5", Unit.Command("get holding 2003"))
+        Assert.Equal("318", Unit.Command("get holding 2001")) ' the password read is written back unchanged
     End Sub
 
     <Fact>
