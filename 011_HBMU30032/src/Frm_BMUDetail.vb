@@ -257,6 +257,7 @@ Partial Public Class Frm_BMUDetail
                 If Me.Panel3.Controls.Count > 0 Then
                     If GetTempValue(RealTimeData(tempOffset + 0) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + 0) And &HFF) <> "####" Then
                         maxTempVal = GetTempValue(RealTimeData(tempOffset + 0) And &HFF)
+                        Label48.Text = 1 & "#"
                     Else
                         ' This -1000, and the 1000 used for the minimum, seed the search when the
                         ' first sensor is invalid, so any valid temperature replaces them.
@@ -286,11 +287,13 @@ Partial Public Class Frm_BMUDetail
                             End If
                         End If
                     Next
+                    Label57.Text = maxTempVal
                 End If
 
                 If Me.Panel3.Controls.Count > 0 Then
                     If GetTempValue(RealTimeData(tempOffset + 0) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + 0) And &HFF) <> "####" Then
                         minTempVal = GetTempValue(RealTimeData(tempOffset + 0) And &HFF)
+                        Label49.Text = 1 & "#"
                     Else
                         minTempVal = 1000
                     End If
@@ -318,6 +321,7 @@ Partial Public Class Frm_BMUDetail
                             End If
                         End If
                     Next
+                    Label56.Text = minTempVal
                 End If
 
                 ' The spread is computed only when neither extreme shows the placeholder.

@@ -103,6 +103,20 @@ Public Class HBMU300Tests
     End Sub
 
     <Fact>
+    Public Sub BmuDetail32TemperatureExtremesCountSensor1()
+        Start("HBMU300-32")
+        Dim f = CType(Open(New HBMU300_32.HBMU300_32("HBMU300-32"), "BMU数据"), HBMU300.Frm_BMUDetail)
+        For Each t In {New Object() {"0x1A1B", "27 1# 25 3# 2"}, New Object() {"0x1A14", "26 2# 20 1# 6"}}
+            Ask("holding 32 " & t(0))
+            CycleStep(2)
+            For i = 1 To 3
+                Invoke(f, "Timer1_Tick") ' the first two build the panels
+            Next
+            Assert.Equal(t(1), String.Join(" ", {f.Label57.Text, f.Label48.Text, f.Label56.Text, f.Label49.Text, f.Label52.Text}))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CalibrationOfOneSensorReachesItsRegister()
         Start("HPBMU100-48")
         Dim f As Form = Open(New QUAMERA.QUAMERA("HPBMU100-48"), "数据校准")
