@@ -71,12 +71,14 @@ Public Class HAT880
 
         fr.Text = e.Node.Text
         fr.AutoScroll = True
+        KeepDesignedPlace(fr)
         ' No AutoSize here: under Mono a maximized MDI child with AutoSize GrowAndShrink lays itself
         ' out without end, and the master's DoEvents never returns.
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
+        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
     End Sub
 
     Private Shared Function Blocks() As BigConfig()

@@ -104,10 +104,12 @@ Public Class HBAU200
         ' No AutoSize: under Mono an auto-sized maximized MDI child lays itself out without end, and
         ' the DoEvents loops of ReadWriteData never return.
         fr.AutoScroll = True
+        KeepDesignedPlace(fr)
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
+        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
     End Sub
 
     Private Shared Function Blocks() As BigConfig()

@@ -408,12 +408,14 @@ Public Class HBCU200
         ' The caption uses the display text, so it follows the current language.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        ' The screens fill the maximized child (docked and anchored contents), so the form does not
-        ' size itself to them: that layout never settles and stops the program under Mono.
+        KeepDesignedPlace(fr)
+        ' The form does not size itself to its contents: that layout never settles and stops the
+        ' program under Mono.
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
+        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
     End Sub
 
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean

@@ -97,10 +97,12 @@ Public Class LANNENIX
         ' No AutoSize: under Mono a maximized child that sizes itself to FrmBcuData's top-anchored
         ' panel never finishes its layout; the maximized form scrolls instead.
         fr.AutoScroll = True
+        KeepDesignedPlace(fr)
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
+        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
     End Sub
 
     Private Shared Function Blocks() As BigConfig()

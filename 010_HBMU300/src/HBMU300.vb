@@ -56,10 +56,12 @@ Public Class HBMU300
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
         fr.AutoScroll = True
+        KeepDesignedPlace(fr)
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
+        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
     End Sub
 
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean

@@ -267,6 +267,18 @@ Public Class Common
 
     End Sub
 
+    ''' <summary>
+    ''' For a screen that TreeViewEvents opens maximized: under Mono, laid out in an area smaller than
+    ''' designed, contents centred by their anchors moved off the left edge, out of reach. The designed
+    ''' size stays the area the screen scrolls over, and those contents stay where designed.
+    ''' </summary>
+    Protected Shared Sub KeepDesignedPlace(ByVal f As Form)
+        f.AutoScrollMinSize = f.ClientSize
+        For Each c As Control In f.Controls
+            If (c.Anchor And (AnchorStyles.Left Or AnchorStyles.Right)) = 0 Then c.Anchor = c.Anchor Or AnchorStyles.Left
+        Next
+    End Sub
+
     Public Overridable Sub Main_Cycle()
 
     End Sub

@@ -70,6 +70,14 @@ Public Class HBMU300Tests
     End Sub
 
     <Fact>
+    Public Sub ACalibrationScreenWiderThanItsPlaceOpensAtItsTopLeftAndScrollsSideways()
+        Dim f = Open(New HBMU300.HBMU300("HBMU300"), "数据校准")
+        Assert.Equal(Point.Empty, f.AutoScrollPosition)
+        Assert.InRange(f.Controls.Find("Panel1", False)(0).Left, 0, 20) ' its designed place, not off the left edge
+        Assert.True(f.HorizontalScroll.Visible)
+    End Sub
+
+    <Fact>
     Public Sub BmuDetailShowsLiveCellsAndTemperatures()
         Start("HBMU300")
         Dim f As HBMU300.Frm_BMUDetail = Open(New HBMU300.HBMU300("HBMU300"), "BMU数据")
