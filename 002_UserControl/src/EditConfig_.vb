@@ -1,6 +1,7 @@
 ''' <summary>
 ''' One configuration entry in a row: name, track bar, number box with unit, range text and a view text.
-''' CValue is the raw value in track units; the number box shows CValue / CNTScale with CNumPoint decimals.
+''' CValue is the raw value in track units; the number box shows CValue / CNTScale with CNumPoint decimals,
+''' within the track range / CNTScale (CTrackMin and CTrackMax set CNumMin and CNumMax).
 ''' </summary>
 Public Class EditConfig_
     Inherits System.Windows.Forms.UserControl
@@ -17,7 +18,7 @@ Public Class EditConfig_
     Private numValue As New NumericUpDown With {.Location = New Point(345, 4), .Size = New Size(80, 21)}
     Private lblUnit As New Label With {.AutoSize = True, .Location = New Point(428, 6)}
     Private lblRange As New Label With {.AutoSize = True, .Location = New Point(470, 6)}
-    Private lblView As New Label With {.AutoSize = True, .Location = New Point(600, 6), .Text = "CView"}
+    Private lblView As New Label With {.AutoSize = True, .Location = New Point(600, 6)}
     Private _value As Long
     Private _scale As Long = 1
     Private _numMove As Long
@@ -85,7 +86,7 @@ Public Class EditConfig_
             Return lblView.Text
         End Get
         Set(ByVal value As String)
-            lblView.Text = value
+            If value <> "CView" Then lblView.Text = value ' "CView" is the designers' placeholder, no view
         End Set
     End Property
 
@@ -157,7 +158,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As Integer)
             trkValue.Minimum = value
-            ShowValue()
+            CNumMin = CDec(value) / _scale
         End Set
     End Property
 
@@ -167,7 +168,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As Integer)
             trkValue.Maximum = value
-            ShowValue()
+            CNumMax = CDec(value) / _scale
         End Set
     End Property
 

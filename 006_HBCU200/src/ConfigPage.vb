@@ -37,23 +37,13 @@ Public Class ConfigPage
         Next
     End Sub
 
-    ''' <summary>One row: a label and a box for a raw register value.</summary>
-    Public Shared Function AddRow(ByVal panel As Control, ByVal name As String) As NumericUpDown
-        Dim row As New Panel With {.Size = New Size(360, 26)}
-        row.Controls.Add(New Label With {.Text = name, .Location = New Point(3, 5), .Size = New Size(240, 18)})
-        Dim box As New NumericUpDown With {.Maximum = 65535, .Location = New Point(248, 2), .Width = 100}
-        row.Controls.Add(box)
-        panel.Controls.Add(row)
-        Return box
-    End Function
-
     Private Sub ConfigPage_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Controls.Add(Rows)
         Rows.SuspendLayout()
         For Each s In Sections
             For i As Integer = s.First To s.Last
                 Dim item = If(s.Block, Block).ConfigList(i)
-                Dim box = AddRow(Rows, [Enum].GetName(s.Names, i))
+                Dim box = AdjustPage.AddRow(Rows, [Enum].GetName(s.Names, i))
                 Boxes.Add(New KeyValuePair(Of BigConfig.ConfigItem, NumericUpDown)(item, box))
                 AddHandler box.ValueChanged, Sub() item.IndataValue = box.Value
             Next

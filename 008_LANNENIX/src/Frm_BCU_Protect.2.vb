@@ -461,10 +461,9 @@ Partial Public Class Frm_BCU_Protect
                 With EditConfig_11
                     .CNTScale = 10 : .CNumIncrement = 0.1 : .CNumPoint = 1 : .CRange = "(0-6000.0)s" : .CTrackMax = 60000 : .CTrackMin = 0 : .CUnit = "s"
                 End With
-            ' Only this branch assigns CNumMax and CNumMin. Every named branch leaves those two
-            ' properties at whatever they held before, so switching Tag between named alarms does
-            ' not reset them. Apart from those two properties, the values here are the same as the
-            ' voltage branch.
+            ' Only this branch assigns CNumMax and CNumMin; in the named branches CTrackMax and
+            ' CTrackMin set them (divided by CNTScale). Apart from those two properties, the values
+            ' here are the same as the voltage branch.
             Case Else
                 '         (设置参数:1,范围:(0-5000)mV,刻度:1mV,小数点:0,单位:mV,变差:0mV,初始值:0,最大值:5000,最小值:0)
                 With EditConfig_4

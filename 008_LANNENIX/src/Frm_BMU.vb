@@ -57,8 +57,8 @@ Partial Public Class Frm_BMU
             .ConfigList(0).IndataValue = EditConfig_1.CValue
             .ConfigList(1).IndataValue = Math.Max(ComboBox1.SelectedIndex, 0)
             .ConfigList(2).IndataValue = If(CheckBox1.Checked, 1, 0)
-            For i As Integer = 0 To 63
-                .ConfigList(3 + i).IndataValue = n(i).Value
+            For i As Integer = 0 To 63 ' a box still showing what ReadValue put there was left alone: its register keeps its value
+                If n(i).Value <> Math.Min(Math.Max(.ConfigList(3 + i).IndataValue, n(i).Minimum), n(i).Maximum) Then .ConfigList(3 + i).IndataValue = n(i).Value
             Next
         End With
     End Sub

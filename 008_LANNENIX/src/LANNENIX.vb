@@ -80,6 +80,8 @@ Public Class LANNENIX
                 fr.Tag = 0
             Case "历史记录"
                 fr = New Frm_Event
+            Case "模块校准" ' the 21 calibration words at 9000, named by their registers
+                fr = New AdjustPage(Enumerable.Range(9000, 21).Select(Function(a) CStr(a)).ToArray(), JZCSData, JZDataBuf, 9000, T("写入校准值", "寫入校準值", "Write Calibration"))
             Case Else
                 If e.Node.Parent Is Nothing Then
                 ElseIf e.Node.Parent.Name = "保护参数设置" Then

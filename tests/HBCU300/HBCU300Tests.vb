@@ -71,6 +71,44 @@ Public Class HBCU300Tests
     End Sub
 
     <Fact>
+    Public Sub TheProtectionNumberBoxesShowAndTakeTheControllerValues()
+        Common.ComCmd.RConfig = True
+        RunStep(3)
+        Open("总电压过高")
+        Dim box = Find(Of UserControl.EditConfig_)("EditConfig_6").Controls.OfType(Of NumericUpDown)().Single()
+        Assert.Equal(2900D, box.Value)
+        box.Value = 3100
+        Assert.Equal(3100L, Find(Of UserControl.EditConfig_)("EditConfig_6").CValue)
+    End Sub
+
+    <Fact>
+    Public Sub TheBmuScreenWritesNotTheRowsLeftAlone()
+        Common.ComCmd.RConfig = True
+        RunStep(3)
+        Open("BMU设置")
+        Open("BCU实时数据")
+        Common.ComCmd.WConfig = True
+        RunStep(4)
+        Assert.Equal("16 12 16 12 0 0", Unit.Command("get holding 2103 6"))
+    End Sub
+
+    <Fact>
+    Public Sub TheCalibrationNodeShowsAndWritesTheWordsAt9000()
+        Unit.Command("holding 9000-9020 1000")
+        Dim rows As Control = Open("模块校准").Controls(0)
+        RunStep(5)
+        Dim box = rows.Controls(4).Controls.OfType(Of NumericUpDown)().Single()
+        Dim t = Now.AddSeconds(3)
+        Do Until box.Value = 1000 OrElse Now > t
+            Application.DoEvents()
+        Loop
+        box.Value = 1050
+        CType(rows.Controls(0), Button).PerformClick()
+        Contr.Main_Cycle()
+        Assert.Equal("1000 1000 1000 1050", Unit.Command("get holding 9000 4"))
+    End Sub
+
+    <Fact>
     Public Sub AWrongPasswordWritesNothing()
         Common.ComCmd.RConfig = True
         RunStep(3)
