@@ -94,7 +94,6 @@ Public Class HBCU300Tests
 
     <Fact>
     Public Sub TheCalibrationNodeShowsAndWritesTheWordsAt9000()
-        Unit.Command("holding 9000-9020 1000")
         Dim rows As Control = Open("模块校准").Controls(0)
         RunStep(5)
         Dim box = rows.Controls(4).Controls.OfType(Of NumericUpDown)().Single()

@@ -152,9 +152,9 @@ Public Class HBMU300Tests
         Environment.SetEnvironmentVariable("STANDIN_CAN_PORT", port.ToString())
         ' Delete first, as the program's CopyAndReplaceFile does: copying over the library in place would
         ' rewrite the pages of the copy Mono has loaded, and the next call into it crashes.
-        Dim lib As String = Path.Combine(Path.GetDirectoryName(GetType(ControlCAN.VCI_CAN_OBJ).Module.FullyQualifiedName), "ControlCAN.dll")
-        File.Delete(lib)
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Chuangxin", "ControlCAN.dll"), lib)
+        Dim dll As String = Path.Combine(Path.GetDirectoryName(GetType(ControlCAN.VCI_CAN_OBJ).Module.FullyQualifiedName), "ControlCAN.dll")
+        File.Delete(dll)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Chuangxin", "ControlCAN.dll"), dll)
         OpenCan()
         Common.CAN = True
         Contr = New HBMU300.HBMU300("HBMU300")

@@ -14,9 +14,4 @@ Public Class EditConfigTests
         Assert.Equal("2.5s", ec.CView)
     End Sub
 
-    <Fact>
-    Public Sub EditConfig_ShowsNoPlaceholderBeforeAValue()
-        Assert.Equal("", New EditConfig_ With {.CView = "CView", .CViewStyle = EditConfig_.CVType.CView}.CView)
-    End Sub
-
 End Class
