@@ -75,6 +75,9 @@ Partial Public Class FrmMain
 
     Private Sub WriteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WriteToolStripMenuItem.Click
         If CurrentContr Is Nothing Then Exit Sub
+        ' 打开的页面先把界面上的值写回配置，密码框使它失效之前
+        ReadValueFlag = False
+        If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
         If showPassWordInput() Then ComCmd.WConfig = True
     End Sub
 
@@ -98,6 +101,8 @@ Partial Public Class FrmMain
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToolStripMenuItem.Click
         If CurrentContr Is Nothing Then Exit Sub
+        ReadValueFlag = False
+        If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
         Dim dlg As New SaveFileDialog With {.Filter = "*.hgm|*.hgm"}
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then CurrentContr.SaveFile(dlg.FileName)
     End Sub

@@ -155,18 +155,20 @@ Public Class JALLATIATests
     End Sub
 
     <Fact>
-    Public Sub WriteConfiguration_AsksForThePasswordAndWritesTheEdit()
+    Public Sub WriteConfiguration_AsksForThePasswordAndWritesTheEditLeftOnTheOpenScreen()
         Run(Sub()
             UsePort("HBAU200")
             f.TSM_HBAU200.PerformClick()
             Pump(Function() Not NorleNix.Common.notMatchVerFlag, 20)
+            f.ReadToolStripMenuItem.PerformClick()
+            Pump(Function() Shown.Contains("读取配置完成"), 30)
+            CType(NorleNix.Common.fr, HBAU200.Frm_Module).EditConfig_2.CValue = 5
             NorleNix.Common.OperatePower = 0
-            HBAU200.Define_HBAU200.BigConfig_2000.ConfigList(2).IndataValue = 77
             Password = "318"
             f.WriteToolStripMenuItem.PerformClick()
             Pump(Function() Shown.Contains("模块配置写入完成"), 60)
-            standInProc.StandardInput.WriteLine("get holding 2002")
-            Assert.Equal("77", standInProc.StandardOutput.ReadLine())
+            standInProc.StandardInput.WriteLine("get holding 2003")
+            Assert.Equal("5", standInProc.StandardOutput.ReadLine())
             End Sub)
     End Sub
 End Class
