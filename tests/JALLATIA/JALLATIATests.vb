@@ -171,4 +171,16 @@ Public Class JALLATIATests
             Assert.Equal("5", standInProc.StandardOutput.ReadLine())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Language_EnglishThenSimplifiedChinese_SwitchesTheMainWindowsMenus()
+        Dim c = Threading.Thread.CurrentThread.CurrentCulture, ui = Threading.Thread.CurrentThread.CurrentUICulture
+        Run(Sub()
+            f.英文EnglishToolStripMenuItem.PerformClick()
+            Assert.Equal("&File", f.FileMenu.Text)
+            f.简体中文CHSToolStripMenuItem.PerformClick()
+            Assert.Equal("文件(&F)", f.FileMenu.Text)
+            End Sub)
+        Threading.Thread.CurrentThread.CurrentCulture = c : Threading.Thread.CurrentThread.CurrentUICulture = ui
+    End Sub
 End Class
