@@ -104,7 +104,7 @@ Public Class LANNENIX
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
-        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
+        fr.AutoScrollPosition = New Point(0, 0)
     End Sub
 
     Private Shared Function Blocks() As BigConfig()

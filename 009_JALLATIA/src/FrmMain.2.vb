@@ -75,7 +75,7 @@ Partial Public Class FrmMain
 
     Private Sub WriteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WriteToolStripMenuItem.Click
         If CurrentContr Is Nothing Then Exit Sub
-        ' 打开的页面先把界面上的值写回配置，密码框使它失效之前
+        ' 先把打开页面上的值存入配置：对话框使页面失效时，它的 ReadValue 会把编辑改回读到的值（保存同此）
         ReadValueFlag = False
         If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
         If showPassWordInput() Then ComCmd.WConfig = True

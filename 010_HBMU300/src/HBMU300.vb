@@ -61,7 +61,7 @@ Public Class HBMU300
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
         fr.Show()
-        fr.AutoScrollPosition = New Point(0, 0) ' showing it scrolled it to its focused control
+        fr.AutoScrollPosition = New Point(0, 0)
     End Sub
 
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean

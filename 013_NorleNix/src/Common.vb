@@ -270,7 +270,8 @@ Public Class Common
     ''' <summary>
     ''' For a screen that TreeViewEvents opens maximized: under Mono, laid out in an area smaller than
     ''' designed, contents centred by their anchors moved off the left edge, out of reach. The designed
-    ''' size stays the area the screen scrolls over, and those contents stay where designed.
+    ''' size stays the area the screen scrolls over, and those contents stay where designed. Showing the
+    ''' screen scrolls it to its focused control, so the caller sets AutoScrollPosition to (0, 0) after Show.
     ''' </summary>
     Protected Shared Sub KeepDesignedPlace(ByVal f As Form)
         f.AutoScrollMinSize = f.ClientSize
