@@ -32,9 +32,10 @@ Public Module ParaSet_HBCU200
     Public AlarmType_C() As String = {"禁用", "一级故障报警", "二级故障报警", "三级故障报警"}
     Public AlarmType_TW() As String = {"禁用", "一級故障報警", "二級故障報警", "三級故障報警"}
     Public AlarmType_E() As String = {"Disable", "Level 1 Fault Alarm", "Level 2 Fault Alarm", "Level 3 Fault Alarm"}
-    Public AlarmAction_C() As String = {"仅报警", "限流", "断开继电器"}
-    Public AlarmAction_TW() As String = {"僅報警", "限流", "斷開繼電器"}
-    Public AlarmAction_E() As String = {"Alarm Only", "Limit Current", "Open Relay"}
+    ' Actions 3 and 4, used by the defaults (Initvalue_HBCU200), are named nowhere: they are listed by number.
+    Public AlarmAction_C() As String = {"仅报警", "限流", "断开继电器", "动作3", "动作4"}
+    Public AlarmAction_TW() As String = {"僅報警", "限流", "斷開繼電器", "動作3", "動作4"}
+    Public AlarmAction_E() As String = {"Alarm Only", "Limit Current", "Open Relay", "Action 3", "Action 4"}
 
     ' Frm_Event columns and buttons.
     Public EventCol_C() As String = {"序号", "事件类型", "事件", "时间", "总电压(V)", "SOC(%)", "电流(A)", "SOH(%)", "在线电芯数", "在线温感数", "平均电压(V)", "平均温度", "循环次数", "正极绝缘(kΩ)", "负极绝缘(kΩ)", "最高电压(V)", "最低电压(V)", "最高温度", "最低温度", "最高电压编号", "最低电压编号", "最高温度编号", "最低温度编号", "环境温度", "连接器最高温度", "连接器最高温度编号", "读历史记录", "清除历史记录"}

@@ -53,6 +53,24 @@ Public Class HBCU200Tests
     End Sub
 
     <Fact>
+    Public Sub Protection_NewControllerOpensOnItsDefaultAction()
+        ' A box while the screen opens is noted and the screen's rule taken away, else each box brings the next.
+        Dim boxes As New List(Of String)
+        Using watch As New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler watch.Tick, Sub()
+                                       For Each b As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToArray()
+                                           boxes.Add(b.Text)
+                                           Common.fr.Tag = Nothing
+                                       Next
+                                   End Sub
+            Dim f As Frm_BCU_Protect = Open("最大充电电流超限设置")
+            Assert.Empty(boxes)
+            Assert.Equal(4, f.ComboBox5.SelectedIndex)
+            Assert.Equal("动作4", f.ComboBox5.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EventLog_ReadIntoTheFormAndCleared()
         Dim f As Frm_Event = Open("历史记录")
         Dim grid = f.Controls.OfType(Of DataGridView).Single()
