@@ -176,7 +176,7 @@ Module Common_880
                 ' If no reply length is known (a function code other than 1, 3, 4, 5 or 6 with
                 ' ByteNum 0), this returns right after sending and does not wait for a reply.
                 ' ReadOK is False here.
-                If ByteNum = 0 Then Return ReadOK
+                If ByteNum = 0 Then GoTo Err_Pt
 
                 ReDim InDataBak(ByteNum - 1)
                 start_ticks = Now.Ticks
