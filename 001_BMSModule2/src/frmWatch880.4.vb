@@ -332,6 +332,7 @@ Partial Public Class frmWatch880
                 End If
             Else
                 Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+                Label57.BackColor = Color.White
             End If
 
             ''''故障
@@ -395,6 +396,7 @@ Partial Public Class frmWatch880
                 End If
             Else
                 Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+                Label10.BackColor = Color.White
             End If
 
             If BigConfig_2200.ConfigList(Config_2200.同步切换使能).ModValue = 1 Then
