@@ -221,7 +221,7 @@ Partial Public Class frm_Adjust
     ''' </summary>
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ShowPassWordInPutAdjust()
-
+        If WriteJZData <> 0 Then Return
 
         If RealTimeData(20) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
