@@ -98,6 +98,7 @@ Public Class cell
         Label42.ForeColor = _IndexForeColor
         Label23.BackColor = _valBackColor
         Label42.BackColor = _IndexBackColor
+        Me.ResumeLayout()
 
     End Sub
 
