@@ -633,6 +633,7 @@ Public Class FrmMain
 
         If VCI_InitCAN(m_devtype, userIndex, canindex, _initConfig) <> 1 Then
             MsgBox(Info(InfoStrIndex.初始化CAN错误))
+            VCI_CloseDevice(m_devtype, userIndex)
             Exit Sub
         End If
         ' m_connect is set before StartCAN, so after a failed start the next click takes the close
