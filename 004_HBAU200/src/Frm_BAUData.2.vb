@@ -53,7 +53,7 @@ Partial Public Class Frm_BAUData
     ''' <summary>
     ''' Sets every caption for the current Language. Simplified Chinese takes the first branch. Any
     ''' language other than Simplified or Traditional Chinese gets English. Traditional Chinese
-    ''' matches neither branch, so its static captions stay as designed.
+    ''' keeps its static captions as designed and sets only the captions read through GetStr.
     ''' </summary>
     Private Sub Linguister()
         If Language = _Language.简体中文 Then
@@ -267,6 +267,34 @@ Partial Public Class Frm_BAUData
             Label115.Text = "SD Card"
             Label98.Text = "Remaining Capacity"
             Label83.Text = "Total Capacity"
+        ElseIf Language = _Language.繁体中文 Then
+            LabelIn1.Text = GetStr(UseStr.可编程输入口1)
+            LabelIn2.Text = GetStr(UseStr.可编程输入口2)
+            LabelIn3.Text = GetStr(UseStr.可编程输入口3)
+            LabelIn4.Text = GetStr(UseStr.可编程输入口4)
+            LabelIn5.Text = GetStr(UseStr.可编程输入口5)
+            LabelIn6.Text = GetStr(UseStr.可编程输入口6)
+            LabelIn7.Text = GetStr(UseStr.可编程输入口7)
+            LabelIn8.Text = GetStr(UseStr.可编程输入口8)
+            LabelIn9.Text = GetStr(UseStr.可编程输入口9)
+            LabelIn10.Text = GetStr(UseStr.可编程输入口10)
+            LabelIn11.Text = GetStr(UseStr.可编程输入口11)
+            LabelIn12.Text = GetStr(UseStr.可编程输入口12)
+
+            LabelOut1.Text = GetStr(UseStr.可编程输出口1)
+            LabelOut2.Text = GetStr(UseStr.可编程输出口2)
+            LabelOut3.Text = GetStr(UseStr.可编程输出口3)
+            LabelOut4.Text = GetStr(UseStr.可编程输出口4)
+            LabelOut5.Text = GetStr(UseStr.可编程输出口5)
+            LabelOut6.Text = GetStr(UseStr.可编程输出口6)
+            LabelOut7.Text = GetStr(UseStr.可编程输出口7)
+            LabelOut8.Text = GetStr(UseStr.可编程输出口8)
+            LabelOut9.Text = GetStr(UseStr.可编程输出口9)
+            LabelOut10.Text = GetStr(UseStr.可编程输出口10)
+
+            Label57.Text = GetStr(UseStr.一级故障报警)
+            Label10.Text = GetStr(UseStr.二级故障报警)
+            Label1.Text = GetStr(UseStr.三级故障报警)
         End If
     End Sub
 
