@@ -347,7 +347,7 @@ Partial Public Class Frm_BcuData
             Label1.Text = GetStr(UseStr.三级故障报警)
 
 
-            Button1.Text = "Balanced Manual Start"
+            Button1.Text = "均衡手動開啟"
             Label127.Text = "是否允許合閘"
 
         Else
