@@ -130,7 +130,11 @@ Public Class frm_Adjust
         A = A + RealTimeData_BAU(85)
         ' Both factors must pass before anything is queued. A rejection of either exits with no
         ' write.
-        JZDataBuf(0) = Cint32(JZCSData(0)) * Cint32(NumericUpDown19.Value) / Cint32(A)
+        Try
+            JZDataBuf(0) = Cint32(JZCSData(0)) * Cint32(NumericUpDown19.Value) / Cint32(A)
+        Catch ex As Exception
+            JZDataBuf(0) = 0
+        End Try
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             Err.SetError(NumericUpDown19, "")
         Else
@@ -142,7 +146,11 @@ Public Class frm_Adjust
         B = RealTimeData_BAU(88)
         B = B * 65536
         B = B + RealTimeData_BAU(87)
-        JZDataBuf(1) = Cint32(JZCSData(1)) * Cint32(NumericUpDown5.Value) / Cint32(B)
+        Try
+            JZDataBuf(1) = Cint32(JZCSData(1)) * Cint32(NumericUpDown5.Value) / Cint32(B)
+        Catch ex As Exception
+            JZDataBuf(1) = 0
+        End Try
         If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
             Err.SetError(NumericUpDown5, "")
         Else
