@@ -123,6 +123,10 @@ Public Class Frm_RealTimeData
                 Next
 
                 DataGridView1.ColumnCount = 34 + BmuCellNumTotal + BmuTempNumTotal
+                For Each Column As DataGridViewColumn In DataGridView1.Columns
+                    Column.SortMode = DataGridViewColumnSortMode.NotSortable
+                    Column.FillWeight = 5
+                Next
 
                 Dim colIndex As Integer = 34
                 Dim cout As Integer = 0
