@@ -479,7 +479,7 @@ Module WorkMain_HBCU200
             ExitButtonShow(False)
             Return False
         End If
-
+        Return True
     End Function
     ''' <summary>
     ''' The blocks are read in a fixed order, and 4500 is read only when compatibleVersion is 19 or
