@@ -121,6 +121,7 @@ Public Class FrmBmuDetail
             If voltOffset + i >= 500 Then
                 cell_volt_list(i).Visible = False
             Else
+                cell_volt_list(i).Visible = True
                 cell_volt_list(i).CellVal = GetCellValue(BmuCellData(voltOffset + i))
                 cell_volt_list(i).CellIndex = CStr(i + 1) & "#"
                 ' Balancing flags use the same packing per absolute cell from word 15; set bits
@@ -152,6 +153,7 @@ Public Class FrmBmuDetail
             If tempOffset + i >= 500 Then
                 cell_temp_list(i).Visible = False
             Else
+                cell_temp_list(i).Visible = True
                 cell_temp_list(i).CellVal = GetTempValue(BmuTempData(tempOffset + i))
                 cell_temp_list(i).CellIndex = CStr(i + 1) & "#"
             End If
