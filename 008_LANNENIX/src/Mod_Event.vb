@@ -122,7 +122,6 @@ Module Mod_Event
             ReDim Mod_Event.EventRecord(-1)
             Return True
         End If
-        ReDim Mod_Event.EventRecord(Mem_Ptr - 1)
 
         ' The records start two registers past EventAddr, after the header. Mem_Ptr * OneMemLen is
         ' Int16 arithmetic, so Mem_Ptr must stay at or below 1023 or it overflows. For example,
@@ -130,6 +129,7 @@ Module Mod_Event
         If ReadWriteData(Common.ModAddr, 3, EventAddr + 2 + 0, Mem_Ptr * OneMemLen, 0, 10, 90) = False Then
             Return False
         End If
+        ReDim Mod_Event.EventRecord(Mem_Ptr - 1)
         Mem = 0
         ' Each record is OneMemLen (32) registers, and the offsets follow Event_Index, where 总数 =
         ' 32.
