@@ -539,6 +539,7 @@ L0:
         Catch ex As Exception
             Com.DropDownWidth = MaxLen
         End Try
+        Graph.Dispose()
 
     End Sub
     ''' <summary>
@@ -926,6 +927,9 @@ L1:  '系统出错
             Return False
         End If
 
+        Tmr_Rxd_Flag = False
+        Tmr_Rxd.Interval = 100
+        Tmr_Rxd.Enabled = True
         Do While Not Tmr_Rxd_Flag
             Application.DoEvents()
         Loop
