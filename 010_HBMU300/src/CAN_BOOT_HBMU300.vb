@@ -157,6 +157,7 @@ Public Module CAN_BOOT_HBMU300
         End If
 
         If VCI_InitCAN(_CAN_DeviceType, _CAN_DeviceInd, _CAN_CANInd, init_config) <> 1 Then      '初始化通道
+            VCI_CloseDevice(_CAN_DeviceType, _CAN_DeviceInd)
             Return False
         End If
         ' ubForce stays 0 unless the device is type 20 or 21, so only those call VCI_SetReference,
