@@ -309,6 +309,7 @@ Public Module Common_HBMU300
                 ' &H1312D00 ticks is 20,000,000 × 100 ns, a 2 s reply timeout for USB and serial.
                 Tmr = Now.Ticks
                 If USB_Com = True Then
+                    Dim UsbRxdTimeout As Boolean = False
                     Do
                         If ReadReport(sndData) = True Then
                             ' A report with bytes 1 to 6 all zero is read once more after 200 ms,
@@ -322,10 +323,20 @@ Public Module Common_HBMU300
                         Else
                             If Now.Ticks - Tmr > &H1312D00 Then
                                 debugPrint("接收超时", False)
+                                UsbRxdTimeout = True
                                 Exit Do
                             End If
                         End If
                     Loop
+                    If UsbRxdTimeout = True Then
+                        tryCount1 -= 1
+                        If tryCount1 <= 0 Then
+                            ReadWriteSuccess = False
+                            Exit Do
+                        Else
+                            Continue While
+                        End If
+                    End If
                 Else
                     If TCP_IP = False Then
                         ' Busy-waits until exactly the reply length is buffered. After 2 s one
