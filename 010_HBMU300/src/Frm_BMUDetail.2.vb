@@ -149,12 +149,12 @@ Partial Public Class Frm_BMUDetail
                     End If
                 Next
                 ' With no valid cell, counts is 0 and the Double division yields NaN instead of
-                ' throwing. The text check below turns that into "---".
+                ' throwing. The NaN check below turns that into "---".
                 Dim aver As Double = sumValue / counts
                 Dim temp As Double = Math.Round(aver, 3)
                 Me.Label41.Text = temp
-                ' This matches NaN only when the current culture formats it with this text.
-                If Label41.Text = "非数字" Then
+                ' This matches NaN under any culture.
+                If Double.IsNaN(temp) Then
                     Label41.Text = "---"
                 End If
 
@@ -344,17 +344,17 @@ Partial Public Class Frm_BMUDetail
                         Me.Label52.Text = b1
                     End If
 
-                    ' Unlike the display loops, this average covers all 64 byte slots regardless
-                    ' of totalSum. Readings that GetTempValue reports as "++++" or "####" are left
+                    ' Like the display loops, this average covers only the byte slots below
+                    ' totalSum. Readings that GetTempValue reports as "++++" or "####" are left
                     ' out of both the sum and the count.
                     Dim sumValue1 As Double = 0
                     Dim counts1 As Integer = 0
                     For i As Integer = 0 To 31
-                        If (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
+                        If i * 2 < totalSum AndAlso (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
                             sumValue1 = sumValue1 + CDbl(GetTempValue(RealTimeData(tempOffset + i) And &HFF))
                             counts1 = counts1 + 1
                         End If
-                        If (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
+                        If i * 2 + 1 < totalSum AndAlso (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
                             sumValue1 = sumValue1 + CDbl(GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))))
                             counts1 = counts1 + 1
                         End If
@@ -362,7 +362,7 @@ Partial Public Class Frm_BMUDetail
                     Dim aver1 As Double = sumValue1 / counts1
                     Dim temp1 As Double = Math.Round(aver1, 0)
                     Me.Label55.Text = temp1
-                    If Label55.Text = "非数字" Then
+                    If Double.IsNaN(temp1) Then
                         Label55.Text = "---"
                     End If
 
@@ -372,7 +372,7 @@ Partial Public Class Frm_BMUDetail
                     ' is 8 and the cell turns LightCoral.
                     If CheckBox67.Checked = False Then
                         For i As Integer = 0 To 31
-                            If (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
+                            If i * 2 < totalSum AndAlso (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
                                 If Math.Abs(CDbl(GetTempValue(RealTimeData(tempOffset + i) And &HFF)) - minTempVal) > OverallTD Then
                                     Dim c = DirectCast(Me.Panel3.Controls(2 * i), cell)
                                     c.CellIndexBackColor = Color.LightCoral
@@ -387,7 +387,7 @@ Partial Public Class Frm_BMUDetail
                                     c.CellIndexBackColor = Color.DeepSkyBlue
                                 End If
                             End If
-                            If (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
+                            If i * 2 + 1 < totalSum AndAlso (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
                                 If Math.Abs(CDbl(GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8)))) - minTempVal) > OverallTD Then
                                     Dim c = DirectCast(Me.Panel3.Controls(2 * i + 1), cell)
                                     c.CellIndexBackColor = Color.LightCoral
@@ -408,7 +408,7 @@ Partial Public Class Frm_BMUDetail
                     ' instead of the live minimum.
                     If CheckBox67.Checked = True Then
                         For i As Integer = 0 To 31
-                            If (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
+                            If i * 2 < totalSum AndAlso (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "++++") And (GetTempValue(RealTimeData(tempOffset + i) And &HFF) <> "####") Then
                                 If Math.Abs(CDbl(GetTempValue(RealTimeData(tempOffset + i) And &HFF)) - CustomOverallTD) > OverallTD Then
                                     Dim c = DirectCast(Me.Panel3.Controls(2 * i), cell)
                                     c.CellIndexBackColor = Color.LightCoral
@@ -423,7 +423,7 @@ Partial Public Class Frm_BMUDetail
                                     c.CellIndexBackColor = Color.DeepSkyBlue
                                 End If
                             End If
-                            If (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
+                            If i * 2 + 1 < totalSum AndAlso (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "++++") And (GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8))) <> "####") Then
                                 If Math.Abs(CDbl(GetTempValue((CUShort(RealTimeData(tempOffset + i) >> 8)))) - CustomOverallTD) > OverallTD Then
                                     Dim c = DirectCast(Me.Panel3.Controls(2 * i + 1), cell)
                                     c.CellIndexBackColor = Color.LightCoral
