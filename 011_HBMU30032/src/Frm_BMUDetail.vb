@@ -99,6 +99,7 @@ Partial Public Class Frm_BMUDetail
                 ' seeds the maximum with 0, so any valid reading replaces it.
                 If GetCellValue(RealTimeData(voltOffset + 0)) <> "++++" And GetCellValue(RealTimeData(voltOffset + 0)) <> "####" Then
                     maxVoltVal = GetCellValue(RealTimeData(voltOffset + 0))
+                    Label38.Text = "1#"
                 Else
                     maxVoltVal = 0
                 End If
@@ -119,6 +120,7 @@ Partial Public Class Frm_BMUDetail
             If Me.Panel2.Controls.Count > 0 Then
                 If GetCellValue(RealTimeData(voltOffset + 0)) <> "++++" And GetCellValue(RealTimeData(voltOffset + 0)) <> "####" Then
                     minVoltVal = GetCellValue(RealTimeData(voltOffset + 0))
+                    Label39.Text = "1#"
                 Else
                     ' When the first cell is invalid, 1000 seeds the minimum above any valid
                     ' reading.
