@@ -391,11 +391,11 @@ Public Class Common
 
         If exceptionFlag = True And debugException Then
             Try
-                If FileLen(pathException) > 0.5 * 1024 * 1024 Then
+                If pathException <> "" AndAlso FileLen(pathException) > 0.5 * 1024 * 1024 Then
                     FileCopy(pathException, pathException + Format(Now(), "yyyyMMddHHmmss").ToString + ".txt")
                     File.Create(pathException).Dispose()
                 End If
-                File.AppendAllText(pathException, msg + vbCrLf)
+                If pathException <> "" Then File.AppendAllText(pathException, msg + vbCrLf)
                 If File.Exists(path) Then
                     If FileLen(path) > 0.5 * 1024 * 1024 Then
                         FileCopy(path, path + Format(Now(), "yyyyMMddHHmmss").ToString + ".txt")
