@@ -96,6 +96,7 @@ Public Class ModbusTCP
                 Return False
             End If
 
+            If tcpAsyCl IsNot Nothing Then tcpAsyCl.Close()
             tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             ' These timeouts govern only the synchronous Send and Receive calls. The Begin calls
             ' ignore them.
@@ -302,7 +303,7 @@ Public Class ModbusTCP
                 End While
                 '-----------------------
 
-                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), Nothing)
+                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), tcpAsyCl)
 
                 '异步接收
                 '长度计算
@@ -347,6 +348,8 @@ Public Class ModbusTCP
                     ' Connect is asynchronous, so this returns before the socket is usable, and
                     ' the current request is not resent.
                     Connect()
+                Else
+                    CallReturnInfo(ID:=write_data(7), funNum:=write_data(7), InfoNum:=5)                  '读取操作失败
                 End If
             End Try
         End If
@@ -358,6 +361,11 @@ Public Class ModbusTCP
         If Not result.IsCompleted Then
             CallReturnInfo(ID:=&HFF, funNum:=&HFF, InfoNum:=4)                  '发送命令失败
         End If
+        Try
+            CType(result.AsyncState, Socket).EndSend(result)
+        Catch ex As Exception
+            CallReturnInfo(ID:=&HFF, funNum:=&HFF, InfoNum:=4)                  '发送命令失败
+        End Try
     End Sub
 
     ''' <summary>
@@ -368,6 +376,16 @@ Public Class ModbusTCP
     Private Sub OnReceive(ByVal result As IAsyncResult)
         If Not result.IsCompleted Then
             ReadSuccess = False
+            CallReturnInfo(ID:=&HFF, funNum:=&HFF, InfoNum:=5)                  '轮询读取操作失败
+            Exit Sub
+        End If
+        ' No bytes, or a receive that ended in an error, publishes nothing.
+        Dim n As Integer = 0
+        Try
+            n = CType(result.AsyncState, Socket).EndReceive(result)
+        Catch ex As Exception
+        End Try
+        If n = 0 Then
             CallReturnInfo(ID:=&HFF, funNum:=&HFF, InfoNum:=5)                  '轮询读取操作失败
             Exit Sub
         End If
