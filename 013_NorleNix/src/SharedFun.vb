@@ -40,6 +40,8 @@ Public Class SharedFun
             Com.DropDownWidth = newWidth
         Catch ex As Exception
             Com.DropDownWidth = newWidth
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
@@ -122,9 +124,9 @@ Public Class SharedFun
                 If ShortFlag Then
                     ' bar is kPa / 100 and psi is kPa * 0.145. 300 gives "300kPa , 3.0 bar , 43.5
                     ' Psi". Without ShortFlag the same value gives "3.00 bar , 43.50 Psi".
-                    Return (GetMonitorValue(PressValue) + "kPa , " + Format(PressValue / 100, "0.0") + " bar , " + Format(PressValue * 0.145, "0.0") + " Psi")
+                    Return (GetMonitorValue(PressValue) + "kPa , " + Format(Cint16(PressValue) / 100, "0.0") + " bar , " + Format(Cint16(PressValue) * 0.145, "0.0") + " Psi")
                 Else
-                    Return (GetMonitorValue(PressValue) + "kPa , " + Format(PressValue / 100, "0.00") + " bar , " + Format(PressValue * 0.145, "0.00") + " Psi")
+                    Return (GetMonitorValue(PressValue) + "kPa , " + Format(Cint16(PressValue) / 100, "0.00") + " bar , " + Format(Cint16(PressValue) * 0.145, "0.00") + " Psi")
                 End If
 
             End If
@@ -335,9 +337,9 @@ Public Class SharedFun
             iTemp = CLng(SourceNum * 10) / 10
             If Flag = Add_Cut.进位 Then
                 If (SourceNum - iTemp) > 0 Then
-                    Return (iTemp + 1)
+                    Return (Format(iTemp + 0.1, "0.0"))
                 Else
-                    Return (iTemp)
+                    Return (Format(iTemp, "0.0"))
                 End If
             Else
                 Return (Format(iTemp, "0.0"))
