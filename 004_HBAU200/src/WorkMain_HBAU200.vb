@@ -514,6 +514,7 @@ Module WorkMain_HBAU200
             ExitButtonShow(False)
             Return False
         End If
+        Return True
     End Function
     ''' <summary>
     ''' Reads the four blocks in a fixed order: 2000, 2200, 2300, 2400. The first failure hides the

@@ -492,7 +492,7 @@ Module WorkMain_HBCU100
             Exit Function
         End If
 
-
+        Return True
     End Function
 
     ''' <summary>

@@ -392,7 +392,7 @@ Module WorkMain_HBCU300
             ExitButtonShow(False)
             Return False
         End If
-
+        Return True
     End Function
 
 
