@@ -90,11 +90,10 @@ Module Mod_Event
         ' or range.
         If LoopNum < 0 OrElse LoopNum > TotalData Then Exit Function
 
-        ReDim EventRecord(TotalData - 1)
-
-        ' Records follow directly after the two header registers. EventRecord is already resized
-        ' here, so a failed read leaves it sized but blank.
+        ' Records follow directly after the two header registers. EventRecord is resized only
+        ' after they are read, so a failed read keeps the previous records.
         If ReadWriteData(NorleNix.Common.ModAddr, 3, EventAddr + 2, EventLen * TotalData, 0, 10, 90) = False Then Exit Function
+        ReDim EventRecord(TotalData - 1)
         RecIndex = 0
 		For PTMPos = 0 To (TotalData * EventLen) - 1 Step EventLen
             ' The first register's high byte is the event type and its low byte the item within

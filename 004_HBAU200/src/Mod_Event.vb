@@ -18,9 +18,8 @@ Module Mod_Event
     Public Function ReadEventlogFV1() As Boolean
         If Not ReadWriteData(ModAddr, 3, EventAddr, 2, 0, -1, 100) Then Return False
         Dim n As Integer = Math.Min(CInt(InData(0)), (EventCount - 2) \ RecLen)
+        If n > 0 AndAlso Not ReadWriteData(ModAddr, 3, EventAddr + 2, n * RecLen, 0, 10, 90) Then Return False
         ReDim EventRecord(Math.Max(n, 1) - 1)
-        If n = 0 Then Return True
-        If Not ReadWriteData(ModAddr, 3, EventAddr + 2, n * RecLen, 0, 10, 90) Then Return False
         For j As Integer = 0 To n - 1
             Dim i As Integer = j * RecLen
             EventRecord(j).EventType = SharedFun.GetLanString(InData(i) >> 8, Event_Type_C, Event_Type_TW, Event_Type_E)

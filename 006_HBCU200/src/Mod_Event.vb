@@ -133,11 +133,10 @@ Public Module Mod_Event
         If Reclen = 0 Then                                                      '无事件 no event
             ReDim EventRecord(0)
             Return True
-        Else
-            ReDim EventRecord(Reclen - 1)
         End If
         '先读取数据内容　read the concent of the data
         If Not ReadWriteData(ModAddr, 3, EventAddr + 2, (Datalen - 2) * Reclen, 0, 10, 90) Then Return False
+        ReDim EventRecord(Reclen - 1)
         j = 0
         ' This format has Datalen - 2 words a record (no connector temperature), as read above, and
         ' Event_Index values are offsets within it. Reclen * Datalen is Int16 arithmetic, so a count
@@ -228,11 +227,10 @@ Public Module Mod_Event
         If Reclen = 0 Then                                                      '无事件 no event
             ReDim EventRecord(0)
             Return True
-        Else
-            ReDim EventRecord(Reclen - 1)
         End If
         '先读取数据内容　read the concent of the data
         If Not ReadWriteData(ModAddr, 3, EventAddr + 2, Datalen * Reclen, 0, 10, 90) Then Return False
+        ReDim EventRecord(Reclen - 1)
         j = 0
         For i = 0 To Reclen * Datalen - 1 Step Datalen
             '事件类型 event type
