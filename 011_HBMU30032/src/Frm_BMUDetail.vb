@@ -158,12 +158,12 @@ Partial Public Class Frm_BMUDetail
                 End If
             Next
             ' When no cell is valid this is 0 / 0, which gives NaN rather than an exception. The
-            ' check below replaces the culture's NaN text with the placeholder.
+            ' NaN check below shows the placeholder instead.
             voltAvg = voltAvgSum / voltelementCount
             Try
                 avgVolt = Math.Round(voltAvg, 3)
                 Label41.Text = avgVolt
-                If (Label41.Text = "非数字" Or Label41.Text.StartsWith("不是")) Then
+                If Double.IsNaN(avgVolt) Then
                     Label41.Text = "---"
                 End If
             Catch ex As Exception
@@ -342,11 +342,11 @@ Partial Public Class Frm_BMUDetail
                 Dim n_tempAvg2 As Int32
                 For n_tempAvg2 = 0 To 15
 
-                    If GetTempValue(RealTimeData(tempOffset + n_tempAvg2) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + n_tempAvg2) And &HFF) <> "####" Then
+                    If n_tempAvg2 * 2 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + n_tempAvg2) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + n_tempAvg2) And &HFF) <> "####" Then
                         tempAvgSum = tempAvgSum + GetTempValue(RealTimeData(tempOffset + n_tempAvg2) And &HFF)
                         tempelementCount = tempelementCount + 1
                     End If
-                    If GetTempValue(RealTimeData(tempOffset + n_tempAvg2) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + n_tempAvg2) >> 8) <> "####" Then
+                    If n_tempAvg2 * 2 + 1 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + n_tempAvg2) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + n_tempAvg2) >> 8) <> "####" Then
                         tempAvgSum = tempAvgSum + GetTempValue(RealTimeData(tempOffset + n_tempAvg2) >> 8)
                         tempelementCount = tempelementCount + 1
                     End If
@@ -357,7 +357,7 @@ Partial Public Class Frm_BMUDetail
                 Try
                     avgTemp = Math.Round(tempAvg, 2)
                     Label55.Text = avgTemp
-                    If (Label55.Text = "非数字" Or Label55.Text.StartsWith("不是")) Then
+                    If Double.IsNaN(avgTemp) Then
                         Label55.Text = "---"
                     Else
                         Label55.Text = avgTemp
@@ -373,7 +373,7 @@ Partial Public Class Frm_BMUDetail
                 If CheckBox67.Checked = False Then
                     For ioTemp = 0 To 15
 
-                        If GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "####" Then
+                        If ioTemp * 2 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "####" Then
                             ' Unlike the voltage loop, this one also resets cells within the
                             ' threshold to DeepSkyBlue, so a cell that recovers loses its
                             ' highlight on the next tick. Invalid readings are reset only when
@@ -393,7 +393,7 @@ Partial Public Class Frm_BMUDetail
                             End If
                         End If
 
-                        If GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "####" Then
+                        If ioTemp * 2 + 1 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "####" Then
                             If Math.Abs(GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) - minTempVal) > OverallTD Then
                                 Dim temp As cell = DirectCast(Me.Panel3.Controls(2 * ioTemp + 1), cell)
                                 temp.CellIndexBackColor = Color.LightCoral
@@ -414,7 +414,7 @@ Partial Public Class Frm_BMUDetail
                 If CheckBox67.Checked = True Then
 
                     For ioTemp = 0 To 15
-                        If GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "####" Then
+                        If ioTemp * 2 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) <> "####" Then
                             If Math.Abs(GetTempValue(RealTimeData(tempOffset + ioTemp) And &HFF) - CustomOverallTD) > OverallTD Then
                                 Dim temp As cell = DirectCast(Me.Panel3.Controls(2 * ioTemp), cell)
                                 temp.CellIndexBackColor = Color.LightCoral
@@ -429,7 +429,7 @@ Partial Public Class Frm_BMUDetail
                             End If
                         End If
 
-                        If GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "####" Then
+                        If ioTemp * 2 + 1 < totalSum AndAlso GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "++++" And GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) <> "####" Then
                             If Math.Abs(GetTempValue(RealTimeData(tempOffset + ioTemp) >> 8) - CustomOverallTD) > OverallTD Then
                                 Dim temp As cell = DirectCast(Me.Panel3.Controls(2 * ioTemp + 1), cell)
                                 temp.CellIndexBackColor = Color.LightCoral
