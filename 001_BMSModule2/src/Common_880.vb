@@ -453,7 +453,7 @@ Err_Pt:
                 End If
                 Ln = Now.Ticks
                 If USB_Com Then
-
+                    Dim UsbRxdTimeout As Boolean = False
                     Do
                         If USB_HID.ReadReport(OutData) Then
                             ' An all-zero header is read again once after 200 ms.
@@ -468,9 +468,14 @@ Err_Pt:
                         If Now.Ticks - Ln > 20000000 Then
                             '没有收到返回包
                             debugPrint("接收超时", False)
+                            UsbRxdTimeout = True
                             Exit Do
                         End If
                     Loop
+                    If UsbRxdTimeout Then
+                        ByteNum -= 1
+                        If ByteNum <= 0 Then Exit Do Else Continue Do
+                    End If
                 Else
                     Do Until COM.BytesToRead = OutData.Length
                         If Now.Ticks - Ln > 20000000 Then

@@ -665,6 +665,7 @@ comerr:
                 L = Now.Ticks
 
                 If USB_Com = True Then
+                    Dim UsbRxdTimeout As Boolean = False
                     Do
                         If USB_HID.ReadReport(OutData) = True Then
                             ' If bytes 1..6 are all zero, the report is read once more after 200
@@ -679,10 +680,16 @@ comerr:
                             Exit Do
                         ElseIf Now.Ticks - L > 10000000 * 2 Then
                             debugPrint("接收超时")
+                            UsbRxdTimeout = True
                             Exit Do
                         End If
 
                     Loop
+                    If UsbRxdTimeout Then
+                        RetryNum -= 1
+                        If RetryNum <= 0 Then GoTo comerr
+                        Continue Do
+                    End If
                 ElseIf TCP_IP = False Then
                     ' This waits up to 2 s without DoEvents, so the window does not repaint during
                     ' it.

@@ -812,7 +812,9 @@ L0:
                 ' 20,000,000 ticks is 2 s.
                 If Now.Ticks - TimeLong > 20000000 Then
                     debugPrint("接收超时")
-                    Exit Do
+                    ReTryNum = ReTryNum - 1
+                    If ReTryNum <= 0 Then GoTo L1
+                    GoTo L02
                 End If
 
             Loop

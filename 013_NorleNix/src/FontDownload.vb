@@ -414,14 +414,21 @@ Partial Public Class Common
                 End If
                 StartTicks = Now.Ticks
                 If Common.USB_Com Then
+                    Dim UsbRxdTimeout As Boolean = False
                     Do
                         If USB_HID.ReadReport(SendBytes) Then Exit Do
                         ' 20,000,000 ticks of 100 ns each is 2 seconds.
                         If Now.Ticks - StartTicks > 20000000 Then
                             Common.debugPrint("接收超时", False)
+                            UsbRxdTimeout = True
                             Exit Do
                         End If
                     Loop
+                    If UsbRxdTimeout Then
+                        RetryNum -= 1
+                        If RetryNum <= 0 Then Exit Do
+                        Continue Do
+                    End If
                 Else
                     ' The wait ends early only when exactly the expected reply length is buffered.
                     ' Anything else runs to the timeout and costs one retry.
