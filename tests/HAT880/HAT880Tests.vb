@@ -116,6 +116,18 @@ Public Class HAT880Tests
     End Sub
 
     <Fact>
+    Public Sub Calibration_AQueuedBlockIsNotReplacedByTheS2SetButton()
+        ' The S2 set button (offset 4) replaced a queued nine-entry block before it was written.
+        Dim f As frm_Adjust = Open(2, 1)
+        Common.JZCSFlag = True
+        RealTimeData(20) = 400
+        JZDataBuf = New Integer(8) {}
+        Common.ComCmd.WriteJZData = 4 + Addr_Adjust_9000
+        Run(f, "Button13_Click")
+        Assert.Equal(9, JZDataBuf.Length)
+    End Sub
+
+    <Fact>
     Public Sub EventLog_ReadIntoTheFormThenCleared()
         Dim f As Frm_Event = Open(1, 3)
         Assert.True(Mod_Event.ReadEventlogF())

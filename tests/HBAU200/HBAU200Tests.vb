@@ -91,6 +91,19 @@ Public Class HBAU200Tests
     End Sub
 
     <Fact>
+    Public Sub Calibration_SetAllRefusesASensorThatReadsZero()
+        ' Sensor 2 reading 0 made its factor infinite, and storing it threw.
+        Assert.Equal("ok", Unit.Command("holding 87 0 0"))
+        Contr.TreeViewEvents(New TreeViewEventArgs(Node(2, 0)))
+        RunStep(2)
+        RunStep(5)
+        Dim f As frm_Adjust = Common.fr
+        f.NumericUpDown19.Value = 10000
+        f.Button27.PerformClick()
+        Assert.Equal(0, CInt(Common.ComCmd.WriteJZData))
+    End Sub
+
+    <Fact>
     Public Sub EventLog_ReadNewestFirstIntoTheFormThenCleared()
         Contr.TreeViewEvents(New TreeViewEventArgs(Node(1, 1)))
         Assert.True(ReadEventlogFV1())

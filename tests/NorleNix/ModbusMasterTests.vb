@@ -65,4 +65,25 @@ Public Class ModbusMasterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ReadWriteData_FailsWhenThePeerClosesInsteadOfAnswering()
+        ' The closed connection's empty receive was taken for a reply of zeros.
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim server = Threading.Tasks.Task.Run(
+            Sub()
+                Using c = listener.AcceptTcpClient(), s = c.GetStream()
+                    s.Read(New Byte(11) {}, 0, 12)
+                End Using
+            End Sub)
+        ConnectTo(CType(listener.LocalEndpoint, IPEndPoint).Port)
+        Common.TestConnect = True
+        Try
+            Assert.False(Common.ReadWriteData(1, 3, 2000, 2))
+        Finally
+            Common.TestConnect = False
+            server.Wait() : listener.Stop() : Common.TCPClient.DisConnect()
+        End Try
+    End Sub
+
 End Class
