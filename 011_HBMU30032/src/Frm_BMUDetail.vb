@@ -458,19 +458,19 @@ Partial Public Class Frm_BMUDetail
                 Label54.Text = "20" & ContrMonitorHardVersionDate
             End If
 
-            Dim vertionDate As Int32
+            Dim boxIndex As Int32
             ' RealTimeData(51) sets how many of checkBoxs1_64 are usable, and the rest are
             ' disabled and unchecked every tick. When it is 0 the first loop does nothing and
             ' every box is disabled.
-            For vertionDate = 0 To RealTimeData(51) - 1
-                If checkBoxs1_64(vertionDate).Enabled = False Then
-                    checkBoxs1_64(vertionDate).Enabled = True
+            For boxIndex = 0 To RealTimeData(51) - 1
+                If checkBoxs1_64(boxIndex).Enabled = False Then
+                    checkBoxs1_64(boxIndex).Enabled = True
                 End If
             Next
 
-            For vertionDate = RealTimeData(51) To checkBoxs1_64.Length - 1
-                checkBoxs1_64(vertionDate).Enabled = False
-                checkBoxs1_64(vertionDate).Checked = False
+            For boxIndex = RealTimeData(51) To checkBoxs1_64.Length - 1
+                checkBoxs1_64(boxIndex).Enabled = False
+                checkBoxs1_64(boxIndex).Checked = False
             Next
 
             ' The panels are rebuilt when the configured cell counts (entries 17 and 18) or sensor
