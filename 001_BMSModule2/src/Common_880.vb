@@ -317,7 +317,7 @@ Err_Pt:
         Dim i As UInt16
         ReDim OutData(0)
         Dim StartPos As UInt16
-        Dim ByteNum As Byte
+        Dim RetryNum As Byte
         Dim GetNum As Byte  '从收到的包中，收到有效数据所在的开始点
         Dim DL1 As UInt16
         Dim ReadOk As Boolean
@@ -328,8 +328,8 @@ Err_Pt:
         Dim StartDL As Integer
         Dim posTemp As Integer
         StartPos = 0
-        ' ByteNum here counts the remaining attempts per chunk, three in all.
-        ByteNum = &H3
+        ' RetryNum counts the remaining attempts per chunk, three in all.
+        RetryNum = &H3
         GetNum = &H3
         Mvnum = 0
         DL1 = &H34
@@ -473,8 +473,8 @@ Err_Pt:
                         End If
                     Loop
                     If UsbRxdTimeout Then
-                        ByteNum -= 1
-                        If ByteNum <= 0 Then Exit Do Else Continue Do
+                        RetryNum -= 1
+                        If RetryNum <= 0 Then Exit Do Else Continue Do
                     End If
                 Else
                     Do Until COM.BytesToRead = OutData.Length
@@ -487,8 +487,8 @@ Err_Pt:
                     If COM.BytesToRead = OutData.Length Then
                         COM.Read(OutData, 0, OutData.Length)
                     Else
-                        ByteNum -= 1
-                        If ByteNum <= 0 Then
+                        RetryNum -= 1
+                        If RetryNum <= 0 Then
                             Exit Do
                         Else
                             Continue Do
@@ -512,8 +512,8 @@ Err_Pt:
                     Exit Do
                 End If
 
-                ByteNum -= 1
-                If ByteNum <= 0 Then Exit Do
+                RetryNum -= 1
+                If RetryNum <= 0 Then Exit Do
             Loop
             If ReadOk = False Then Exit Do
             ' Advances by one chunk. The outer loop ends on the last, shorter chunk or on the
