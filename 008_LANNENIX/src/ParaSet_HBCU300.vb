@@ -20,7 +20,7 @@ Module ParaSet_HBCU300
     Public info_Text_TW() As String = {"提示", "寫入數據失敗", "密碼錯誤", "模塊配置寫入完成", "清除歷史記錄失敗", "清除歷史記錄成功", "讀歷史記錄失敗", "讀歷史記錄成功", "讀取數據失敗", "讀取配置完成"}
     Public info_Text_E() As String = {"Info", "Write data failed", "Password error", "Module config written", "Clear history failed", "History cleared", "Read history failed", "History read", "Read data failed", "Config read"}
 
-    ' The stored protection value is the list index (Frm_BCU_Protect.3.vb sets SelectedIndex from it).
+    ' The stored protection value is the list index (Frm_BCU_Protect.ReadValue.vb sets SelectedIndex from it).
     Public AlarmType_C() As String = {"禁止", "严重报警", "中度报警", "轻度报警"}
     Public AlarmType_E() As String = {"Disable", "Serious Alarm", "Moderate Alarm", "Mild Alarm"}
     Public AlarmAction_C() As String = {"仅报警", "限流", "断开继电器"}
