@@ -124,6 +124,7 @@ Public Class HAT880Tests
         JZDataBuf = New Integer(8) {}
         Common.ComCmd.WriteJZData = 4 + Addr_Adjust_9000
         Run(f, "Button13_Click")
+        Common.ComCmd.WriteJZData = 0 ' the queue is shared with the other parts' tests
         Assert.Equal(9, JZDataBuf.Length)
     End Sub
 
