@@ -174,8 +174,8 @@ Module Common_880
 
                 End If
                 ' If no reply length is known (a function code other than 1, 3, 4, 5 or 6 with
-                ' ByteNum 0), this returns right after sending and does not wait for a reply.
-                ' ReadOK is False here.
+                ' ByteNum 0), this ends right after sending, through Err_Pt, and does not wait for a
+                ' reply. ReadOK is False here.
                 If ByteNum = 0 Then GoTo Err_Pt
 
                 ReDim InDataBak(ByteNum - 1)
