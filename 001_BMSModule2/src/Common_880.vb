@@ -225,12 +225,12 @@ Module Common_880
                 If ModPos > 1 Then
                     ' Preserve keeps registers from earlier chunks; each chunk's values land at
                     ' offset MoveNum.
-                    ReDim Preserve InData(ModPos / 2 - 1 + MoveNum)
+                    ReDim Preserve InData((ModPos + 1) \ 2 - 1 + MoveNum)
                     If InDataBak(ByteNum - 2) = CRCL And InDataBak(ByteNum - 1) = CRCH Then
                         For i = 0 To ModPos - 1 Step 2
                             InData(i / 2 + MoveNum) = InDataBak(i + GetNum)
                             ' Registers are big-endian, so bytes 01 2C become 300.
-                            InData(i / 2 + MoveNum) = (InData(i / 2 + MoveNum) << 8) + InDataBak(i + GetNum + 1)
+                            If i + 1 < ModPos Then InData(i / 2 + MoveNum) = (InData(i / 2 + MoveNum) << 8) + InDataBak(i + GetNum + 1)
                         Next
                         ReadOK = True
                     End If

@@ -287,11 +287,11 @@ Module Common_HBCU300
                         ' InData grows with Preserve so each chunk lands after the previous ones.
                         ' Each pair of bytes is joined big-endian into one word, so 10 registers
                         ' at TempSLIndex 120 fill InData(120..129).
-                        ReDim Preserve Common.InData(TempSL2 / 2 - 1 + TempSLIndex)
+                        ReDim Preserve Common.InData((TempSL2 + 1) \ 2 - 1 + TempSLIndex)
                         If OutData(ByteNum - 2) = CRCL And OutData(ByteNum - 1) = CRCH Then
                             For t = 0 To TempSL2 - 1 Step 2
                                 Common.InData(t / 2 + TempSLIndex) = OutData(t + DataStartIndex)
-                                Common.InData(t / 2 + TempSLIndex) = (Common.InData(t / 2 + TempSLIndex) << 8) + OutData(t + DataStartIndex + 1)
+                                If t + 1 < TempSL2 Then Common.InData(t / 2 + TempSLIndex) = (Common.InData(t / 2 + TempSLIndex) << 8) + OutData(t + DataStartIndex + 1)
                             Next t
                             ResultOK = True
                         End If
@@ -303,11 +303,11 @@ Module Common_HBCU300
                         End If
                     End If
                 ElseIf TCP_IP = True Then
-                    ReDim Preserve Common.InData(TempSL2 / 2 - 1 + TempSLIndex)
+                    ReDim Preserve Common.InData((TempSL2 + 1) \ 2 - 1 + TempSLIndex)
                     Dim t As UInt16
                     For t = 0 To TempSL2 - 1 Step 2
                         Common.InData(t \ 2 + TempSLIndex) = OutData(t)
-                        Common.InData(t \ 2 + TempSLIndex) = (Common.InData(t \ 2 + TempSLIndex) << 8) + OutData(t + 1)
+                        If t + 1 < TempSL2 Then Common.InData(t \ 2 + TempSLIndex) = (Common.InData(t \ 2 + TempSLIndex) << 8) + OutData(t + 1)
                     Next t
                     ResultOK = True
                 End If

@@ -1,4 +1,5 @@
 Imports NorleNix
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
 
 ''' <summary>
 ''' Controller class of the HBCU300 code base (the HBCU300 type is this class under its own name, in

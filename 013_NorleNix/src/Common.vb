@@ -854,12 +854,12 @@ L0:
                 If ByteTxd > 1 Then
                     ' InData grows to hold this chunk at offset ByteRxd, and ReDim Preserve keeps
                     ' earlier chunks. A second 120-register chunk gives an upper bound of 239.
-                    ReDim Preserve InData(ByteTxd / 2 - 1 + ByteRxd)
+                    ReDim Preserve InData((ByteTxd + 1) \ 2 - 1 + ByteRxd)
                     If TxdByte(ByteNum - 2) = CRCL And TxdByte(ByteNum - 1) = CRCH Then
                         For Count3 = 0 To ByteTxd - 1 Step 2
                             ' Registers are big-endian: the first byte becomes the high byte.
                             InData(Count3 / 2 + ByteRxd) = TxdByte(Count3 + DataStart)
-                            InData(Count3 / 2 + ByteRxd) = (InData(Count3 / 2 + ByteRxd) << 8) + TxdByte(Count3 + DataStart + 1)
+                            If Count3 + 1 < ByteTxd Then InData(Count3 / 2 + ByteRxd) = (InData(Count3 / 2 + ByteRxd) << 8) + TxdByte(Count3 + DataStart + 1)
                         Next Count3
                         ReadWriteData = True
                     End If
@@ -873,10 +873,10 @@ L0:
                 End If
 
             ElseIf TCP_IP Then
-                ReDim Preserve InData(ByteTxd / 2 - 1 + ByteRxd)
+                ReDim Preserve InData((ByteTxd + 1) \ 2 - 1 + ByteRxd)
                 For Count3 = 0 To ByteTxd - 1 Step 2
                     InData(Count3 \ 2 + ByteRxd) = CUInt(TxdByte(Count3))
-                    InData(Count3 \ 2 + ByteRxd) = (InData(Count3 \ 2 + ByteRxd) << 8) + TxdByte(Count3 + 1)
+                    If Count3 + 1 < ByteTxd Then InData(Count3 \ 2 + ByteRxd) = (InData(Count3 \ 2 + ByteRxd) << 8) + TxdByte(Count3 + 1)
                 Next Count3
                 ReadWriteData = True
 
