@@ -116,7 +116,7 @@ Public Module CAN_BOOT_HBMU300
                     Timing0 = Val("&H03")
                     Timing1 = Val("&H1C")
                 ElseIf _CAN_DeviceType = 20 Or _CAN_DeviceType = 21 Then
-                    ubForce = CInt(Val("&H60007"))
+                    ubForce = CInt(Val("&H1c0011"))
                 End If
             Case 250000
                 If _CAN_DeviceType = 4 Then        '清除默认波特率设置
@@ -131,14 +131,14 @@ Public Module CAN_BOOT_HBMU300
                     Timing0 = Val("&H00")
                     Timing1 = Val("&H1C")
                 ElseIf _CAN_DeviceType = 20 Or _CAN_DeviceType = 21 Then
-                    ubForce = CInt(Val("&H1c0011"))
+                    ubForce = CInt(Val("&H60007"))
                 End If
             Case Else
                 If _CAN_DeviceType = 4 Then        '清除默认波特率设置
                     Timing0 = Val("&H00")
                     Timing1 = Val("&H1C")
                 ElseIf _CAN_DeviceType = 20 Or _CAN_DeviceType = 21 Then
-                    ubForce = CInt(Val("&H1c0011"))
+                    ubForce = CInt(Val("&H60007"))
                 End If
         End Select
 
