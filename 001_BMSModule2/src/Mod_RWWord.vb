@@ -164,10 +164,10 @@ Module Mod_RWWord
 
         OutString = ""
         For i = 0 To 19 '10 ,改成20之后，汉字就不会显示出来，但是LCD会显示下个寄存器的内容，如“油压报警,液位”结果显示“油压报警,油压报警”
-            If StringBit(i) >= 250 Then
+            If StringBit(i) >= 250 And i < 19 Then
                 ' A byte of 250 or more starts a two-byte index into ZK.StrWord, matching the
                 ' &HFA00 (64000) base used when encoding. Bytes FA 00 give position 1, and FB 05
-                ' give 256 + 5 + 1 = 262.
+                ' give 256 + 5 + 1 = 262. A lead byte cut off as the 20th byte is dropped.
                 ii = (StringBit(i) - 250) * 256 + StringBit(i + 1) + 1
                 ' Pointers past the end of ZK.StrWord show as a space.
                 If ii <= Len(ZK.StrWord) Then
@@ -176,7 +176,7 @@ Module Mod_RWWord
                     OutString += " "
                 End If
                 i = i + 1
-            Else
+            ElseIf StringBit(i) < 250 Then
                 OutString += Chr(StringBit(i))
             End If
         Next
