@@ -337,6 +337,7 @@ Err_Pt:
         StartDL = ByteLen
         posTemp = 0
         pTotalDL = ByteLen
+        On Error GoTo Err_Pt
         Com_Hold = True
 
         Do
@@ -525,7 +526,7 @@ Err_Pt:
                 Exit Do
             End If
         Loop
-
+Err_Pt:
         If ReadOk = False Then
             ComData_Err = True
         Else

@@ -508,6 +508,7 @@ comerr:
         TempByteLen = 0
 
         PackageBytes = ByteLen
+        On Error GoTo comerr
         Com_Hold = True
 
 

@@ -639,6 +639,7 @@ L0:
 
         Dim OrgDL As UInt16 '记录原始的数据长度
         OrgDL = CType(ByteLen, UInt16)
+        On Error GoTo L1
         Com_Hold = True
 
 L03:          '数据过长时需要分多次传输

@@ -156,6 +156,7 @@ Public Module Common_HBMU300
         ' counts down what is left.
         WPTotalDL = ByteLen
         TotalDLTotalCount = ByteLen
+        On Error GoTo Err_Pt
         Com_Hold = True
         Do
             ' Reset each round because the USB branch overrides it. Function 10 sends the size in
@@ -388,6 +389,7 @@ Public Module Common_HBMU300
             End If
         Loop
         ' ComData_Err mirrors the returned result.
+Err_Pt:
         If ReadWriteSuccess = False Then
             ComData_Err = True
         Else

@@ -323,6 +323,7 @@ Partial Public Class Common
         Offset = 0
         ' Com_Hold stays set for the whole transfer and is cleared at the end, after the outer
         ' loop exits.
+        On Error GoTo Err_Pt
         Common.Com_Hold = True
         Do
             ' Progress rises by 3 per chunk while language strings are being written and by 5
@@ -478,7 +479,7 @@ Partial Public Class Common
             Offset += MaxLen
             ByteLen -= MaxLen
         Loop
-
+Err_Pt:
         If Not Success Then
             Common.ComData_Err = True
         Else
