@@ -330,8 +330,8 @@ Public Class SharedFun
     ''' <returns></returns>
     ''' <remarks></remarks>
     Shared Function GetDoubleNum(ByVal SourceNum As Double, Optional ByVal point As Byte = 1, Optional ByVal Flag As Add_Cut = SharedFun.Add_Cut.进位) As String
-        ' CLng rounds to the nearest whole number, with ties going to even. Any point above 2
-        ' returns the number unformatted.
+        ' CLng rounds to the nearest whole number, with ties going to even; 截取 cuts to the digits
+        ' shown instead. Any point above 2 returns the number unformatted.
         Dim iTemp As Double
         If point = 0 Then
             iTemp = CLng(SourceNum * 10) / 10
@@ -342,7 +342,7 @@ Public Class SharedFun
                     Return (Format(iTemp, "0.0"))
                 End If
             Else
-                Return (Format(iTemp, "0.0"))
+                Return (Format(Fix(CDec(SourceNum) * 10) / 10, "0.0"))
             End If
         ElseIf point = 1 Then
             iTemp = CLng(SourceNum * 100) / 10 / 10
@@ -353,7 +353,7 @@ Public Class SharedFun
                     Return (Format(iTemp, "0.0"))
                 End If
             Else
-                Return (Format(iTemp, "0.0"))
+                Return (Format(Fix(CDec(SourceNum) * 10) / 10, "0.0"))
             End If
         ElseIf point = 2 Then
             iTemp = CLng(SourceNum * 1000) / 10 / 100
@@ -364,7 +364,7 @@ Public Class SharedFun
                     Return (Format(iTemp, "0.00"))
                 End If
             Else
-                Return (Format(iTemp, "0.00"))
+                Return (Format(Fix(CDec(SourceNum) * 100) / 100, "0.00"))
             End If
         Else
             Return (CStr(SourceNum))
