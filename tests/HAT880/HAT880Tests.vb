@@ -158,4 +158,32 @@ Public Class HAT880Tests
         Assert.True(Contr.LoadFile(file))
         Assert.Equal(77, CInt(BigConfig_2800.ConfigList(3).IndataValue))
     End Sub
+
+    <Fact>
+    Public Sub CoilRead_OfThreeDataBytesKeepsTheThirdByte()
+        Unit.Command("coil 0-19 0")
+        Unit.Command("coil 0 1") : Unit.Command("coil 9 1") : Unit.Command("coil 16 1")
+        Assert.True(Common_880.ReadWriteData(Common.ModAddr, 1, 0, 20))
+        Assert.Equal(New UInt16() {&H102, &H1}, Common.InData)
+    End Sub
+
+    <Fact>
+    Public Sub Description_OfNineteenLettersAndAChineseCharacterReadsBack()
+        Dim words As String = Common.ZK.StrWord
+        Try
+            Config_string.控制器描述1 = "abcdefghijklmnopqrs中"
+            Mod_RWWord.Config_string_Conversion_A()
+            Mod_RWWord.Config_string_Conversion_B()
+            Assert.Equal("abcdefghijklmnopqrs", Config_string.控制器描述1)
+        Finally
+            Common.ZK.StrWord = words
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Picture_ATransferThatFailsOnThePortReleasesTheCommunicationHold()
+        Common.COM.Close()
+        Assert.False(Common_880.ReadWritePic(0, 9, &H803F000, 0))
+        Assert.False(Common.Com_Hold)
+    End Sub
 End Class

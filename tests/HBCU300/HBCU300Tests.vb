@@ -180,4 +180,23 @@ Public Class HBCU300Tests
         File.WriteAllText(f, File.ReadAllText(f).Replace("<Version>" & Application.ProductVersion, "<Version>255.0.0.0"))
         Assert.False(Contr.LoadFile(f))
     End Sub
+
+    <Fact>
+    Public Sub ACoilReadOfThreeDataBytesKeepsTheThirdByte()
+        Unit.Command("coil 0-19 0")
+        Unit.Command("coil 0 1") : Unit.Command("coil 9 1") : Unit.Command("coil 16 1")
+        Assert.True(LANNENIX.Common_HBCU300.ReadWriteData(Common.ModAddr, 1, 0, 20))
+        Assert.Equal(New UInt16() {&H102, &H1}, Common.InData)
+    End Sub
+
+    <Fact>
+    Public Sub APictureTransferThatFailsOnThePortReleasesTheCommunicationHold()
+        Common.TCP_IP = False ' the serial port, which is not open
+        Try
+            Assert.False(LANNENIX.Common_HBCU300.ReadWritePic(Common.ModAddr, 9, &H803F000, 0))
+            Assert.False(Common.Com_Hold)
+        Finally
+            Common.TCP_IP = True
+        End Try
+    End Sub
 End Class

@@ -208,4 +208,12 @@ Public Class HBMU300Tests
         Invoke(f, "Timer1_Tick")
         Assert.Equal("2147483653", f.Controls.Find("lb1", True)(0).Text)
     End Sub
+
+    <Fact>
+    Public Sub APictureTransferThatFailsOnThePortReleasesTheCommunicationHold()
+        Common.TCP_IP = False ' the serial port, which is not open
+        If Common.COM.IsOpen Then Common.COM.Close()
+        Assert.False(HBMU300.Common_HBMU300.ReadWritePic(1, 9, &H803F000, 0))
+        Assert.False(Common.Com_Hold)
+    End Sub
 End Class

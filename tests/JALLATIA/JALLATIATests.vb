@@ -183,4 +183,12 @@ Public Class JALLATIATests
             End Sub)
         Threading.Thread.CurrentThread.CurrentCulture = c : Threading.Thread.CurrentThread.CurrentUICulture = ui
     End Sub
+
+    <Fact>
+    Public Sub APictureTransferThatFailsOnThePortReleasesTheCommunicationHold()
+        NorleNix.Common.TCP_IP = False : NorleNix.Common.USB_Com = False
+        If NorleNix.Common.COM.IsOpen Then NorleNix.Common.COM.Close()
+        Assert.False(JALLATIA.Common.ReadWritePic(1, 9, &H803F000, 0))
+        Assert.False(NorleNix.Common.Com_Hold)
+    End Sub
 End Class

@@ -86,4 +86,34 @@ Public Class ModbusMasterTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub ReadWriteData_ACoilReadOfThreeDataBytesKeepsTheThirdByte()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim server = Threading.Tasks.Task.Run(
+            Sub()
+                Using c = listener.AcceptTcpClient(), s = c.GetStream()
+                    Dim req(11) As Byte
+                    s.Read(req, 0, 12)
+                    Dim rsp() As Byte = {req(0), req(1), 0, 0, 0, 6, req(6), 1, 3, &H12, &H34, &H5}
+                    s.Write(rsp, 0, rsp.Length)
+                    Threading.Thread.Sleep(500)
+                End Using
+            End Sub)
+        ConnectTo(CType(listener.LocalEndpoint, IPEndPoint).Port)
+        Assert.True(Common.ReadWriteData(1, 1, 0, 20))
+        Assert.Equal(New UInt16() {&H1234, &H5}, Common.InData)
+        server.Wait()
+        listener.Stop()
+        Common.TCPClient.DisConnect()
+    End Sub
+
+    <Fact>
+    Public Sub ReadWriteZiKu_AFailureOnThePortReleasesTheCommunicationHold()
+        Common.TCP_IP = False : Common.USB_Com = False
+        If Common.COM.IsOpen Then Common.COM.Close()
+        Assert.False(Common.ReadWriteZiKu(0, 9, &H803C800, 0))
+        Assert.False(Common.Com_Hold)
+    End Sub
 End Class

@@ -41,4 +41,10 @@ Public Class SharedPiecesTests
         End Using
     End Sub
 
+
+    <Fact>
+    Public Sub GetDoubleNum_TruncateCutsToTheDigitsShown()
+        Assert.Equal("1.2", SharedFun.GetDoubleNum(1.26, 1, SharedFun.Add_Cut.截取))
+        Assert.Equal("0.28", SharedFun.GetDoubleNum(0.289, 2, SharedFun.Add_Cut.截取))
+    End Sub
 End Class
