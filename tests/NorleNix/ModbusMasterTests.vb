@@ -25,22 +25,26 @@ Public Class ModbusMasterTests
         Common.TCP_IP = True : Common.USB_Com = False : Common.Com_Err = False
     End Sub
 
+    ''' <summary>Answers one request on listener with its MBAP header and unit echoed, then pdu (function code and data).</summary>
+    Private Shared Function AnswerOnce(ByVal listener As TcpListener, ByVal pdu() As Byte) As Threading.Tasks.Task
+        Return Threading.Tasks.Task.Run(
+            Sub()
+                Using c = listener.AcceptTcpClient(), s = c.GetStream()
+                    Dim req(11) As Byte
+                    s.Read(req, 0, 12)
+                    Dim rsp() As Byte = New Byte() {req(0), req(1), 0, 0, 0, CByte(pdu.Length + 1), req(6)}.Concat(pdu).ToArray()
+                    s.Write(rsp, 0, rsp.Length)
+                    Threading.Thread.Sleep(500)
+                End Using
+            End Sub)
+    End Function
+
     <Fact>
     Public Sub ReadWriteData_ReadsHoldingRegistersOverModbusTcp()
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        Dim server = Threading.Tasks.Task.Run(
-            Sub()
-                Using c = listener.AcceptTcpClient(), s = c.GetStream()
-                    Dim req(11) As Byte
-                    s.Read(req, 0, 12)
-                    ' MBAP echo, unit, function 3, 4 data bytes: 0x1234, 0x00FF
-                    Dim rsp() As Byte = {req(0), req(1), 0, 0, 0, 7, req(6), 3, 4, &H12, &H34, &H0, &HFF}
-                    s.Write(rsp, 0, rsp.Length)
-                    Threading.Thread.Sleep(500)
-                End Using
-            End Sub)
+        Dim server = AnswerOnce(listener, {3, 4, &H12, &H34, &H0, &HFF}) ' function 3, 4 data bytes: 0x1234, 0x00FF
         ConnectTo(port)
         Assert.True(Common.ReadWriteData(1, 3, 2000, 2))
         Assert.Equal(New UInt16() {&H1234, &HFF}, Common.InData)
@@ -86,21 +90,11 @@ Public Class ModbusMasterTests
         End Try
     End Sub
 
-
     <Fact>
     Public Sub ReadWriteData_ACoilReadOfThreeDataBytesKeepsTheThirdByte()
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
-        Dim server = Threading.Tasks.Task.Run(
-            Sub()
-                Using c = listener.AcceptTcpClient(), s = c.GetStream()
-                    Dim req(11) As Byte
-                    s.Read(req, 0, 12)
-                    Dim rsp() As Byte = {req(0), req(1), 0, 0, 0, 6, req(6), 1, 3, &H12, &H34, &H5}
-                    s.Write(rsp, 0, rsp.Length)
-                    Threading.Thread.Sleep(500)
-                End Using
-            End Sub)
+        Dim server = AnswerOnce(listener, {1, 3, &H12, &H34, &H5}) ' function 1, 3 data bytes
         ConnectTo(CType(listener.LocalEndpoint, IPEndPoint).Port)
         Assert.True(Common.ReadWriteData(1, 1, 0, 20))
         Assert.Equal(New UInt16() {&H1234, &H5}, Common.InData)

@@ -41,7 +41,6 @@ Public Class SharedPiecesTests
         End Using
     End Sub
 
-
     <Fact>
     Public Sub GetDoubleNum_TruncateCutsToTheDigitsShown()
         Assert.Equal("1.2", SharedFun.GetDoubleNum(1.26, 1, SharedFun.Add_Cut.截取))
